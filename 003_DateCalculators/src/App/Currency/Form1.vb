@@ -6,108 +6,108 @@ Namespace App.Currency
 Partial Public Class MainForm
     Inherits Form
 
-    Private Sub CalculateBuyAmount(sender As Object, e As EventArgs)
-        ' The amount goes through FormatNumber with 2 decimals before the Replace, so separators
-        ' FormatNumber inserts are also swapped. For example, "1234.5" becomes "1,234.50" under a
-        ' culture with comma grouping and a point decimal. Text that is not numeric throws here,
+    Private Sub CalculateBuyAmount(sender As Object, e As EventArgs) Handles Button41.Click
+        ' The amount goes through FormatNumber with 2 decimals and no digit grouping before the
+        ' Replace, so "1234.5" becomes "1234.50" under a culture with a point decimal. Text that
+        ' is not numeric throws here,
         ' and nothing is sent or logged.
-        ExchangeService.sonuc = ExchangeService.hx(Localization.Messages.xw() + Replace(FormatNumber(GetDepartmentAmountBox.Text, 2), Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vq() & ExchangeService.anlikdoviz & Localization.Messages.vh())
-        ExchangeService.hq(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.xw() + Replace(FormatNumber(DepartmentAmountBox.Text, 2, TriState.True, TriState.False, TriState.False), Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vq() & ExchangeService.anlikdoviz & Localization.Messages.vh())
+        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
     End Sub
 
-    Private Sub CalculateSellAmount(sender As Object, e As EventArgs)
+    Private Sub CalculateSellAmount(sender As Object, e As EventArgs) Handles Button42.Click
         ' This differs from CalculateBuyAmount only in the leading xx() command prefix. The amount
         ' formatting and the anlikdoviz suffix are the same.
-        ExchangeService.sonuc = ExchangeService.hx(Localization.Messages.xx() + Replace(FormatNumber(GetDepartmentAmountBox.Text, 2), Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vq() & ExchangeService.anlikdoviz & Localization.Messages.vh())
-        ExchangeService.hq(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.xx() + Replace(FormatNumber(DepartmentAmountBox.Text, 2, TriState.True, TriState.False, TriState.False), Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vq() & ExchangeService.anlikdoviz & Localization.Messages.vh())
+        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
     End Sub
 
-    Private Sub RecalculateSellAmount(sender As Object, e As EventArgs)
+    Private Sub RecalculateSellAmount(sender As Object, e As EventArgs) Handles Button43.Click
         ' This builds the same request as CalculateSellAmount, character for character.
-        ExchangeService.sonuc = ExchangeService.hx(Localization.Messages.xx() + Replace(FormatNumber(GetDepartmentAmountBox.Text, 2), Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vq() & ExchangeService.anlikdoviz & Localization.Messages.vh())
-        ExchangeService.hq(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.xx() + Replace(FormatNumber(DepartmentAmountBox.Text, 2, TriState.True, TriState.False, TriState.False), Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vq() & ExchangeService.anlikdoviz & Localization.Messages.vh())
+        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
     End Sub
 
-    Private Sub CalculateThreePartTotal(sender As Object, e As EventArgs)
+    Private Sub CalculateThreePartTotal(sender As Object, e As EventArgs) Handles Button44.Click
         ' Each box has vf() replaced by vg() before vf() is used to join the three values. That
         ' way the inserted separators are the only vf() in the body, and the request always
         ' carries exactly three fields.
-        ExchangeService.sonuc = ExchangeService.hx(Localization.Messages.xy() + Replace(GetUsdBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vf() + Replace(GetEurBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vf() + Replace(GetGbpBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vh())
-        ExchangeService.hq(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.xy() + Replace(UsdBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vf() + Replace(EurBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vf() + Replace(GbpBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vh())
+        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
     End Sub
 
-    Private Sub CalculateFromTextBox(sender As Object, e As EventArgs)
-        ' GetValueTextBox is sent as typed, with no FormatNumber or separator replacement.
-        ExchangeService.sonuc = ExchangeService.hx(Localization.Messages.xz() + GetValueTextBox.Text + Localization.Messages.vh())
-        ExchangeService.hq(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+    Private Sub CalculateFromTextBox(sender As Object, e As EventArgs) Handles Button47.Click
+        ' PaymentAmountBox is sent as typed, with no FormatNumber or separator replacement.
+        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.xz() + PaymentAmountBox.Text + Localization.Messages.vh())
+        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
     End Sub
 
     'komut veri okuma
-    Private Sub LoadRatesOnStartup(sender As Object, e As EventArgs)
+    Private Sub LoadRatesOnStartup(sender As Object, e As EventArgs) Handles ReportButton.Click
         LoadSettings()
-        ExchangeService.hq(Name + Localization.Messages.ya())
-        BindComboBoxes(Localization.Messages.yb(), GetBankComboBox, BankPaymentComboBox)
-        ExchangeService.hq(Name + Localization.Messages.yc())
+        ExchangeService.logla(Name + Localization.Messages.ya())
+        BindComboBoxes(Localization.Messages.yb(), BankComboBox, BankPaymentComboBox)
+        ExchangeService.logla(Name + Localization.Messages.yc())
         BindComboBoxes(Localization.Messages.yd(), MealCardPaymentComboBox, Nothing)
         ' The receipt limit read here is the value SendSelectedValue later sends back.
-        GetReceiptLimitTextBox.Text = ExchangeService.hx(Localization.Messages.ye())
-        ExchangeService.sonuc = ExchangeService.hx(Localization.Messages.yf())
+        ReceiptLimitTextBox.Text = ExchangeService.__KodCalistir(Localization.Messages.ye())
+        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yf())
         Try
             ' This reply replaces the previous value of sonuc before it is read. Fields are read
             ' at fixed positions split on wp(): 0-3 are title lines, 4-5 are address lines, then
             ' tax no, mersis, registry no and extra info at 6-9.
-            ExchangeService.sonuc = ExchangeService.hx(Localization.Messages.yg())
+            ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yg())
             ' If the reply has fewer than ten fields, indexing throws at the first missing one.
             ' Boxes set before that point keep the new text, the rest keep their old text, and the
             ' exception is dropped.
-            GetTitleTextBox1.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(0)
-            GetTitleTextBox2.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(1)
-            GetTitleTextBox3.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(2)
-            GetTitleTextBox4.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(3)
-            GetAddressTextBox1.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(4)
-            GetAddressTextBox2.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(5)
-            GetTaxNoTextBox.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(6)
-            GetMersisTextBox.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(7)
-            GetRegistryNoTextBox.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(8)
-            GetExtraInfoTextBox.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(9)
+            TitleTextBox1.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(0)
+            TitleTextBox2.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(1)
+            TitleTextBox3.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(2)
+            TitleTextBox4.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(3)
+            TitleTextBox5.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(4)
+            TaxOfficeTextBox.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(5)
+            TaxNoTextBox.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(6)
+            MersisTextBox.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(7)
+            RegistryNoTextBox.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(8)
+            ReportTextBox.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(9)
         Catch ex As Exception
 
         End Try
 
     End Sub
 
-    Private Sub BuildThreeFieldRequest(sender As Object, e As EventArgs)
+    Private Sub BuildThreeFieldRequest(sender As Object, e As EventArgs) Handles ActionButton31.Click
         ' The three box values are joined with vf() unchanged. A value containing vf() would
         ' change the field count the device receives.
-        ExchangeService.sonuc = ExchangeService.hx(Localization.Messages.yh() + GetTextBox8.Text + Localization.Messages.vf() + GetInputBox2.Text + Localization.Messages.vf() + GetTextBox6.Text + Localization.Messages.vh())
-        ExchangeService.hq(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yh() + TextBox8.Text + Localization.Messages.vf() + InputBox2.Text + Localization.Messages.vf() + TextBox6.Text + Localization.Messages.vh())
+        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
     End Sub
 
-    Private Sub QueryItemInfo(sender As Object, e As EventArgs)
-        ExchangeService.sonuc = ExchangeService.hx(Localization.Messages.yi())
-        ExchangeService.hq(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+    Private Sub QueryItemInfo(sender As Object, e As EventArgs) Handles ActionButton51.Click
+        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yi())
+        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
     End Sub
 
-    Private Sub SendSimpleCommand(sender As Object, e As EventArgs)
-        ExchangeService.sonuc = ExchangeService.hx(Localization.Messages.yj())
-        ExchangeService.hq(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+    Private Sub SendSimpleCommand(sender As Object, e As EventArgs) Handles ActionButton50.Click
+        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yj())
+        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
     End Sub
 
-    Private Sub RepeatThreeFieldRequest(sender As Object, e As EventArgs)
+    Private Sub RepeatThreeFieldRequest(sender As Object, e As EventArgs) Handles ActionButton49.Click
         ' This builds the same request as BuildThreeFieldRequest.
-        ExchangeService.sonuc = ExchangeService.hx(Localization.Messages.yh() + GetTextBox8.Text + Localization.Messages.vf() + GetInputBox2.Text + Localization.Messages.vf() + GetTextBox6.Text + Localization.Messages.vh())
-        ExchangeService.hq(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yh() + TextBox8.Text + Localization.Messages.vf() + InputBox2.Text + Localization.Messages.vf() + TextBox6.Text + Localization.Messages.vh())
+        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
     End Sub
 
-    Private Sub SendLinkedTextRequest(sender As Object, e As EventArgs)
-        ExchangeService.sonuc = ExchangeService.hx(Localization.Messages.yk() + GetValueTextBox.Text + Localization.Messages.vh())
-        ExchangeService.hq(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+    Private Sub SendLinkedTextRequest(sender As Object, e As EventArgs) Handles Button52.Click
+        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yk() + PaymentAmountBox.Text + Localization.Messages.vh())
+        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
     End Sub
 
-    Private Sub CheckCurrencyUpdates(sender As Object, e As EventArgs)
+    Private Sub CheckCurrencyUpdates(sender As Object, e As EventArgs) Handles Button53.Click
         ' The counter loop runs only when the first reply equals jl(). Any other reply is shown
         ' and the method ends.
-        Dim doviz As String = ExchangeService.hx(Localization.Messages.vc())
+        Dim doviz As String = ExchangeService.__KodCalistir(Localization.Messages.vc())
         If doviz <> Localization.Messages.jl() Then
             MsgBox(doviz)
         Else
@@ -115,7 +115,7 @@ Partial Public Class MainForm
             ' jl(). Because x is joined with &, the index is sent without padding: 7 goes out as
             ' "7".
             For x As Integer = 1 To 60
-                doviz = ExchangeService.hx(Localization.Messages.vs() & x & Localization.Messages.yl())
+                doviz = ExchangeService.__KodCalistir(Localization.Messages.vs() & x & Localization.Messages.yl())
                 If doviz <> Localization.Messages.jl() Then
                     MsgBox(doviz)
                     Exit Sub
@@ -123,60 +123,60 @@ Partial Public Class MainForm
             Next
             ' These two commands are sent only when all 61 earlier replies equalled jl(). Their
             ' replies are not shown or logged.
-            doviz = ExchangeService.hx(Localization.Messages.xc())
-            doviz = ExchangeService.hx(Localization.Messages.ym())
+            doviz = ExchangeService.__KodCalistir(Localization.Messages.xc())
+            doviz = ExchangeService.__KodCalistir(Localization.Messages.ym())
         End If
     End Sub
 
-    Private Sub SendTextBoxValue(sender As Object, e As EventArgs)
+    Private Sub SendTextBoxValue(sender As Object, e As EventArgs) Handles Button55.Click
         ' The box text is the whole request, with no prefix or terminator added.
-        ExchangeService.sonuc = ExchangeService.hx(GetCodeTextBox.Text)
-        ExchangeService.hq(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+        ExchangeService.sonuc = ExchangeService.__KodCalistir(CodeTextBox.Text)
+        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
     End Sub
 
-    Private Sub ParseRatesResponse(sender As Object, e As EventArgs)
-        ExchangeService.sonuc = ExchangeService.hx(Localization.Messages.yn())
+    Private Sub ParseRatesResponse(sender As Object, e As EventArgs) Handles Button56.Click
+        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yn())
         ' The reply must hold at least five wo() segments, each with at least four wp() fields, or
         ' indexing throws. Segments 0 and 1 are not read.
         Dim kur As String() = ExchangeService.sonuc.Split(New String() {Localization.Messages.wo()}, StringSplitOptions.None)
-        GetUsdBox.Text = kur(2).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(3)
-        GetEurBox.Text = kur(3).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(3)
-        GetGbpBox.Text = kur(4).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(3)
+        UsdBox.Text = kur(2).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(3)
+        EurBox.Text = kur(3).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(3)
+        GbpBox.Text = kur(4).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(3)
 
 
         ' This is logged only after all three boxes are set, so a parse failure above leaves no
         ' log entry.
-        ExchangeService.hq(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
     End Sub
 
-    Private Sub QueryStatusInfo(sender As Object, e As EventArgs)
-        ExchangeService.sonuc = ExchangeService.hx(Localization.Messages.yo())
-        ExchangeService.hq(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+    Private Sub QueryStatusInfo(sender As Object, e As EventArgs) Handles ActionButton58.Click
+        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yo())
+        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
     End Sub
 
-    Private Sub QueryVersionInfo(sender As Object, e As EventArgs)
-        ExchangeService.sonuc = ExchangeService.hx(Localization.Messages.yp())
-        ExchangeService.hq(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+    Private Sub QueryVersionInfo(sender As Object, e As EventArgs) Handles ActionButton59.Click
+        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yp())
+        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
     End Sub
 
-    Private Sub QueryDeviceInfo(sender As Object, e As EventArgs)
-        ExchangeService.sonuc = ExchangeService.hx(Localization.Messages.yq())
-        ExchangeService.hq(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+    Private Sub QueryDeviceInfo(sender As Object, e As EventArgs) Handles Button45.Click
+        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yq())
+        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
     End Sub
 
-    Private Sub SendTextRequest(sender As Object, e As EventArgs)
-        ExchangeService.sonuc = ExchangeService.hx(Localization.Messages.yr() + GetMessage1Box.Text + Localization.Messages.vh())
-        ExchangeService.hq(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+    Private Sub SendTextRequest(sender As Object, e As EventArgs) Handles Button46.Click
+        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yr() + Message1Box.Text + Localization.Messages.vh())
+        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
     End Sub
 
-    Private Sub ReloadSettings(sender As Object, e As EventArgs)
+    Private Sub ReloadSettings(sender As Object, e As EventArgs) Handles Button61.Click
         LoadSettings()
     End Sub
 
-    Private Sub SendSelectedValue(sender As Object, e As EventArgs)
-        ExchangeService.sonuc = ExchangeService.hx(Localization.Messages.ys() + GetReceiptLimitTextBox.Text + Localization.Messages.vh())
+    Private Sub SendSelectedValue(sender As Object, e As EventArgs) Handles Button57.Click
+        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.ys() + ReceiptLimitTextBox.Text + Localization.Messages.vh())
         ' This logs the value that was sent, not the device reply.
-        ExchangeService.hq(Name + Localization.Messages.yt() + GetReceiptLimitTextBox.Text)
+        ExchangeService.logla(Name + Localization.Messages.yt() + ReceiptLimitTextBox.Text)
     End Sub
 
     Private Sub MainForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -331,6 +331,12 @@ Public Class PaymentTotals
     Public other As OtherTotalsRecord = New OtherTotalsRecord
     Public trKarekod As PaymentAmounts = New PaymentAmounts
 
+End Class
+
+''' <summary>
+''' The record PaymentTotals.other holds. Nothing in the program reads or writes a field of it.
+''' </summary>
+Public Class OtherTotalsRecord
 End Class
 
 Public Class SalesEntry

@@ -45,6 +45,6 @@ Partial Class MainForm
     Friend WithEvents MealCardPaymentComboBox As ComboBox
     Friend WithEvents Label7 As Label
     Friend WithEvents BankPaymentComboBox As ComboBox
-    Friend WithEvents Button26 As Button
+    Friend WithEvents ActionButton26 As Button
 End Class
 End Namespace

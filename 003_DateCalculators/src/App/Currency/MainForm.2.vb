@@ -1,4 +1,4 @@
-Imports DateCalculators.ExchangeService
+Imports NorveTro.Mitatec
 
 Namespace App.Currency
 Partial Public Class MainForm
@@ -14,177 +14,177 @@ Partial Public Class MainForm
 #Region "Capture Events"
 
     ''' <summary>
-    ''' Every handler builds one command string, passes it to hx, keeps the result in sonuc, and
-    ''' hands Name plus that result to hq.
+    ''' Every handler builds one command string, passes it to __KodCalistir, keeps the result in sonuc, and
+    ''' hands Name plus that result to logla.
     ''' </summary>
-    Private Sub SendBasicQuote(sender As Object, e As EventArgs)
-        ' DoEvents lets the cleared amount repaint before hx runs. It also lets other queued
+    Private Sub SendBasicQuote(sender As Object, e As EventArgs) Handles Button2.Click
+        ' DoEvents lets the cleared amount repaint before __KodCalistir runs. It also lets other queued
         ' events, such as a second click, run at this point.
-        txt_tutar.Text = 0
+        PaymentAmountBox.Text = 0
         Application.DoEvents()
-        sonuc = hx(Localization.Messages.vc())
-        hq(Name & Localization.Messages.vd() & sonuc)
+        sonuc = __KodCalistir(Localization.Messages.vc())
+        logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub SendConvertedQuote(sender As Object, e As EventArgs)
+    Private Sub SendConvertedQuote(sender As Object, e As EventArgs) Handles ActionButton4.Click
         ' vf() also joins the fields, so any vf() inside the amount is replaced with vg(). If it
         ' were left in, it would split the amount into extra fields. The message boxes are sent
         ' unchanged.
-        sonuc = hx(Localization.Messages.ve() &
-                       Replace(txt_tutar.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vf() &
+        sonuc = __KodCalistir(Localization.Messages.ve() &
+                       Replace(PaymentAmountBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vf() &
                        anlikdoviz & Localization.Messages.vf() &
                        Message1Box.Text & Localization.Messages.vf() &
                        Message2Box.Text & Localization.Messages.vf() &
                        Message3Box.Text & Localization.Messages.vh())
 
-        hq(Name & Localization.Messages.vd() & sonuc)
+        logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub SendStatusQuote(sender As Object, e As EventArgs)
-        sonuc = hx(Localization.Messages.vi())
-        hq(Name & Localization.Messages.vd() & sonuc)
+    Private Sub SendStatusQuote(sender As Object, e As EventArgs) Handles ActionButton6.Click
+        sonuc = __KodCalistir(Localization.Messages.vi())
+        logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
 
-    Private Sub SendDatedQuoteA(sender As Object, e As EventArgs)
-        txt_tutar.Text = 0
+    Private Sub SendDatedQuoteA(sender As Object, e As EventArgs) Handles Button12.Click
+        PaymentAmountBox.Text = 0
         Application.DoEvents()
         ' Now.Date drops the time, so the date field is always today's date formatted by vk(). The
         ' three dated handlers differ only in vj(), vl() and vm().
-        sonuc = hx(Localization.Messages.vj() & IdNumberTextBox.Text & Localization.Messages.vf() & SerialNumberTextBox.Text & Localization.Messages.vf() & QueueNumberTextBox.Text & Localization.Messages.vf() & Now.Date.ToString(Localization.Messages.vk()) & Localization.Messages.vf() &
+        sonuc = __KodCalistir(Localization.Messages.vj() & IdNumberTextBox.Text & Localization.Messages.vf() & SerialNumberTextBox.Text & Localization.Messages.vf() & QueueNumberTextBox.Text & Localization.Messages.vf() & Now.Date.ToString(Localization.Messages.vk()) & Localization.Messages.vf() &
                    anlikdoviz & Localization.Messages.vh())
-        hq(Name & Localization.Messages.vd() & sonuc)
+        logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub SendDatedQuoteB(sender As Object, e As EventArgs)
-        txt_tutar.Text = 0
+    Private Sub SendDatedQuoteB(sender As Object, e As EventArgs) Handles Button14.Click
+        PaymentAmountBox.Text = 0
         Application.DoEvents()
-        sonuc = hx(Localization.Messages.vl() & IdNumberTextBox.Text & Localization.Messages.vf() & SerialNumberTextBox.Text & Localization.Messages.vf() & QueueNumberTextBox.Text & Localization.Messages.vf() & Now.Date.ToString(Localization.Messages.vk()) & Localization.Messages.vf() &
+        sonuc = __KodCalistir(Localization.Messages.vl() & IdNumberTextBox.Text & Localization.Messages.vf() & SerialNumberTextBox.Text & Localization.Messages.vf() & QueueNumberTextBox.Text & Localization.Messages.vf() & Now.Date.ToString(Localization.Messages.vk()) & Localization.Messages.vf() &
                    anlikdoviz & Localization.Messages.vh())
-        hq(Name & Localization.Messages.vd() & sonuc)
+        logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub SendDatedQuoteC(sender As Object, e As EventArgs)
-        txt_tutar.Text = 0
+    Private Sub SendDatedQuoteC(sender As Object, e As EventArgs) Handles Button15.Click
+        PaymentAmountBox.Text = 0
         Application.DoEvents()
-        sonuc = hx(Localization.Messages.vm() & IdNumberTextBox.Text & Localization.Messages.vf() & SerialNumberTextBox.Text & Localization.Messages.vf() & QueueNumberTextBox.Text & Localization.Messages.vf() & Now.Date.ToString(Localization.Messages.vk()) & Localization.Messages.vf() &
+        sonuc = __KodCalistir(Localization.Messages.vm() & IdNumberTextBox.Text & Localization.Messages.vf() & SerialNumberTextBox.Text & Localization.Messages.vf() & QueueNumberTextBox.Text & Localization.Messages.vf() & Now.Date.ToString(Localization.Messages.vk()) & Localization.Messages.vf() &
                    anlikdoviz & Localization.Messages.vh())
-        hq(Name & Localization.Messages.vd() & sonuc)
+        logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
 
-    Private Sub FetchRateIntoBox(sender As Object, e As EventArgs)
-        sonuc = hx(Localization.Messages.vn())
+    Private Sub FetchRateIntoBox(sender As Object, e As EventArgs) Handles ActionButton9.Click
+        sonuc = __KodCalistir(Localization.Messages.vn())
         ' The reply is written to the amount box either way. Only a reply different from jl() is
-        ' passed to hq.
+        ' passed to logla.
         If sonuc <> Localization.Messages.jl() Then
-            hq(Name & Localization.Messages.vo() & sonuc)
+            logla(Name & Localization.Messages.vo() & sonuc)
         End If
-        txt_tutar.Text = sonuc
+        PaymentAmountBox.Text = sonuc
     End Sub
 
-    Private Sub SendSelectedCurrencyQuote(sender As Object, e As EventArgs)
+    Private Sub SendSelectedCurrencyQuote(sender As Object, e As EventArgs) Handles ActionButton10.Click
         ' With nothing selected, SelectedValue is Nothing, which & turns into an empty field.
-        sonuc = hx(Localization.Messages.vp() & Replace(txt_tutar.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vq() & BankPaymentComboBox.SelectedValue & Localization.Messages.vf() & anlikdoviz & Localization.Messages.vf() &
+        sonuc = __KodCalistir(Localization.Messages.vp() & Replace(PaymentAmountBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vq() & BankPaymentComboBox.SelectedValue & Localization.Messages.vf() & anlikdoviz & Localization.Messages.vf() &
                        Message1Box.Text & Localization.Messages.vf() &
                        Message2Box.Text & Localization.Messages.vf() &
                        Message3Box.Text & Localization.Messages.vh())
-        hq(Name & Localization.Messages.vd() & sonuc)
+        logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub SendSelectedRateQuote(sender As Object, e As EventArgs)
-        sonuc = hx(Localization.Messages.vr() & Replace(txt_tutar.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vf() & MealCardPaymentComboBox.SelectedValue & Localization.Messages.vf() & anlikdoviz & Localization.Messages.vf() &
+    Private Sub SendSelectedRateQuote(sender As Object, e As EventArgs) Handles ActionButton37.Click
+        sonuc = __KodCalistir(Localization.Messages.vr() & Replace(PaymentAmountBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vf() & MealCardPaymentComboBox.SelectedValue & Localization.Messages.vf() & anlikdoviz & Localization.Messages.vf() &
                        Message1Box.Text & Localization.Messages.vf() &
                        Message2Box.Text & Localization.Messages.vf() &
                        Message3Box.Text & Localization.Messages.vh())
-        hq(Name & Localization.Messages.vd() & sonuc)
+        logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
 
-    Private Sub OKCSaleUsingAndEft(sender As Object, e As EventArgs)
+    Private Sub OKCSaleUsingAndEft(sender As Object, e As EventArgs) Handles ActionButton3.Click
         ' FormatNumber rounds to two decimals in the current culture and throws
-        ' InvalidCastException on an empty or non-numeric box. With a period decimal and comma
-        ' grouping, 1234.567 becomes "1,234.57" before the vf() replacement.
-        sonuc = hx(Localization.Messages.vs() & Replace(FormatNumber(DepartmentAmountBox.Text, 2), Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vq() & indirim.tip & Localization.Messages.vf() & indirim.tutar &
+        ' InvalidCastException on an empty or non-numeric box. Digits are not grouped, so 1234.567
+        ' becomes "1234.57" before the vf() replacement.
+        sonuc = __KodCalistir(Localization.Messages.vs() & Replace(FormatNumber(DepartmentAmountBox.Text, 2, TriState.True, TriState.False, TriState.False), Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vq() & indirim.tip & Localization.Messages.vf() & indirim.tutar &
                    Localization.Messages.vf() & anlikdoviz & Localization.Messages.vh())
-        hq(Name & Localization.Messages.vd() & sonuc)
+        logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub SendDiscountQuoteAlt(sender As Object, e As EventArgs)
-        sonuc = hx(Localization.Messages.vt() & Replace(FormatNumber(DepartmentAmountBox.Text, 2), Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vq() & indirim.tip & Localization.Messages.vf() & indirim.tutar &
+    Private Sub SendDiscountQuoteAlt(sender As Object, e As EventArgs) Handles ActionButton20.Click
+        sonuc = __KodCalistir(Localization.Messages.vt() & Replace(FormatNumber(DepartmentAmountBox.Text, 2, TriState.True, TriState.False, TriState.False), Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vq() & indirim.tip & Localization.Messages.vf() & indirim.tutar &
                    Localization.Messages.vf() & anlikdoviz & Localization.Messages.vh())
-        hq(Name & Localization.Messages.vd() & sonuc)
+        logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub AuthenticateManager(sender As Object, e As EventArgs)
-        hq(Name & Localization.Messages.vu())
+    Private Sub AuthenticateManager(sender As Object, e As EventArgs) Handles Button54.Click
+        logla(Name & Localization.Messages.vu())
         Application.DoEvents()
-        yoneticisifre = ManagerPasswordTextBox.Text
+        yoneticisifre = ContentTextBox.Text
         ' Boolean.ToString sends "True" or "False". yoneticisifre keeps the typed password after
         ' this handler returns.
-        sonuc = hx(Localization.Messages.vv() & BasketSaleCheckBox.Checked.ToString() & Localization.Messages.vf() & yoneticisifre & Localization.Messages.vh())
+        sonuc = __KodCalistir(Localization.Messages.vv() & BasketSaleCheckBox.Checked.ToString() & Localization.Messages.vf() & yoneticisifre & Localization.Messages.vh())
         ' A reply equal to jl() is reported with vw() and is not echoed.
         If sonuc <> Localization.Messages.jl() Then
-            hq(Name & Localization.Messages.vd() & sonuc)
+            logla(Name & Localization.Messages.vd() & sonuc)
         Else
-            hq(Name & Localization.Messages.vw())
+            logla(Name & Localization.Messages.vw())
         End If
     End Sub
-    Private Sub OKCSaleUsingAndLoyalty(sender As Object, e As EventArgs)
+    Private Sub OKCSaleUsingAndLoyalty(sender As Object, e As EventArgs) Handles ActionButton30.Click
         ' vy() follows the amount here, where the other discount commands use vq().
-        sonuc = hx(Localization.Messages.vx() & Replace(FormatNumber(DepartmentAmountBox.Text, 2), Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vy() & indirim.tip & Localization.Messages.vf() & indirim.tutar &
+        sonuc = __KodCalistir(Localization.Messages.vx() & Replace(FormatNumber(DepartmentAmountBox.Text, 2, TriState.True, TriState.False, TriState.False), Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vy() & indirim.tip & Localization.Messages.vf() & indirim.tutar &
                    Localization.Messages.vf() & anlikdoviz & Localization.Messages.vh())
-        hq(Name & Localization.Messages.vd() & sonuc)
+        logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub SendDiscountAmountQuote(sender As Object, e As EventArgs)
-        sonuc = hx(Localization.Messages.vz() & Replace(FormatNumber(DepartmentAmountBox.Text, 2), Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vq() & indirim.tip & Localization.Messages.vf() & indirim.tutar &
+    Private Sub SendDiscountAmountQuote(sender As Object, e As EventArgs) Handles ActionButton28.Click
+        sonuc = __KodCalistir(Localization.Messages.vz() & Replace(FormatNumber(DepartmentAmountBox.Text, 2, TriState.True, TriState.False, TriState.False), Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vq() & indirim.tip & Localization.Messages.vf() & indirim.tutar &
                    Localization.Messages.vf() & anlikdoviz & Localization.Messages.vh())
-        hq(Name & Localization.Messages.vd() & sonuc)
+        logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub SendDiscountTotalQuote(sender As Object, e As EventArgs)
-        sonuc = hx(Localization.Messages.wa() & Replace(FormatNumber(DepartmentAmountBox.Text, 2), Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vq() & indirim.tip & Localization.Messages.vf() & indirim.tutar &
+    Private Sub SendDiscountTotalQuote(sender As Object, e As EventArgs) Handles ActionButton29.Click
+        sonuc = __KodCalistir(Localization.Messages.wa() & Replace(FormatNumber(DepartmentAmountBox.Text, 2, TriState.True, TriState.False, TriState.False), Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vq() & indirim.tip & Localization.Messages.vf() & indirim.tutar &
                    Localization.Messages.vf() & anlikdoviz & Localization.Messages.vh())
-        hq(Name & Localization.Messages.vd() & sonuc)
+        logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
 
-    Private Sub SendTextQuote(sender As Object, e As EventArgs)
+    Private Sub SendTextQuote(sender As Object, e As EventArgs) Handles Button1.Click
         Application.DoEvents()
-        sonuc = hx(Localization.Messages.wb() & CashierCodeComboBox.Text & Localization.Messages.vf() & CashierPasswordTextBox.Text & Localization.Messages.vh())
-        hq(Name & Localization.Messages.vd() & sonuc)
+        sonuc = __KodCalistir(Localization.Messages.wb() & CashierCodeComboBox.Text & Localization.Messages.vf() & CashierPasswordTextBox.Text & Localization.Messages.vh())
+        logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub SendPingQuote(sender As Object, e As EventArgs)
+    Private Sub SendPingQuote(sender As Object, e As EventArgs) Handles Button13.Click
         Application.DoEvents()
-        sonuc = hx(Localization.Messages.wc())
-        hq(Name & Localization.Messages.vd() & sonuc)
+        sonuc = __KodCalistir(Localization.Messages.wc())
+        logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
 
-    Private Sub SendAmountDependentQuote(sender As Object, e As EventArgs)
+    Private Sub SendAmountDependentQuote(sender As Object, e As EventArgs) Handles Button68.Click
         ' Val reads only a leading number with a period as decimal point. An empty box, plain text
         ' or "0,50" all give 0, so the handler stops here before anything is sent.
-        If Val(txt_tutar.Text) = 0 Then
-            hq(Name & Localization.Messages.wd())
+        If Val(PaymentAmountBox.Text) = 0 Then
+            logla(Name & Localization.Messages.wd())
             Exit Sub
         End If
-        txt_satisReturn.Text = Localization.Messages.ki()
+        Label13.Text = Localization.Messages.ki()
         Application.DoEvents()
-        sonuc = hx(Localization.Messages.we() & txt_pin.Text & Localization.Messages.vf() & IdNumberTextBox.Text & Localization.Messages.vf() & txt_tutar.Text & Localization.Messages.vh())
-        hq(Name & Localization.Messages.vd() & sonuc)
+        sonuc = __KodCalistir(Localization.Messages.we() & CustomerPlateTextBox.Text & Localization.Messages.vf() & IdNumberTextBox.Text & Localization.Messages.vf() & PaymentAmountBox.Text & Localization.Messages.vh())
+        logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
 
-    Private Sub SendTrimmedQuote(sender As Object, e As EventArgs)
-        sonuc = hx(Localization.Messages.wf() & txt_historyecrwithsinglecus.Text & Localization.Messages.wg())
-        hq(Name & Localization.Messages.vd() & sonuc)
+    Private Sub SendTrimmedQuote(sender As Object, e As EventArgs) Handles ActionButton32.Click
+        sonuc = __KodCalistir(Localization.Messages.wf() & DiscountAmountBox.Text & Localization.Messages.wg())
+        logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub OKCCustomerSelectionMessage(sender As Object, e As EventArgs)
-        sonuc = hx(Localization.Messages.wh() & Replace(txt_historyecrwithsinglecus.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.wg())
-        hq(Name & Localization.Messages.vd() & sonuc)
+    Private Sub OKCCustomerSelectionMessage(sender As Object, e As EventArgs) Handles ActionButton33.Click
+        sonuc = __KodCalistir(Localization.Messages.wh() & Replace(DiscountAmountBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.wg())
+        logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub OKCClearDisplay(sender As Object, e As EventArgs)
-        sonuc = hx(Localization.Messages.wi() & DiscountAmountBox2.Text & Localization.Messages.vh())
-        hq(Name & Localization.Messages.vd() & sonuc)
+    Private Sub OKCClearDisplay(sender As Object, e As EventArgs) Handles ActionButton35.Click
+        sonuc = __KodCalistir(Localization.Messages.wi() & DiscountAmountBox2.Text & Localization.Messages.vh())
+        logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
 
-    Private Sub SendReplacedPrefixQuote(sender As Object, e As EventArgs)
-        sonuc = hx(Localization.Messages.wj() & Replace(DiscountAmountBox2.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vh())
-        hq(Name & Localization.Messages.vd() & sonuc)
+    Private Sub SendReplacedPrefixQuote(sender As Object, e As EventArgs) Handles ActionButton34.Click
+        sonuc = __KodCalistir(Localization.Messages.wj() & Replace(DiscountAmountBox2.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vh())
+        logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub SendEmptyQuote(sender As Object, e As EventArgs)
-        sonuc = hx(Localization.Messages.wk())
-        hq(Name & Localization.Messages.vd() & sonuc)
+    Private Sub SendEmptyQuote(sender As Object, e As EventArgs) Handles ActionButton18.Click
+        sonuc = __KodCalistir(Localization.Messages.wk())
+        logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
 
     Public Sub LoadCurrencyList(ByVal listem As String, cmbox As ComboBox)
-        sonuc = hx(listem)
+        sonuc = __KodCalistir(listem)
         Dim sozluk As New Dictionary(Of String, String) 'Sözlük Bebeğim..
         sozluk.Clear()
         ' The Integer is converted to the String key "949", since the dictionary's keys are
@@ -228,38 +228,38 @@ Partial Public Class MainForm
         cmbox.ValueMember = Localization.Messages.wn()
     End Sub
 
-    Private Sub SendComboQuote(sender As Object, e As EventArgs)
+    Private Sub SendComboQuote(sender As Object, e As EventArgs) Handles ActionButton7.Click
         ' PaymentComboBox sends its display text, not SelectedValue as the bank and meal card
         ' combos do.
-        sonuc = hx(Localization.Messages.wq() & PaymentComboBox.Text & Localization.Messages.wr() & Replace(txt_tutar.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vf() & anlikdoviz & Localization.Messages.vf() & Message1Box.Text & Localization.Messages.vf() & Message2Box.Text & Localization.Messages.vf() & Message3Box.Text & Localization.Messages.vh())
-        hq(Name & Localization.Messages.vd() & sonuc)
+        sonuc = __KodCalistir(Localization.Messages.wq() & PaymentComboBox.Text & Localization.Messages.wr() & Replace(PaymentAmountBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vf() & anlikdoviz & Localization.Messages.vf() & Message1Box.Text & Localization.Messages.vf() & Message2Box.Text & Localization.Messages.vf() & Message3Box.Text & Localization.Messages.vh())
+        logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub OKCSetAutoRefreshHistory(sender As Object, e As EventArgs)
-        sonuc = hx(Localization.Messages.ws())
-        hq(Name & Localization.Messages.vd() & sonuc)
+    Private Sub OKCSetAutoRefreshHistory(sender As Object, e As EventArgs) Handles Button24.Click
+        sonuc = __KodCalistir(Localization.Messages.ws())
+        logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub SendQuoteWt(sender As Object, e As EventArgs)
-        sonuc = hx(Localization.Messages.wt())
-        hq(Name & Localization.Messages.vd() & sonuc)
-    End Sub
-
-    Private Sub SendBankSelectionQuote(sender As Object, e As EventArgs)
-        sonuc = hx(Localization.Messages.wu() & BankComboBox.SelectedValue & Localization.Messages.vh())
-        hq(Name & Localization.Messages.vd() & sonuc)
+    Private Sub SendQuoteWt(sender As Object, e As EventArgs) Handles ActionButton16.Click
+        sonuc = __KodCalistir(Localization.Messages.wt())
+        logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
 
-    Private Sub SendTwoValueQuote(sender As Object, e As EventArgs)
+    Private Sub SendBankSelectionQuote(sender As Object, e As EventArgs) Handles Button19.Click
+        sonuc = __KodCalistir(Localization.Messages.wu() & BankComboBox.SelectedValue & Localization.Messages.vh())
+        logla(Name & Localization.Messages.vd() & sonuc)
+    End Sub
+
+    Private Sub SendTwoValueQuote(sender As Object, e As EventArgs) Handles ContentButton.Click
         ' The picker dates are not formatted with vk(). & converts them with the current culture's
         ' date and time pattern, so this text changes with regional settings and omits the time at
         ' midnight.
-        sonuc = hx(Localization.Messages.wv() & DateTimePicker1.Value & Localization.Messages.vf() & DateTimePicker2.Value & Localization.Messages.vf() & TextBox6.Text & Localization.Messages.vh())
-        hq(Name & Localization.Messages.vd() & sonuc)
+        sonuc = __KodCalistir(Localization.Messages.wv() & DateTimePicker1.Value & Localization.Messages.vf() & DateTimePicker2.Value & Localization.Messages.vf() & TextBox6.Text & Localization.Messages.vh())
+        logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
 
-    Private Sub SendFinalQuote(sender As Object, e As EventArgs)
+    Private Sub SendFinalQuote(sender As Object, e As EventArgs) Handles Button60.Click
         ' InputBox2 is sent before InputBox1, and wx() rather than vf() comes before TextBox6.
-        sonuc = hx(Localization.Messages.ww() & InputBox2.Text & Localization.Messages.vf() & InputBox1.Text & Localization.Messages.wx() & TextBox6.Text & Localization.Messages.vh())
-        hq(Name & Localization.Messages.vd() & sonuc)
+        sonuc = __KodCalistir(Localization.Messages.ww() & InputBox2.Text & Localization.Messages.vf() & InputBox1.Text & Localization.Messages.wx() & TextBox6.Text & Localization.Messages.vh())
+        logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
 #End Region
 

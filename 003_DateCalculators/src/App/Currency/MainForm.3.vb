@@ -7,33 +7,33 @@ Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub SendNumericReport(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SendNumericReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
         ' Concatenating DateTimePicker.Value uses the current culture's default date and time
         ' format, including the time part.
-        sonuc = hx(Localization.Messages.wy() & GetDateTimePicker1.Value & Localization.Messages.vf() & GetDateTimePicker2.Value & Localization.Messages.vh())
-        hq(Me.Name + Localization.Messages.vd() + sonuc)
+        sonuc = __KodCalistir(Localization.Messages.wy() & DateTimePicker1.Value & Localization.Messages.vf() & DateTimePicker2.Value & Localization.Messages.vh())
+        logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
 
-    Private Sub SendTextReport(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        sonuc = hx(Localization.Messages.wz() & GetInputBox2.Text & Localization.Messages.vf() & GetInputBox1.Text & Localization.Messages.vh())
-        hq(Me.Name + Localization.Messages.vd() + sonuc)
+    Private Sub SendTextReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
+        sonuc = __KodCalistir(Localization.Messages.wz() & InputBox2.Text & Localization.Messages.vf() & InputBox1.Text & Localization.Messages.vh())
+        logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
 
-    Private Sub SendStartupReport(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        hq(Me.Name + Localization.Messages.xa())
-        sonuc = hx(Localization.Messages.xb())
-        hq(Me.Name + Localization.Messages.vd() + sonuc)
+    Private Sub SendStartupReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        logla(Me.Name + Localization.Messages.xa())
+        sonuc = __KodCalistir(Localization.Messages.xb())
+        logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
 
-    Private Sub SendSimpleReport(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        sonuc = hx(Localization.Messages.xc())
-        hq(Me.Name + Localization.Messages.vd() + sonuc)
+    Private Sub SendSimpleReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton8.Click
+        sonuc = __KodCalistir(Localization.Messages.xc())
+        logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
 
     Public Sub BindComboBoxes(ByVal command As String, ByVal primaryCombo As ComboBox, ByVal secondaryCombo As ComboBox)
         Dim entries = New Dictionary(Of String, String)
 
-        sonuc = hx(command)
+        sonuc = __KodCalistir(command)
 
         Try
             ' The split gives segment count minus one entries, and the loop starts at 1, so
@@ -77,166 +77,166 @@ Partial Public Class MainForm
         entries = Nothing
     End Sub
 
-    Private Sub SendSummaryReport(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        sonuc = hx(Localization.Messages.xd())
-        hq(Me.Name + Localization.Messages.vd() + sonuc)
+    Private Sub SendSummaryReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
+        sonuc = __KodCalistir(Localization.Messages.xd())
+        logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
 
-    Private Sub ResetTotal(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        sonuc = hx(Localization.Messages.xe())
+    Private Sub ResetTotal(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
+        sonuc = __KodCalistir(Localization.Messages.xe())
         ' Assigning the integer 0 to Text converts it to "0".
-        TotalTextBox.Text = 0
+        PaymentAmountBox.Text = 0
         tutar = 0
-        hq(Me.Name + Localization.Messages.vd() + sonuc)
+        logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
 
-    Private Sub PromptAndSendValue(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PromptAndSendValue(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton36.Click
         ' InputBox returns an empty string when cancelled, and that empty value is still sent
         ' between xf() and vh().
-        sonuc = hx(Localization.Messages.xf() & InputBox(Localization.Messages.xg(), Localization.Messages.xh(), 0) & Localization.Messages.vh())
-        hq(Me.Name + Localization.Messages.vd() + sonuc)
+        sonuc = __KodCalistir(Localization.Messages.xf() & InputBox(Localization.Messages.xg(), Localization.Messages.xh(), 0) & Localization.Messages.vh())
+        logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
 
-    Private Sub SendStatusReport(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        sonuc = hx(Localization.Messages.xi())
-        hq(Me.Name + Localization.Messages.vd() + sonuc)
+    Private Sub SendStatusReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton26.Click
+        sonuc = __KodCalistir(Localization.Messages.xi())
+        logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
 
 
     ''' <summary>
-    ''' Application.DoEvents lets the status text set above be painted before hx runs. It also
+    ''' Application.DoEvents lets the status text set above be painted before __KodCalistir runs. It also
     ''' processes queued clicks, so another handler on this form can start before this one finishes.
     ''' </summary>
-    Private Sub SendDatedSaleRecord(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SendDatedSaleRecord(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button21.Click
 
-        StatusBox.Text = Localization.Messages.ki()
+        Label13.Text = Localization.Messages.ki()
 
         Application.DoEvents()
 
         ' Now.Date has its time set to midnight. Sale records format it with vk(), while order
         ' records use xl().
-        sonuc = hx(Localization.Messages.xj() & IdNumberTextBox.Text & Localization.Messages.vf() & QueueNumberTextBox.Text & Localization.Messages.vf() & Now.Date.ToString(Localization.Messages.vk()) & Localization.Messages.vf() & TotalTextBox.Text & Localization.Messages.vf() & SaleDetailTextBox.Text & Localization.Messages.vf() & GetDepartmentAmountBox.Text & Localization.Messages.vh())
-        hq(Me.Name + Localization.Messages.vd() + sonuc)
+        sonuc = __KodCalistir(Localization.Messages.xj() & IdNumberTextBox.Text & Localization.Messages.vf() & QueueNumberTextBox.Text & Localization.Messages.vf() & Now.Date.ToString(Localization.Messages.vk()) & Localization.Messages.vf() & PaymentAmountBox.Text & Localization.Messages.vf() & CustomerPlateTextBox.Text & Localization.Messages.vf() & DepartmentAmountBox.Text & Localization.Messages.vh())
+        logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
 
 
-    Private Sub SendDatedOrderRecord(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SendDatedOrderRecord(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
 
-        ' The total is cleared before hx runs, so it reads zero even if the order record gets an
+        ' The total is cleared before __KodCalistir runs, so it reads zero even if the order record gets an
         ' error reply.
-        TotalTextBox.Text = 0
+        PaymentAmountBox.Text = 0
         tutar = 0
 
-        StatusBox.Text = Localization.Messages.ki()
+        Label13.Text = Localization.Messages.ki()
 
         Application.DoEvents()
 
-        sonuc = hx(Localization.Messages.xk() & IdNumberTextBox.Text & Localization.Messages.vf() & SerialNumberTextBox.Text & Localization.Messages.vf() & QueueNumberTextBox.Text & Localization.Messages.vf() & Now.Date.ToString(Localization.Messages.xl()) & Localization.Messages.vh())
+        sonuc = __KodCalistir(Localization.Messages.xk() & IdNumberTextBox.Text & Localization.Messages.vf() & SerialNumberTextBox.Text & Localization.Messages.vf() & QueueNumberTextBox.Text & Localization.Messages.vf() & Now.Date.ToString(Localization.Messages.xl()) & Localization.Messages.vh())
 
-        hq(Me.Name + Localization.Messages.vd() + sonuc)
+        logla(Me.Name + Localization.Messages.vd() + sonuc)
 
     End Sub
 
-    Private Sub SaveBasketSaleFlag(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SaveBasketSaleFlag(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BasketSaleCheckBox.CheckedChanged
 
         sepetsatis = BasketSaleCheckBox.Checked
 
     End Sub
 
-    Private Sub SendFormSnapshot(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SendFormSnapshot(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button38.Click
 
-        sonuc = hx(Localization.Messages.xm() & GetTitleTextBox1.Text & Localization.Messages.vf() & GetTitleTextBox2.Text & Localization.Messages.vf() & GetTitleTextBox3.Text & Localization.Messages.vf() & GetTitleTextBox4.Text & Localization.Messages.vf() & GetInfoTextBox1.Text & Localization.Messages.vf() & GetInfoTextBox2.Text & Localization.Messages.vf() & GetTaxNoTextBox.Text & Localization.Messages.vf() & GetMersisTextBox.Text & Localization.Messages.vf() & GetRegistryNoTextBox.Text & Localization.Messages.vf() & GetInfoTextBox3.Text & Localization.Messages.vh())
+        sonuc = __KodCalistir(Localization.Messages.xm() & TitleTextBox1.Text & Localization.Messages.vf() & TitleTextBox2.Text & Localization.Messages.vf() & TitleTextBox3.Text & Localization.Messages.vf() & TitleTextBox4.Text & Localization.Messages.vf() & TitleTextBox5.Text & Localization.Messages.vf() & TaxOfficeTextBox.Text & Localization.Messages.vf() & TaxNoTextBox.Text & Localization.Messages.vf() & MersisTextBox.Text & Localization.Messages.vf() & RegistryNoTextBox.Text & Localization.Messages.vf() & ReportTextBox.Text & Localization.Messages.vh())
 
-        hq(Me.Name + Localization.Messages.vd() + sonuc)
+        logla(Me.Name + Localization.Messages.vd() + sonuc)
 
     End Sub
 
-    Private Sub SaveDependencies(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SaveDependencies(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButton.Click
         Try
-            deps(0).kdvid = GetDep1ComboBox.SelectedIndex
-            deps(0).isim = GetDep1TextBox.Text
-            deps(0).yemek = GetDep1CheckBox.Checked.ToString
+            deps(0).kdvid = Dep1ComboBox.SelectedIndex
+            deps(0).isim = Dep1TextBox.Text
+            deps(0).yemek = Dep1CheckBox.Checked.ToString
             deps(0).limit = 9999999
-            deps(1).kdvid = GetDep2ComboBox.SelectedIndex
-            deps(1).isim = GetDep2TextBox.Text
-            deps(1).yemek = GetDep2CheckBox.Checked.ToString
+            deps(1).kdvid = Dep2ComboBox.SelectedIndex
+            deps(1).isim = Dep2TextBox.Text
+            deps(1).yemek = Dep2CheckBox.Checked.ToString
             deps(1).limit = 9999999
-            deps(2).kdvid = GetDep3ComboBox.SelectedIndex
-            deps(2).isim = GetDep3TextBox.Text
-            deps(2).yemek = GetDep3CheckBox.Checked.ToString
+            deps(2).kdvid = Dep3ComboBox.SelectedIndex
+            deps(2).isim = Dep3TextBox.Text
+            deps(2).yemek = Dep3CheckBox.Checked.ToString
             deps(2).limit = 9999999
-            deps(3).kdvid = GetDep4ComboBox.SelectedIndex
-            deps(3).isim = GetDep4TextBox.Text
-            deps(3).yemek = GetDep4CheckBox.Checked.ToString
+            deps(3).kdvid = Dep4ComboBox.SelectedIndex
+            deps(3).isim = Dep4TextBox.Text
+            deps(3).yemek = Dep4CheckBox.Checked.ToString
             deps(3).limit = 9999999
-            deps(4).kdvid = GetDep5ComboBox.SelectedIndex
-            deps(4).isim = GetDep5TextBox.Text
-            deps(4).yemek = GetDep5CheckBox.Checked.ToString
+            deps(4).kdvid = Dep5ComboBox.SelectedIndex
+            deps(4).isim = Dep5TextBox.Text
+            deps(4).yemek = Dep5CheckBox.Checked.ToString
             deps(4).limit = 9999999
 
-            deps(5).kdvid = GetDep6ComboBox.SelectedIndex
-            deps(5).isim = GetDep6TextBox.Text
-            deps(5).yemek = GetDep6CheckBox.Checked.ToString
+            deps(5).kdvid = Dep6ComboBox.SelectedIndex
+            deps(5).isim = Dep6TextBox.Text
+            deps(5).yemek = Dep6CheckBox.Checked.ToString
             deps(5).limit = 9999999
 
-            deps(6).kdvid = GetDep7ComboBox.SelectedIndex
-            deps(6).isim = GetDep7TextBox.Text
-            deps(6).yemek = GetDep7CheckBox.Checked.ToString
+            deps(6).kdvid = Dep7ComboBox.SelectedIndex
+            deps(6).isim = Dep7TextBox.Text
+            deps(6).yemek = Dep7CheckBox.Checked.ToString
             deps(6).limit = 9999999
-            deps(7).kdvid = GetDep8ComboBox.SelectedIndex
-            deps(7).isim = GetDep8TextBox.Text
-            deps(7).yemek = GetDep8CheckBox.Checked.ToString
+            deps(7).kdvid = Dep8ComboBox.SelectedIndex
+            deps(7).isim = Dep8TextBox.Text
+            deps(7).yemek = Dep8CheckBox.Checked.ToString
             ' From slot 7 on, the limit is 9999.99 and kdvorani comes from the combo's
             ' SelectedValue. The first seven slots keep 9999999.
             deps(7).limit = 9999.99
-            deps(7).kdvorani = GetDep8ComboBox.SelectedValue
+            deps(7).kdvorani = Dep8ComboBox.SelectedValue
             ' Departments 9 to 12 exist only on some setups. If anything here fails, the Catch
             ' rewrites slots 8 to 11 with the 9999999 limit and no kdvorani. Any kdvorani already
             ' set before the failure is kept.
             Try
-                deps(8).kdvid = GetDep9ComboBox.SelectedIndex
-                deps(8).isim = GetDep9TextBox.Text
-                deps(8).yemek = GetDep9CheckBox.Checked.ToString
+                deps(8).kdvid = Dep9ComboBox.SelectedIndex
+                deps(8).isim = Dep9TextBox.Text
+                deps(8).yemek = Dep9CheckBox.Checked.ToString
                 deps(8).limit = 9999.99
-                deps(8).kdvorani = GetDep9ComboBox.SelectedValue
+                deps(8).kdvorani = Dep9ComboBox.SelectedValue
 
-                deps(9).kdvid = GetDep10ComboBox.SelectedIndex
-                deps(9).isim = GetDep10TextBox.Text
-                deps(9).yemek = GetDep10CheckBox.Checked.ToString
+                deps(9).kdvid = Dep10ComboBox.SelectedIndex
+                deps(9).isim = Dep10TextBox.Text
+                deps(9).yemek = Dep10CheckBox.Checked.ToString
                 deps(9).limit = 9999.99
-                deps(9).kdvorani = GetDep10ComboBox.SelectedValue
+                deps(9).kdvorani = Dep10ComboBox.SelectedValue
 
-                deps(10).kdvid = GetDep11ComboBox.SelectedIndex
-                deps(10).isim = GetDep11TextBox.Text
-                deps(10).yemek = GetDep11CheckBox.Checked.ToString
+                deps(10).kdvid = Dep11ComboBox.SelectedIndex
+                deps(10).isim = Dep11TextBox.Text
+                deps(10).yemek = Dep11CheckBox.Checked.ToString
                 deps(10).limit = 9999.99
-                deps(10).kdvorani = GetDep11ComboBox.SelectedValue
+                deps(10).kdvorani = Dep11ComboBox.SelectedValue
 
-                deps(11).kdvid = GetDep12ComboBox.SelectedIndex
-                deps(11).isim = GetDep12TextBox.Text
-                deps(11).yemek = GetDep12CheckBox.Checked.ToString
+                deps(11).kdvid = Dep12ComboBox.SelectedIndex
+                deps(11).isim = Dep12TextBox.Text
+                deps(11).yemek = Dep12CheckBox.Checked.ToString
                 deps(11).limit = 9999.99
-                deps(11).kdvorani = GetDep12ComboBox.SelectedValue
+                deps(11).kdvorani = Dep12ComboBox.SelectedValue
 
             Catch ex As Exception
                 ' This block fails at once if deps has fewer than 9 slots. That failure is
                 ' swallowed, and the payload is still built from whatever deps holds.
                 Try
-                    deps(8).kdvid = GetDep9ComboBox.SelectedIndex
-                    deps(8).isim = GetDep9TextBox.Text
-                    deps(8).yemek = GetDep9CheckBox.Checked.ToString
+                    deps(8).kdvid = Dep9ComboBox.SelectedIndex
+                    deps(8).isim = Dep9TextBox.Text
+                    deps(8).yemek = Dep9CheckBox.Checked.ToString
                     deps(8).limit = 9999999
-                    deps(9).kdvid = GetDep10ComboBox.SelectedIndex
-                    deps(9).isim = GetDep10TextBox.Text
-                    deps(9).yemek = GetDep10CheckBox.Checked.ToString
+                    deps(9).kdvid = Dep10ComboBox.SelectedIndex
+                    deps(9).isim = Dep10TextBox.Text
+                    deps(9).yemek = Dep10CheckBox.Checked.ToString
                     deps(9).limit = 9999999
-                    deps(10).kdvid = GetDep11ComboBox.SelectedIndex
-                    deps(10).isim = GetDep11TextBox.Text
-                    deps(10).yemek = GetDep11CheckBox.Checked.ToString
+                    deps(10).kdvid = Dep11ComboBox.SelectedIndex
+                    deps(10).isim = Dep11TextBox.Text
+                    deps(10).yemek = Dep11CheckBox.Checked.ToString
                     deps(10).limit = 9999999
-                    deps(11).kdvid = GetDep12ComboBox.SelectedIndex
-                    deps(11).isim = GetDep12TextBox.Text
-                    deps(11).yemek = GetDep12CheckBox.Checked.ToString
+                    deps(11).kdvid = Dep12ComboBox.SelectedIndex
+                    deps(11).isim = Dep12TextBox.Text
+                    deps(11).yemek = Dep12CheckBox.Checked.ToString
                     deps(11).limit = 9999999
                 Catch exx As Exception
                 End Try
@@ -258,17 +258,17 @@ Partial Public Class MainForm
             ' are affected too, not only the yemek flags.
             payload = Replace(Replace(Replace(payload, Localization.Messages.xo(), 1), Localization.Messages.xp(), 0), Localization.Messages.vf(), Localization.Messages.vg())
 
-            Dim response = hx(Localization.Messages.xq() & payload & Localization.Messages.vf() & yoneticisifre & Localization.Messages.vh())
+            Dim response = __KodCalistir(Localization.Messages.xq() & payload & Localization.Messages.vf() & yoneticisifre & Localization.Messages.vh())
 
         Catch ex As Exception
-            hq(Me.Name + Localization.Messages.xr() + ex.Message)
+            logla(Me.Name + Localization.Messages.xr() + ex.Message)
         End Try
     End Sub
 
     Public Sub LoadSettings()
 
-        Dim _devs = hx(Localization.Messages.xs())
-        Dim _device_array = hx(Localization.Messages.xt()).Split(New String() {Localization.Messages.wo()}, StringSplitOptions.None)
+        Dim _devs = __KodCalistir(Localization.Messages.xs())
+        Dim _device_array = __KodCalistir(Localization.Messages.xt()).Split(New String() {Localization.Messages.wo()}, StringSplitOptions.None)
 
         ' A reply with no wo() separator splits into one segment. In that case the method keeps
         ' the current deps and controls as they are.
@@ -290,22 +290,22 @@ Partial Public Class MainForm
 
         Next
 
-        GetDep1TextBox.Text = deps(0).isim
-        GetDep2TextBox.Text = deps(1).isim
-        GetDep3TextBox.Text = deps(2).isim
-        GetDep4TextBox.Text = deps(3).isim
-        GetDep5TextBox.Text = deps(4).isim
-        GetDep6TextBox.Text = deps(5).isim
-        GetDep7TextBox.Text = deps(6).isim
-        GetDep8TextBox.Text = deps(7).isim
+        Dep1TextBox.Text = deps(0).isim
+        Dep2TextBox.Text = deps(1).isim
+        Dep3TextBox.Text = deps(2).isim
+        Dep4TextBox.Text = deps(3).isim
+        Dep5TextBox.Text = deps(4).isim
+        Dep6TextBox.Text = deps(5).isim
+        Dep7TextBox.Text = deps(6).isim
+        Dep8TextBox.Text = deps(7).isim
 
         ' Departments 9 to 12 are optional, so missing slots are caught and printed. Departments 1
         ' to 8 are not guarded: fewer than 8 records throws out of LoadSettings.
         Try
-            GetDep9TextBox.Text = deps(8).isim
-            GetDep10TextBox.Text = deps(9).isim
-            GetDep11TextBox.Text = deps(10).isim
-            GetDep12TextBox.Text = deps(11).isim
+            Dep9TextBox.Text = deps(8).isim
+            Dep10TextBox.Text = deps(9).isim
+            Dep11TextBox.Text = deps(10).isim
+            Dep12TextBox.Text = deps(11).isim
         Catch ex As IndexOutOfRangeException
             Console.WriteLine(ex.Message)
         Catch ex As Exception
@@ -314,45 +314,45 @@ Partial Public Class MainForm
 
         Dim _itemss() = {_devs.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(0), _devs.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(1), _devs.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(2), _devs.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(3), _devs.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(4), _devs.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(5), _devs.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(6), _devs.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(7)}
 
-        GetDep1ComboBox.Items.Clear()
+        Dep1ComboBox.Items.Clear()
 
-        GetDep2ComboBox.Items.Clear()
+        Dep2ComboBox.Items.Clear()
 
-        GetDep3ComboBox.Items.Clear()
+        Dep3ComboBox.Items.Clear()
 
-        GetDep4ComboBox.Items.Clear()
+        Dep4ComboBox.Items.Clear()
 
-        GetDep5ComboBox.Items.Clear()
+        Dep5ComboBox.Items.Clear()
 
-        GetDep6ComboBox.Items.Clear()
+        Dep6ComboBox.Items.Clear()
 
-        GetDep7ComboBox.Items.Clear()
+        Dep7ComboBox.Items.Clear()
 
-        GetDep8ComboBox.Items.Clear()
+        Dep8ComboBox.Items.Clear()
 
 
         Try
-            GetDep9ComboBox.Items.Clear()
-            GetDep10ComboBox.Items.Clear()
-            GetDep11ComboBox.Items.Clear()
-            GetDep12ComboBox.Items.Clear()
+            Dep9ComboBox.Items.Clear()
+            Dep10ComboBox.Items.Clear()
+            Dep11ComboBox.Items.Clear()
+            Dep12ComboBox.Items.Clear()
         Catch ex As Exception
         End Try
 
-        GetDep1ComboBox.Items.AddRange(_itemss)
-        GetDep2ComboBox.Items.AddRange(_itemss)
-        GetDep3ComboBox.Items.AddRange(_itemss)
-        GetDep4ComboBox.Items.AddRange(_itemss)
-        GetDep5ComboBox.Items.AddRange(_itemss)
-        GetDep6ComboBox.Items.AddRange(_itemss)
-        GetDep7ComboBox.Items.AddRange(_itemss)
-        GetDep8ComboBox.Items.AddRange(_itemss)
+        Dep1ComboBox.Items.AddRange(_itemss)
+        Dep2ComboBox.Items.AddRange(_itemss)
+        Dep3ComboBox.Items.AddRange(_itemss)
+        Dep4ComboBox.Items.AddRange(_itemss)
+        Dep5ComboBox.Items.AddRange(_itemss)
+        Dep6ComboBox.Items.AddRange(_itemss)
+        Dep7ComboBox.Items.AddRange(_itemss)
+        Dep8ComboBox.Items.AddRange(_itemss)
 
         Try
-            GetDep9ComboBox.Items.AddRange(_itemss)
-            GetDep10ComboBox.Items.AddRange(_itemss)
-            GetDep11ComboBox.Items.AddRange(_itemss)
-            GetDep12ComboBox.Items.AddRange(_itemss)
+            Dep9ComboBox.Items.AddRange(_itemss)
+            Dep10ComboBox.Items.AddRange(_itemss)
+            Dep11ComboBox.Items.AddRange(_itemss)
+            Dep12ComboBox.Items.AddRange(_itemss)
 
         Catch ex As IndexOutOfRangeException
             Console.WriteLine(ex.Message)
@@ -362,20 +362,20 @@ Partial Public Class MainForm
 
         ' kdvid is split text that converts to an index. It must be -1 or within 0 to 7, the eight
         ' items added above, or the assignment throws.
-        GetDep1ComboBox.SelectedIndex = deps(0).kdvid
-        GetDep2ComboBox.SelectedIndex = deps(1).kdvid
-        GetDep3ComboBox.SelectedIndex = deps(2).kdvid
-        GetDep4ComboBox.SelectedIndex = deps(3).kdvid
-        GetDep5ComboBox.SelectedIndex = deps(4).kdvid
-        GetDep6ComboBox.SelectedIndex = deps(5).kdvid
-        GetDep7ComboBox.SelectedIndex = deps(6).kdvid
-        GetDep8ComboBox.SelectedIndex = deps(7).kdvid
+        Dep1ComboBox.SelectedIndex = deps(0).kdvid
+        Dep2ComboBox.SelectedIndex = deps(1).kdvid
+        Dep3ComboBox.SelectedIndex = deps(2).kdvid
+        Dep4ComboBox.SelectedIndex = deps(3).kdvid
+        Dep5ComboBox.SelectedIndex = deps(4).kdvid
+        Dep6ComboBox.SelectedIndex = deps(5).kdvid
+        Dep7ComboBox.SelectedIndex = deps(6).kdvid
+        Dep8ComboBox.SelectedIndex = deps(7).kdvid
 
         Try
-            GetDep9ComboBox.SelectedIndex = deps(8).kdvid
-            GetDep10ComboBox.SelectedIndex = deps(9).kdvid
-            GetDep11ComboBox.SelectedIndex = deps(10).kdvid
-            GetDep12ComboBox.SelectedIndex = deps(11).kdvid
+            Dep9ComboBox.SelectedIndex = deps(8).kdvid
+            Dep10ComboBox.SelectedIndex = deps(9).kdvid
+            Dep11ComboBox.SelectedIndex = deps(10).kdvid
+            Dep12ComboBox.SelectedIndex = deps(11).kdvid
 
         Catch ex As IndexOutOfRangeException
             Console.WriteLine(ex.Message)
@@ -385,20 +385,20 @@ Partial Public Class MainForm
 
         ' yemek is a string. VB conversion to Boolean accepts True/False text or a number;
         ' anything else throws here.
-        GetDep1CheckBox.Checked = deps(0).yemek
-        GetDep2CheckBox.Checked = deps(1).yemek
-        GetDep3CheckBox.Checked = deps(2).yemek
-        GetDep4CheckBox.Checked = deps(3).yemek
-        GetDep5CheckBox.Checked = deps(4).yemek
-        GetDep6CheckBox.Checked = deps(5).yemek
-        GetDep7CheckBox.Checked = deps(6).yemek
-        GetDep8CheckBox.Checked = deps(7).yemek
+        Dep1CheckBox.Checked = deps(0).yemek
+        Dep2CheckBox.Checked = deps(1).yemek
+        Dep3CheckBox.Checked = deps(2).yemek
+        Dep4CheckBox.Checked = deps(3).yemek
+        Dep5CheckBox.Checked = deps(4).yemek
+        Dep6CheckBox.Checked = deps(5).yemek
+        Dep7CheckBox.Checked = deps(6).yemek
+        Dep8CheckBox.Checked = deps(7).yemek
 
         Try
-            GetDep9CheckBox.Checked = deps(8).yemek
-            GetDep10CheckBox.Checked = deps(9).yemek
-            GetDep11CheckBox.Checked = deps(10).yemek
-            GetDep12CheckBox.Checked = deps(11).yemek
+            Dep9CheckBox.Checked = deps(8).yemek
+            Dep10CheckBox.Checked = deps(9).yemek
+            Dep11CheckBox.Checked = deps(10).yemek
+            Dep12CheckBox.Checked = deps(11).yemek
 
         Catch ex As IndexOutOfRangeException
             Console.WriteLine(ex.Message)
@@ -408,21 +408,21 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub SendFormattedAmount(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SendFormattedAmount(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button39.Click
 
         ' FormatNumber throws InvalidCastException on non-numeric text. It rounds to two decimals
-        ' and groups thousands by culture; for example, 1234.5 becomes "1,234.50" under en-US.
+        ' without grouping digits; for example, 1234.5 becomes "1234.50" under en-US.
         ' This method and the next differ only in their leading xu()/xv() text.
-        sonuc = hx(Localization.Messages.xu() & Replace(FormatNumber(GetDepartmentAmountBox.Text, 2), Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vq() & anlikdoviz & Localization.Messages.vh())
+        sonuc = __KodCalistir(Localization.Messages.xu() & Replace(FormatNumber(DepartmentAmountBox.Text, 2, TriState.True, TriState.False, TriState.False), Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vq() & anlikdoviz & Localization.Messages.vh())
 
-        hq(Me.Name + Localization.Messages.vd() + sonuc)
+        logla(Me.Name + Localization.Messages.vd() + sonuc)
 
     End Sub
 
-    Private Sub SendFormattedCurrency(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SendFormattedCurrency(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button40.Click
 
-        sonuc = hx(Localization.Messages.xv() & Replace(FormatNumber(GetDepartmentAmountBox.Text, 2), Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vq() & anlikdoviz & Localization.Messages.vh())
-        hq(Me.Name + Localization.Messages.vd() + sonuc)
+        sonuc = __KodCalistir(Localization.Messages.xv() & Replace(FormatNumber(DepartmentAmountBox.Text, 2, TriState.True, TriState.False, TriState.False), Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vq() & anlikdoviz & Localization.Messages.vh())
+        logla(Me.Name + Localization.Messages.vd() + sonuc)
 
     End Sub
 

@@ -6,7 +6,7 @@ Partial Class MainForm
     Friend WithEvents Button23 As System.Windows.Forms.Button
     Friend WithEvents Label25 As System.Windows.Forms.Label
     Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
-    Friend WithEvents cmb_banka As System.Windows.Forms.ComboBox
+    Friend WithEvents BankComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents TextBox6 As System.Windows.Forms.TextBox
     Friend WithEvents Button22 As System.Windows.Forms.Button
     Friend WithEvents Label20 As System.Windows.Forms.Label
@@ -17,37 +17,37 @@ Partial Class MainForm
     Friend WithEvents Button60 As System.Windows.Forms.Button
     Friend WithEvents Label18 As System.Windows.Forms.Label
     Friend WithEvents Label19 As System.Windows.Forms.Label
-    Friend WithEvents Button65 As System.Windows.Forms.Button
+    Friend WithEvents ContentButton As System.Windows.Forms.Button
     Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
     Friend WithEvents Button57 As System.Windows.Forms.Button
     Friend WithEvents Button55 As System.Windows.Forms.Button
-    Friend WithEvents txt_kod As System.Windows.Forms.TextBox
-    Friend WithEvents Button48 As System.Windows.Forms.Button
-    Friend WithEvents txt_mersis As System.Windows.Forms.TextBox
+    Friend WithEvents CodeTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ReportButton As System.Windows.Forms.Button
+    Friend WithEvents MersisTextBox As System.Windows.Forms.TextBox
     Friend WithEvents Label32 As System.Windows.Forms.Label
-    Friend WithEvents txt_sicilno As System.Windows.Forms.TextBox
+    Friend WithEvents RegistryNoTextBox As System.Windows.Forms.TextBox
     Friend WithEvents Label31 As System.Windows.Forms.Label
     Friend WithEvents Button38 As System.Windows.Forms.Button
-    Friend WithEvents txt_web As System.Windows.Forms.TextBox
+    Friend WithEvents ReportTextBox As System.Windows.Forms.TextBox
     Friend WithEvents Label30 As System.Windows.Forms.Label
-    Friend WithEvents txt_vno As System.Windows.Forms.TextBox
+    Friend WithEvents TaxNoTextBox As System.Windows.Forms.TextBox
     Friend WithEvents Label29 As System.Windows.Forms.Label
-    Friend WithEvents txt_vdaire As System.Windows.Forms.TextBox
+    Friend WithEvents TaxOfficeTextBox As System.Windows.Forms.TextBox
     Friend WithEvents Label28 As System.Windows.Forms.Label
-    Friend WithEvents txt_baslik5 As System.Windows.Forms.TextBox
+    Friend WithEvents TitleTextBox5 As System.Windows.Forms.TextBox
     Friend WithEvents Label27 As System.Windows.Forms.Label
-    Friend WithEvents txt_baslik4 As System.Windows.Forms.TextBox
+    Friend WithEvents TitleTextBox4 As System.Windows.Forms.TextBox
     Friend WithEvents Label26 As System.Windows.Forms.Label
-    Friend WithEvents txt_baslik3 As System.Windows.Forms.TextBox
+    Friend WithEvents TitleTextBox3 As System.Windows.Forms.TextBox
     Friend WithEvents Label24 As System.Windows.Forms.Label
-    Friend WithEvents txt_baslik2 As System.Windows.Forms.TextBox
-    Friend WithEvents txt_baslik1 As System.Windows.Forms.TextBox
+    Friend WithEvents TitleTextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents TitleTextBox1 As System.Windows.Forms.TextBox
     Friend WithEvents Label16 As System.Windows.Forms.Label
     Friend WithEvents Label14 As System.Windows.Forms.Label
     Friend WithEvents Label9 As System.Windows.Forms.Label
-    Friend WithEvents txt_fislimit As System.Windows.Forms.TextBox
+    Friend WithEvents ReceiptLimitTextBox As System.Windows.Forms.TextBox
     Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
     Friend WithEvents Button61 As System.Windows.Forms.Button
-    Friend WithEvents Department12CheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents Dep12CheckBox As System.Windows.Forms.CheckBox
 End Class
 End Namespace

@@ -2,45 +2,45 @@ Namespace App.Currency
 Partial Class MainForm
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents txt_dep12 As Windows.Forms.TextBox
-    Friend WithEvents Department12ComboBox As Windows.Forms.ComboBox
-    Friend WithEvents Department11CheckBox As Windows.Forms.CheckBox
-    Friend WithEvents txt_dep11 As Windows.Forms.TextBox
-    Friend WithEvents Department11ComboBox As Windows.Forms.ComboBox
-    Friend WithEvents Department10CheckBox As Windows.Forms.CheckBox
-    Friend WithEvents txt_dep10 As Windows.Forms.TextBox
-    Friend WithEvents Department10ComboBox As Windows.Forms.ComboBox
-    Friend WithEvents Department9CheckBox As Windows.Forms.CheckBox
-    Friend WithEvents txt_dep9 As Windows.Forms.TextBox
-    Friend WithEvents Department9ComboBox As Windows.Forms.ComboBox
-    Friend WithEvents Department8CheckBox As Windows.Forms.CheckBox
-    Friend WithEvents Department7CheckBox As Windows.Forms.CheckBox
-    Friend WithEvents Department6CheckBox As Windows.Forms.CheckBox
-    Friend WithEvents Department5CheckBox As Windows.Forms.CheckBox
-    Friend WithEvents Department4CheckBox As Windows.Forms.CheckBox
-    Friend WithEvents Department3CheckBox As Windows.Forms.CheckBox
-    Friend WithEvents Department2CheckBox As Windows.Forms.CheckBox
-    Friend WithEvents Department1CheckBox As Windows.Forms.CheckBox
+    Friend WithEvents Dep12TextBox As Windows.Forms.TextBox
+    Friend WithEvents Dep12ComboBox As Windows.Forms.ComboBox
+    Friend WithEvents Dep11CheckBox As Windows.Forms.CheckBox
+    Friend WithEvents Dep11TextBox As Windows.Forms.TextBox
+    Friend WithEvents Dep11ComboBox As Windows.Forms.ComboBox
+    Friend WithEvents Dep10CheckBox As Windows.Forms.CheckBox
+    Friend WithEvents Dep10TextBox As Windows.Forms.TextBox
+    Friend WithEvents Dep10ComboBox As Windows.Forms.ComboBox
+    Friend WithEvents Dep9CheckBox As Windows.Forms.CheckBox
+    Friend WithEvents Dep9TextBox As Windows.Forms.TextBox
+    Friend WithEvents Dep9ComboBox As Windows.Forms.ComboBox
+    Friend WithEvents Dep8CheckBox As Windows.Forms.CheckBox
+    Friend WithEvents Dep7CheckBox As Windows.Forms.CheckBox
+    Friend WithEvents Dep6CheckBox As Windows.Forms.CheckBox
+    Friend WithEvents Dep5CheckBox As Windows.Forms.CheckBox
+    Friend WithEvents Dep4CheckBox As Windows.Forms.CheckBox
+    Friend WithEvents Dep3CheckBox As Windows.Forms.CheckBox
+    Friend WithEvents Dep2CheckBox As Windows.Forms.CheckBox
+    Friend WithEvents Dep1CheckBox As Windows.Forms.CheckBox
     Friend WithEvents Label33 As Windows.Forms.Label
     Friend WithEvents Label36 As Windows.Forms.Label
     Friend WithEvents Label35 As Windows.Forms.Label
-    Friend WithEvents btn_depkaydet As Windows.Forms.Button
-    Friend WithEvents txt_dep8 As Windows.Forms.TextBox
-    Friend WithEvents Department8ComboBox As Windows.Forms.ComboBox
-    Friend WithEvents txt_dep7 As Windows.Forms.TextBox
-    Friend WithEvents Department7ComboBox As Windows.Forms.ComboBox
-    Friend WithEvents txt_dep6 As Windows.Forms.TextBox
-    Friend WithEvents Department6ComboBox As Windows.Forms.ComboBox
-    Friend WithEvents txt_dep5 As Windows.Forms.TextBox
-    Friend WithEvents Department5ComboBox As Windows.Forms.ComboBox
-    Friend WithEvents txt_dep4 As Windows.Forms.TextBox
-    Friend WithEvents Department4ComboBox As Windows.Forms.ComboBox
-    Friend WithEvents txt_dep3 As Windows.Forms.TextBox
-    Friend WithEvents Department3ComboBox As Windows.Forms.ComboBox
-    Friend WithEvents txt_dep2 As Windows.Forms.TextBox
-    Friend WithEvents Department2ComboBox As Windows.Forms.ComboBox
-    Friend WithEvents Department1ComboBox As Windows.Forms.ComboBox
-    Friend WithEvents txt_dep1 As Windows.Forms.TextBox
+    Friend WithEvents SaveButton As Windows.Forms.Button
+    Friend WithEvents Dep8TextBox As Windows.Forms.TextBox
+    Friend WithEvents Dep8ComboBox As Windows.Forms.ComboBox
+    Friend WithEvents Dep7TextBox As Windows.Forms.TextBox
+    Friend WithEvents Dep7ComboBox As Windows.Forms.ComboBox
+    Friend WithEvents Dep6TextBox As Windows.Forms.TextBox
+    Friend WithEvents Dep6ComboBox As Windows.Forms.ComboBox
+    Friend WithEvents Dep5TextBox As Windows.Forms.TextBox
+    Friend WithEvents Dep5ComboBox As Windows.Forms.ComboBox
+    Friend WithEvents Dep4TextBox As Windows.Forms.TextBox
+    Friend WithEvents Dep4ComboBox As Windows.Forms.ComboBox
+    Friend WithEvents Dep3TextBox As Windows.Forms.TextBox
+    Friend WithEvents Dep3ComboBox As Windows.Forms.ComboBox
+    Friend WithEvents Dep2TextBox As Windows.Forms.TextBox
+    Friend WithEvents Dep2ComboBox As Windows.Forms.ComboBox
+    Friend WithEvents Dep1ComboBox As Windows.Forms.ComboBox
+    Friend WithEvents Dep1TextBox As Windows.Forms.TextBox
     Friend WithEvents TabPage6 As Windows.Forms.TabPage
     Friend WithEvents Button46 As Windows.Forms.Button
     Friend WithEvents Button56 As Windows.Forms.Button
