@@ -4,13 +4,13 @@ Imports Localization
 
 Namespace DateCalculators
     Partial Public Class CashRegisterClient
-        Inherits CashRegisterBase
+        Inherits OKC
 
         ''' <summary>
         ''' Sells one item into the department whose VAT rate equals id. An unmatched rate returns
         ''' Messages.afv() before anything reaches the device.
         ''' </summary>
-        Public Overrides Function WriteMerchantInfo(ByVal isim As String, ByVal barkod As String, ByVal miktar As String, ByVal id As String, ByVal fiyat As String, ByVal kg As String, ByVal curCode As String) As String
+        Public Overrides Function evrak_satirsatiskdv(ByVal isim As String, ByVal barkod As String, ByVal miktar As String, ByVal id As String, ByVal fiyat As String, ByVal kg As String, ByVal curCode As String) As String
             Dim deptNo As Integer
 
             ' Departments are tried in index order, so when two share a rate the lower index
@@ -88,10 +88,10 @@ Namespace DateCalculators
                         PluSatışStokBulunamadı += 1
                     ElseIf (ExchangeService.sonuc = Messages.afm() And PluSatışStokBulunamadı >= 3) Then
                         ExchangeService.sonuc = Messages.afn()
-                        SetDateTime()
+                        evrak_belgeiptal()
                         Exit While
                     ElseIf ExchangeService.sonuc = Messages.afj() Then
-                        WriteMerchantInfo(ExchangeService.okcbaglanti_tip, ExchangeService.okcbaglanti_adres, ExchangeService.okcbaglanti_serino, ExchangeService.sepetsatis, ExchangeService.yoneticisifre)
+                        yazarkasabagla(ExchangeService.okcbaglanti_tip, ExchangeService.okcbaglanti_adres, ExchangeService.okcbaglanti_serino, ExchangeService.sepetsatis, ExchangeService.yoneticisifre)
                     Else
                         Exit While
                     End If
@@ -101,7 +101,7 @@ Namespace DateCalculators
             Return DispatchCommand(ExchangeService.sonuc)
         End Function
 
-        Public Overrides Function QueryDeviceInfo(ByVal sayac As String, ByVal tr As String) As String
+        Public Overrides Function indirim_satir_yuzde(ByVal sayac As String, ByVal tr As String) As String
             Dim pbuf As ReceiptData = New ReceiptData()
             Dim buf = New Byte(23) {}
             Dim i = 0
@@ -119,7 +119,7 @@ Namespace DateCalculators
             Return DispatchCommand(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CByte(sayac), Messages.xn(), pbuf, CUShort(tr), 0, 10000))
         End Function
 
-        Public Overrides Function QueryReceiptStatus(ByVal fiyat As String, ByVal tr As String) As String
+        Public Overrides Function indirim_satir_tutar(ByVal fiyat As String, ByVal tr As String) As String
             Dim pbuf As ReceiptData = New ReceiptData()
             Dim buf = New Byte(23) {}
             Dim i = 0
@@ -130,7 +130,7 @@ Namespace DateCalculators
             Return DispatchCommand(DeviceLink.ExecuteSaleStep(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(CDbl(fiyat) * 100), Messages.xn(), pbuf, CUShort(tr), 10000))
         End Function
 
-        Public Overrides Function OpenDrawer(ByVal fiyat As String) As String
+        Public Overrides Function indirim_tutar(ByVal fiyat As String) As String
             Dim pbuf As ReceiptData = New ReceiptData()
             Dim buf = New Byte(23) {}
             Dim i = 0
@@ -143,7 +143,7 @@ Namespace DateCalculators
             Return DeviceLink.ExecuteSaleStep(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(CDbl(fiyat) * 100), Messages.xn(), pbuf, CUShort(65535), 10000)
         End Function
 
-        Public Overrides Function CancelReceipt(ByVal fiyat As String) As String
+        Public Overrides Function indirim_yuzde(ByVal fiyat As String) As String
             Dim pbuf As ReceiptData = New ReceiptData()
             Dim buf = New Byte(23) {}
             Dim i = 0
@@ -216,17 +216,17 @@ Namespace DateCalculators
             Return DispatchCommand(ExchangeService.sonuc)
         End Function
 
-        Public Overrides Function GetLastError() As String
+        Public Overrides Function rapor_x() As String
             ' The dates are ignored for type 3, but CDate still runs, so Messages.afw() must parse
             ' as a date or this throws.
             Return CStr(SendReportRequest(3, 0, 0, 0, 0, CDate(Messages.afw()), CDate(Messages.afw()), 1))
         End Function
 
-        Public Overrides Function ReadHeaderLine() As String
+        Public Overrides Function rapor_z() As String
             Return CStr(SendReportRequest(2, 0, 0, 0, 0, CDate(Messages.afw()), CDate(Messages.afw()), 1))
         End Function
 
-        Public Overrides Function ReportZ(ByVal bankaId As String) As String
+        Public Overrides Function rapor_gunsonu(ByVal bankaId As String) As String
             ' Room for 24 results, and adet receives how many the device filled. This call uses a
             ' 1200 ms timeout.
             Dim sonuclar As BkmResult() = New BkmResult(23) {}
@@ -234,23 +234,23 @@ Namespace DateCalculators
             Return DeviceLink.ExecuteCommand(CurrentInterface, CUShort(bankaId), adet, sonuclar, 1200)
         End Function
 
-        Public Overrides Function PrintReceiptLine(ByVal ilkZ As String, ByVal sonZ As String, ByVal ilkFis As String, ByVal sonFis As String, ByVal ekuNo As String) As String
+        Public Overrides Function rapor_ekubelgeokumazno(ByVal ilkZ As String, ByVal sonZ As String, ByVal ilkFis As String, ByVal sonFis As String, ByVal ekuNo As String) As String
             ' Type 21 reads only the Z range, so ilkFis, sonFis and ekuNo have no effect on the
             ' request.
             Return CStr(SendReportRequest(21, 0, 0, CInt(ilkZ), CInt(sonZ), CDate(Messages.afw()), CDate(Messages.afw()), CInt(ekuNo)))
         End Function
 
-        Public Overrides Function PrintReceiptLine(ByVal baslangic As String, ByVal bitis As String) As String
+        Public Overrides Function rapor_malibellekraporutarih(ByVal baslangic As String, ByVal bitis As String) As String
             Return CStr(SendReportRequest(4, 0, 0, 0, 0, CDate(baslangic), CDate(bitis), 1))
         End Function
 
-        Public Overrides Function PrintTotals(ByVal ilkZ As String, ByVal sonZ As String) As String
+        Public Overrides Function rapor_malibellekraporuz(ByVal ilkZ As String, ByVal sonZ As String) As String
             ' With ilkZ of 0 this falls through to a date-range report using the Messages.afw()
             ' dates.
             Return CStr(SendReportRequest(4, 0, 0, CInt(ilkZ), CInt(sonZ), CDate(Messages.afw()), CDate(Messages.afw()), 1))
         End Function
 
-        Public Overrides Function ReadPaymentStatus() As String
+        Public Overrides Function rapor_ekudetay() As String
             Return CStr(SendReportRequest(25, 0, 0, 0, 0, CDate(Messages.afw()), CDate(Messages.afw()), 1))
         End Function
 
@@ -258,7 +258,7 @@ Namespace DateCalculators
         ''' Known payment names are mapped to numeric type codes. Any other text is kept as it is,
         ''' so a caller can also pass a code such as "8" or "4" directly.
         ''' </summary>
-        Public Overrides Function WriteMerchantInfo(ByVal odemeTipi As String, ByVal taksit As String, ByVal bankaId As String, ByVal tutar As String, ByVal dovizKodu As String, ByVal bilgi1 As String, ByVal bilgi2 As String, ByVal bilgi3 As String) As String
+        Public Overrides Function odeme(ByVal odemeTipi As String, ByVal taksit As String, ByVal bankaId As String, ByVal tutar As String, ByVal dovizKodu As String, ByVal bilgi1 As String, ByVal bilgi2 As String, ByVal bilgi3 As String) As String
             If odemeTipi = Messages.ky() Then
                 odemeTipi = CStr(32UL)
             ElseIf odemeTipi = Messages.kz() Then
@@ -366,7 +366,7 @@ Namespace DateCalculators
             Return Messages.xn()
         End Function
 
-        Public Overrides Function ReadVersion() As String
+        Public Overrides Function programlama_fislimit() As String
             Dim veri As Byte() = New Byte(99) {}
             Dim uzunluk As Short = 0
             DeviceCommands.QueryDeviceStatus(CurrentInterface, 14675284, veri, CShort(veri.Length), uzunluk)
@@ -375,7 +375,7 @@ Namespace DateCalculators
             Return CStr(CInt(ToHexString(veri, uzunluk)) / 100)
         End Function
 
-        Public Overrides Function SetDateTime(ByVal tutar As String) As String
+        Public Overrides Function programlama_fislimityaz(ByVal tutar As String) As String
             ' 12.5 becomes "1250", which is padded to "000000001250" and packed into the six-byte
             ' buffer.
             Dim deger As String = CStr(CDbl(tutar) * 100)
@@ -384,10 +384,10 @@ Namespace DateCalculators
             Dim uzunluk As Short = 6
             ' Writes to the same parameter id that ReadVersion reads.
             ExchangeService.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, 14675284UI, veri, CUShort(uzunluk))
-            Return ReadStatus(ExchangeService.sonuc)
+            Return _hatakodlari(ExchangeService.sonuc)
         End Function
 
-        Public Overrides Function __n401728c952091b2bbef2c1fe() As String
+        Public Overrides Function programlama_bankalistesi() As String
             Dim uygulamaSayisi As Byte = 0
             Dim bulunan As Byte = 0
             Dim uygulamalar As ApplicationInfo() = New ApplicationInfo(23) {}
@@ -407,7 +407,7 @@ Namespace DateCalculators
             Return ExchangeService.sonuc
         End Function
 
-        Public Overrides Function __n4f8865abeddbfab37520d0c5() As String
+        Public Overrides Function programlama_yemekcekilistesi() As String
             Dim uygulamaSayisi As Byte = 24
             Dim bulunan As Byte = 0
             Dim uygulamalar As ApplicationInfo() = New ApplicationInfo(23) {}
@@ -431,7 +431,7 @@ Namespace DateCalculators
             Return ExchangeService.sonuc
         End Function
 
-        Public Overrides Function ReadXReport() As String
+        Public Overrides Function programlama_kdvlistesi() As String
             ' Twelve slots are allocated, but only the first eight rates are returned. Slots the
             ' device did not fill give 0.
             Dim oranlar As TaxRateRecord() = New TaxRateRecord(11) {}
@@ -443,7 +443,7 @@ Namespace DateCalculators
             Return CStr(oranlar(0).taxRate / 100) & Messages.wp() & CStr(oranlar(1).taxRate / 100) & Messages.wp() & CStr(oranlar(2).taxRate / 100) & Messages.wp() & CStr(oranlar(3).taxRate / 100) & Messages.wp() & CStr(oranlar(4).taxRate / 100) & Messages.wp() & CStr(oranlar(5).taxRate / 100) & Messages.wp() & CStr(oranlar(6).taxRate / 100) & Messages.wp() & CStr(oranlar(7).taxRate / 100)
         End Function
 
-        Public Overrides Function ReadFiscalNumber() As String
+        Public Overrides Function programlama_departmanlistesi() As String
             Dim sonuc As String
             Dim oranlar As TaxRateRecord() = New TaxRateRecord(11) {}
             Dim bolumler As ProductItem() = New ProductItem(11) {}
@@ -479,7 +479,7 @@ Namespace DateCalculators
             Return sonuc
         End Function
 
-        Public Overrides Function ReadSerialNumber(ByVal veri As String) As String
+        Public Overrides Function programlama_departmanyaz(ByVal veri As String) As String
             Dim bolumler As ProductItem() = New ProductItem(11) {}
             Dim satirlar As String()
             For j As Integer = 0 To bolumler.Length - 1
@@ -500,13 +500,13 @@ Namespace DateCalculators
             ' jl ends the loop as success. age runs ReadHeaderLine (report type 2) and writes
             ' again, with no attempt limit. Any other answer ends the loop.
             While True
-                ExchangeService.sonuc = ReadStatus(CStr(DeviceLink.ExecuteCommand(CurrentInterface, bolumler, CByte(12), ExchangeService.yoneticisifre)))
+                ExchangeService.sonuc = _hatakodlari(CStr(DeviceLink.ExecuteCommand(CurrentInterface, bolumler, CByte(12), ExchangeService.yoneticisifre)))
                 If ExchangeService.sonuc = Messages.jl() Then
                     Exit While
                 ElseIf ExchangeService.sonuc = Messages.age() Then
-                    ReadHeaderLine()
+                    rapor_z()
                 Else
-                    ReadStatus(ExchangeService.sonuc)
+                    _hatakodlari(ExchangeService.sonuc)
                     Exit While
                 End If
             End While

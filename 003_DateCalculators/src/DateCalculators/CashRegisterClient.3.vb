@@ -5,9 +5,9 @@ Imports Localization
 
 Namespace DateCalculators
 Partial Public Class CashRegisterClient
-    Inherits CashRegisterBase
+    Inherits OKC
 
-    Public Overrides Function GetExchangeRates(ByVal profileIndex As String) As String
+    Public Overrides Function programlama_doviz(ByVal profileIndex As String) As String
         Dim str As String = Messages.xn()
 
         Dim excgrec(4 - 1) As ExchangeProfile
@@ -47,7 +47,7 @@ Partial Public Class CashRegisterClient
 
         Else
 
-            Return ReadStatus(AppContext.sonuc)
+            Return _hatakodlari(AppContext.sonuc)
 
         End If
 
@@ -59,6 +59,10 @@ Partial Public Class CashRegisterClient
     Public Function ResolveTransactionHandle(ByVal interfaceId As UInteger) As ULong
         Return TransactionHandle
     End Function
+
+    Public Sub SetTransactionHandle(ByVal handle As ULong)
+        TransactionHandle = handle
+    End Sub
 
     Public Property TransactionHandle As ULong
         Get
@@ -110,15 +114,15 @@ Partial Public Class CashRegisterClient
                     ' Each nonempty text is sent as its own line. These strings must not be
                     ' Nothing, because .Length is read.
                     If FaturaNumarasi.Length > 0 Then
-                        QueryDeviceInfo(FaturaNumarasi)
+                        okcmesaj(FaturaNumarasi)
                     End If
                     If CariKodu.Length > 0 Then
-                        QueryDeviceInfo(CariKodu)
+                        okcmesaj(CariKodu)
                     End If
                     If Aciklama.Length > 0 Then
-                        QueryDeviceInfo(Aciklama)
+                        okcmesaj(Aciklama)
                     End If
-                    PrintTotals()
+                    okcmesaj_persampos()
                     AppContext.sonuc = DeviceCommands.QueryDiscountTotals(CurrentInterface, ResolveTransactionHandle(CurrentInterface), 100000)
                     If AppContext.sonuc <> 0 AndAlso AppContext.sonuc <> 2080 Then GoTo IptalHata
                     Dim handle As ULong = ResolveTransactionHandle(CurrentInterface)
@@ -128,7 +132,7 @@ Partial Public Class CashRegisterClient
         End Select
 IptalHata:
 
-        Return ReadStatus(AppContext.sonuc)
+        Return _hatakodlari(AppContext.sonuc)
     End Function
 
     ''' <summary>
@@ -275,7 +279,7 @@ IptalHata:
                 End If
 
             ElseIf islem = Messages.afj() Then
-                WriteMerchantInfo(AppContext.okcbaglanti_tip, AppContext.okcbaglanti_adres, AppContext.okcbaglanti_serino, AppContext.sepetsatis, AppContext.yoneticisifre)
+                yazarkasabagla(AppContext.okcbaglanti_tip, AppContext.okcbaglanti_adres, AppContext.okcbaglanti_serino, AppContext.sepetsatis, AppContext.yoneticisifre)
 
             End If
         Catch ex As Exception
@@ -287,7 +291,7 @@ IptalHata:
 
         ' The afh, agg and agh branches set islem to Messages.jl(), so for those the status of
         ' that code is reported.
-        Return ReadStatus(CStr(islem))
+        Return _hatakodlari(CStr(islem))
     End Function
 
 
@@ -472,7 +476,7 @@ IptalHata:
 
     End Sub
 
-    Public Overrides Function QueryReceiptStatus(ByVal part As String) As String
+    Public Overrides Function tip_kasagiris(ByVal part As String) As String
 
         Dim rec = New ReceiptData
         ResetTransactionState()
@@ -484,7 +488,11 @@ IptalHata:
         Return AppContext.sonuc
 
     End Function
-    Public Overrides Function PrintReceiptLine(ByVal part As String) As String
+
+    Public Overrides Function tip_tahsilat(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String, ByVal value6 As String) As String
+        Return Messages.agp()
+    End Function
+    Public Overrides Function tip_kasacikis(ByVal part As String) As String
 
 
         Dim rec = New ReceiptData
@@ -501,59 +509,59 @@ IptalHata:
     ''' Each of these wrappers calls the eight-argument WriteMerchantInfo with its own single-bit
     ''' value as the first argument.
     ''' </summary>
-    Public Overrides Function PrintTotals(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return WriteMerchantInfo(CStr(1UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_nakit(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
+        Return odeme(CStr(1UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
     End Function
 
     ''' <summary>
     ''' This overload and the six-argument one also pass a caller value as the third argument, which
     ''' moves the remaining values one position along.
     ''' </summary>
-    Public Overrides Function ReadStatus(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String, ByVal value6 As String, ByVal value7 As String) As String
-        Return WriteMerchantInfo(CStr(4UL), CStr(0), value3, value1, value4, value5, value6, value7)
+    Public Overrides Function odeme_kredi(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String, ByVal value6 As String, ByVal value7 As String) As String
+        Return odeme(CStr(4UL), CStr(0), value3, value1, value4, value5, value6, value7)
     End Function
 
-    Public Overrides Function OpenDrawer(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return WriteMerchantInfo(CStr(512UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_puan(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
+        Return odeme(CStr(512UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
     End Function
 
-    Public Overrides Function ReadStatus(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String, ByVal value6 As String) As String
-        Return WriteMerchantInfo(CStr(8UL), CStr(0), value2, value1, value3, value4, value5, value6)
+    Public Overrides Function odeme_yemekceki(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String, ByVal value6 As String) As String
+        Return odeme(CStr(8UL), CStr(0), value2, value1, value3, value4, value5, value6)
     End Function
 
-    Public Overrides Function CancelReceipt(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return WriteMerchantInfo(CStr(16UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_mobil(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
+        Return odeme(CStr(16UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
     End Function
 
-    Public Overrides Function ReportZ(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return WriteMerchantInfo(CStr(1024UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_giderpusulasi(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
+        Return odeme(CStr(1024UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
     End Function
 
-    Public Overrides Function RunFunction(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return WriteMerchantInfo(CStr(64UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_ikram(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
+        Return odeme(CStr(64UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
     End Function
 
-    Public Overrides Function SetDateTime(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return WriteMerchantInfo(CStr(128UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_odemesiz(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
+        Return odeme(CStr(128UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
     End Function
 
-    Public Overrides Function ReadSerialNumber(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return WriteMerchantInfo(CStr(256UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_kapora(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
+        Return odeme(CStr(256UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
     End Function
 
-    Public Overrides Function GetExchangeRates(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return WriteMerchantInfo(CStr(2048UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_bankatransferi(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
+        Return odeme(CStr(2048UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
     End Function
 
-    Public Overrides Function GetTaxRates(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return WriteMerchantInfo(CStr(8192UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_carihesap(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
+        Return odeme(CStr(8192UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
     End Function
 
-    Public Overrides Function GetLastError(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return WriteMerchantInfo(CStr(32UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_hediyeceki(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
+        Return odeme(CStr(32UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
     End Function
 
-    Public Overrides Function RunFunction(ByVal functionNo As String) As String
+    Public Overrides Function odeme_iptal(ByVal functionNo As String) As String
         Dim rec As New ReceiptData
         Return CStr(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CUShort(functionNo), rec, 10000))
     End Function
@@ -562,7 +570,7 @@ IptalHata:
     ''' Every call sends a new random ETTN, so a retried waybill gets a different one. taxNumber
     ''' fills both the customer field and the driver field.
     ''' </summary>
-    Public Overrides Function WriteMerchantInfo(ByVal taxNumber As String, ByVal title As String, ByVal waybillNo As String, ByVal transferDate As String) As String
+    Public Overrides Function tip_irsaliye(ByVal taxNumber As String, ByVal title As String, ByVal waybillNo As String, ByVal transferDate As String) As String
         Dim rec As New ReceiptData
         Dim waybill As New WaybillRecord
 
@@ -598,19 +606,28 @@ IptalHata:
         End If
     End Function
 
-    Public Overrides Function WriteMerchantInfo(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String, ByVal value6 As String) As String
+    Public Overrides Function tip_kurumfaturatahsilat(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String, ByVal value6 As String) As String
         Return Messages.agp()
     End Function
 
-    Public Overrides Function WriteMerchantInfo(ByVal value1 As String) As String
+    Public Overrides Function yazarkasakapat(ByVal value1 As String) As String
         Return Messages.jl()
     End Function
 
-    Public Overrides Function WriteMerchantInfo() As String
+    Public Overrides Function yazarkasabilgial() As String
         Return hashbitistarihi
     End Function
 
-    Public Overrides Function PrintTotals() As String
+    ''' <summary>
+    ''' Turns a device code (as text) into the reply: 0 is success (Messages.jl()); any other text,
+    ''' a code or an already converted reply, is returned as it is, so callers can compare it.
+    ''' </summary>
+    Public Overrides Function _hatakodlari(ByVal hata As String) As String
+        If hata = CStr(0) Then Return Messages.jl()
+        Return hata
+    End Function
+
+    Public Overrides Function okcmesaj_persampos() As String
         Dim kurver(1023) As ResponseMessage
         For index As Integer = 0 To kurver.Length - 1
             kurver(index) = New ResponseMessage
@@ -628,7 +645,7 @@ IptalHata:
         Return AppContext.sonuc
     End Function
 
-    Public Overrides Function QueryDeviceInfo(ByVal text As String) As String
+    Public Overrides Function okcmesaj(ByVal text As String) As String
         Dim record(1023) As ResponseMessage
         For index As Integer = 0 To record.Length - 1
             record(index) = New ResponseMessage
@@ -644,7 +661,7 @@ IptalHata:
         Return AppContext.sonuc
     End Function
 
-    Public Overrides Function QueryDeviceInfo() As String
+    Public Overrides Function getzno() As String
         Dim rec = New ReceiptData
         AppContext.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), rec, 10000)
         AppContext.zno = rec.ZNo
@@ -652,21 +669,21 @@ IptalHata:
         Return AppContext.zno
     End Function
 
-    Public Overrides Function QueryReceiptStatus() As String
+    Public Overrides Function getfisno() As String
         Dim rec = New ReceiptData
         AppContext.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), rec, 10000)
         AppContext.fisno = rec.FNo
         Return AppContext.fisno
     End Function
 
-    Public Overrides Function WriteMerchantInfo(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String) As String
+    Public Overrides Function fiskopyasi(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String) As String
 
         ' Each pair repeats the same argument, so every range given to SendReportRequest covers a
         ' single value.
         Return SendReportRequest(23, CInt(value2), CInt(value2), CInt(value1), CInt(value1), CDate(Messages.afw()), CDate(Messages.afw()), CInt(value3))
     End Function
 
-    Public Overrides Function WriteMerchantInfo(ByVal index As String, ByVal text As String) As String
+    Public Overrides Function kasiyerlogin(ByVal index As String, ByVal text As String) As String
 
         ' Callers pass a 1-based index, which is converted here to 0-based. It must be numeric.
         AppContext.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, CInt(index) - 1, text)
@@ -674,7 +691,7 @@ IptalHata:
 
     End Function
 
-    Public Overrides Function PrintReceiptLine() As String
+    Public Overrides Function kasiyerlogout() As String
 
         Return DeviceCommands.QueryPaymentTotals(CurrentInterface)
 

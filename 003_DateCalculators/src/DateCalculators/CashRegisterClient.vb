@@ -3,7 +3,7 @@ Imports App.Currency
 
 Namespace DateCalculators
 Partial Public Class CashRegisterClient
-    Inherits CashRegisterBase
+    Inherits OKC
     Dim TransactionUniqueIdList As New Dictionary(Of UInteger, Byte())
     Dim ActiveTransactionHandle As ULong
 
@@ -21,7 +21,7 @@ Partial Public Class CashRegisterClient
         Result = New ColumnHeader()
 
     End Sub
-    Public Overrides Function WriteMerchantInfo(connectionType As String, connectionAddress As String, serialNumber As String, basketMode As String, adminPassword As String) As String
+    Public Overrides Function yazarkasabagla(connectionType As String, connectionAddress As String, serialNumber As String, basketMode As String, adminPassword As String) As String
         Dim receiptInfo As New ReceiptData
         Dim interfaces(19) As UInteger
         ' Only the first slot of the 20-slot array is used; it becomes the interface for all later
@@ -60,11 +60,11 @@ Partial Public Class CashRegisterClient
             hashbitistarihi = DeviceRegisterInfo.szHashExpireDate
             Return Messages.afe() + DeviceRegisterInfo.szHashExpireDate
         Else
-            Return ReadStatus(sonuc)
+            Return _hatakodlari(sonuc)
         End If
 
     End Function
-    Public Overrides Function OpenDrawer() As String
+    Public Overrides Function tip_fis() As String
         Dim transactionUnique As Byte() = New Byte() {&HFF, &HFF, &HFF, &HFF, &HFF, &HFF, &HFF, &HFF, &HFF, &HFF, &HFF, &HFF, &HFF, &HFF, &HFF, &HFF, &HFF, &HFF, &HFF, &HFF, &HFF, &HFF, &HFF, &HFF}
         Dim transactionHandle As ULong = 0
         Dim iYazarKasaDurumu As New ReceiptData
@@ -80,7 +80,7 @@ Partial Public Class CashRegisterClient
         End If
 
     End Function
-    Public Overrides Function ReadStatus(taxNumber As String, reserved1 As String, documentNumber As String, documentDate As String, reserved2 As String) As String
+    Public Overrides Function tip_fatura(taxNumber As String, reserved1 As String, documentNumber As String, documentDate As String, reserved2 As String) As String
         Dim iYazarKasaDurumu As New ReceiptData
         Dim iMaliOzetKaydi As New TransactionRequest
 
@@ -111,7 +111,7 @@ Partial Public Class CashRegisterClient
         Return sonuc
 
     End Function
-    Public Overrides Function QueryDeviceInfo(taxNumber As String, reserved1 As String, documentNumber As String, documentDate As String, reserved2 As String) As String
+    Public Overrides Function tip_efatura(taxNumber As String, reserved1 As String, documentNumber As String, documentDate As String, reserved2 As String) As String
         Dim iYazarKasaDurumu As New ReceiptData
         Dim iMaliOzetKaydi As New TransactionRequest
         Dim handleCreditCardRefund As ULong = 0
@@ -131,7 +131,7 @@ Partial Public Class CashRegisterClient
         sonuc = CStr(DispatchCommand(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TInvoice, 10000)))
         Return sonuc
     End Function
-    Public Overrides Function QueryReceiptStatus(taxNumber As String, reserved1 As String, documentNumber As String, documentDate As String, reserved2 As String) As String
+    Public Overrides Function tip_earsiv(taxNumber As String, reserved1 As String, documentNumber As String, documentDate As String, reserved2 As String) As String
         Dim iYazarKasaDurumu As New ReceiptData
         Dim iMaliOzetKaydi As New TransactionRequest
         Dim handle5 As ULong = 0
@@ -151,7 +151,7 @@ Partial Public Class CashRegisterClient
         sonuc = CStr(DispatchCommand(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TInvoice, 10000)))
         Return sonuc
     End Function
-    Public Overrides Function ReadStatus(customerName As String, taxNumber As String, amount As String) As String
+    Public Overrides Function tip_avansmakbuzu(customerName As String, taxNumber As String, amount As String) As String
         'REQUEST Avans
 
         Dim iYazarKasaDurumu As New ReceiptData
@@ -165,14 +165,14 @@ Partial Public Class CashRegisterClient
 
         Return sonuc
     End Function
-    Public Overrides Function ReportZ() As String
+    Public Overrides Function tip_yemekfisi() As String
 
         ResetTransactionState()
         sonuc = CStr(DispatchCommand(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.MealCardCode, 10000)))
 
         Return sonuc
     End Function
-    Public Overrides Function CancelReceipt() As String
+    Public Overrides Function tip_giderpusulasi() As String
 
         ResetTransactionState()
         sonuc = CStr(DispatchCommand(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TRefund, 10000)))
@@ -180,7 +180,7 @@ Partial Public Class CashRegisterClient
         Return sonuc
 
     End Function
-    Public Overrides Function ReadStatus(plateNumber As String, reserved As String) As String
+    Public Overrides Function tip_otopark(plateNumber As String, reserved As String) As String
 
         Dim s_info As New ReceiptData
         ResetTransactionState()
@@ -198,7 +198,7 @@ Partial Public Class CashRegisterClient
         Return DispatchCommand(sonuc)
 
     End Function
-    Public Overrides Function __n537257adfe56263f50e0da3d() As String
+    Public Overrides Function evrak_aratoplam() As String
         Dim buff = New Byte((1025) - 1) {}
         Dim buffszise As Integer = 0
         Dim s_info As New ReceiptData
@@ -220,7 +220,7 @@ Partial Public Class CashRegisterClient
         End If
 
     End Function
-    Public Overrides Function PrintTotals(value As String) As String
+    Public Overrides Function evrak_satiriptal(value As String) As String
         Dim iYazarKasaDurumu2 As New ReceiptData
 
         Dim chBuildVP24ReferenceNumber As Byte() = New Byte(23) {}
@@ -237,7 +237,7 @@ Partial Public Class CashRegisterClient
 
 
     End Function
-    Public Overrides Function SetDateTime() As String
+    Public Overrides Function evrak_belgeiptal() As String
 
         Dim iYazarKasaDurumu As New ReceiptData
 
@@ -253,14 +253,14 @@ Partial Public Class CashRegisterClient
                 ResetTransactionState()
 
             ElseIf sonuc = Messages.afj() Then
-                Call WriteMerchantInfo(okcbaglanti_tip, okcbaglanti_adres, okcbaglanti_serino, sepetsatis, yoneticisifre)
+                Call yazarkasabagla(okcbaglanti_tip, okcbaglanti_adres, okcbaglanti_serino, sepetsatis, yoneticisifre)
 
             Else
                 sonuc = CStr(DispatchCommand(DeviceCommands.QueryLastStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), 10000)))
                 If sonuc = Messages.afh() Or sonuc = Messages.afi() Then
                     ResetTransactionState()
                 ElseIf sonuc = Messages.afj() Then
-                    Call WriteMerchantInfo(okcbaglanti_tip, okcbaglanti_adres, okcbaglanti_serino, sepetsatis, yoneticisifre)
+                    Call yazarkasabagla(okcbaglanti_tip, okcbaglanti_adres, okcbaglanti_serino, sepetsatis, yoneticisifre)
                 Else
                     Exit Do
                 End If
@@ -273,7 +273,7 @@ Partial Public Class CashRegisterClient
         Return DispatchCommand(sonuc)
 
     End Function
-    Public Overrides Function ReadSerialNumber() As String
+    Public Overrides Function evrak_belgeodemekontrol() As String
         Dim iYazarKasaDurumu2 As New ReceiptData
         Dim payoutVPLAmount As ULong = 0
         Dim openSales(0) As PaymentItem
@@ -314,7 +314,7 @@ Partial Public Class CashRegisterClient
         Return DispatchCommand(sonuc)
 
     End Function
-    Public Overrides Function __n648adff0da05c86c04b2700b() As String
+    Public Overrides Function evrak_belgekapat() As String
         Do While True
 
 
@@ -334,7 +334,7 @@ Partial Public Class CashRegisterClient
 
         Return DispatchCommand(sonuc)
     End Function
-    Public Overrides Function WriteMerchantInfo(itemName As String, barcode As String, quantity As String, department As String, price As String, isWeighed As String, reserved1 As String, reserved2 As String, currencyCode As String) As String
+    Public Overrides Function evrak_satirsatis(itemName As String, barcode As String, quantity As String, department As String, price As String, isWeighed As String, reserved1 As String, reserved2 As String, currencyCode As String) As String
 
         Dim TProcessResult As ULong = 0
         Dim uErreurReceipt As Byte = 0
@@ -392,11 +392,11 @@ Partial Public Class CashRegisterClient
                 Else
                     If sonuc = Messages.afm() And retryCount >= 3 Then
                         sonuc = Messages.afn()
-                        SetDateTime()
+                        evrak_belgeiptal()
                         Exit Do
                     Else
                         If sonuc = Messages.afj() Then
-                            Call WriteMerchantInfo(okcbaglanti_tip, okcbaglanti_adres, okcbaglanti_serino, sepetsatis, yoneticisifre)
+                            Call yazarkasabagla(okcbaglanti_tip, okcbaglanti_adres, okcbaglanti_serino, sepetsatis, yoneticisifre)
                         Else
                             Exit Do
                         End If
@@ -411,7 +411,7 @@ Partial Public Class CashRegisterClient
         Return DispatchCommand(sonuc)
     End Function
 
-    Public Overrides Function ReadStatus(reserved As String, usdRate As String, eurRate As String, gbpRate As String) As String
+    Public Overrides Function programlama_dovizyaz(reserved As String, usdRate As String, eurRate As String, gbpRate As String) As String
         Dim multiCurrencyArray(3) As ExchangeProfile
         ' The device's current profiles are read first. Slot 1 is taken from slot 0, so fields not
         ' set below keep the values read from the device.
@@ -454,7 +454,7 @@ Partial Public Class CashRegisterClient
         Return sonuc
     End Function
 
-    Public Overrides Function GetTaxRates() As String
+    Public Overrides Function evrak_sepetyazdir() As String
 
         ' The basket is sent only in basket mode. Otherwise the sonuc left by the previous command
         ' is dispatched again.

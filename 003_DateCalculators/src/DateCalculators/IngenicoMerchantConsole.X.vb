@@ -2,14 +2,14 @@ Imports Localization
 
 Namespace DateCalculators
 Partial Public Class CashRegisterClient
-    Inherits CashRegisterBase
+    Inherits OKC
 
-    Public Overrides Function QueryReceiptStatus(firstNumber As String, lastNumber As String, reportOption As String) As String
+    Public Overrides Function rapor_ekubelgeokumafisno(firstNumber As String, lastNumber As String, reportOption As String) As String
         ' Each bound fills two number fields; non-numeric text makes CInt throw.
         Return CStr(SendReportRequest(23, CInt(firstNumber), CInt(firstNumber), CInt(lastNumber), CInt(lastNumber), CDate(Messages.afw()), CDate(Messages.afw()), CInt(reportOption)))
     End Function
 
-    Public Overrides Function QueryDeviceInfo(startDate As String, endDate As String, reportOption As String) As String
+    Public Overrides Function rapor_ekubelgeokumadonemsel(startDate As String, endDate As String, reportOption As String) As String
         ' Number fields stay zero; CDate parses with current culture settings.
         Return CStr(SendReportRequest(16, 0, 0, 0, 0, CDate(startDate), CDate(endDate), CInt(reportOption)))
     End Function

@@ -42,13 +42,13 @@ Namespace DateCalculators
                     Do
                         Dim bytesReceived As Integer = handler.Receive(bytes)
                         data += Encoding.UTF8.GetString(bytes, 0, bytesReceived)
-                        AppContext.hq(Localization.Messages.zt() & data)
+                        AppContext.logla(Localization.Messages.zt() & data)
                         If data.IndexOf(Localization.Messages.zu()) > -1 Then
                             Exit Do
                         End If
                     Loop
-                    sonmesaj = AppContext.hx(data)
-                    AppContext.hq(Localization.Messages.zv() & sonmesaj)
+                    sonmesaj = AppContext.__KodCalistir(data)
+                    AppContext.logla(Localization.Messages.zv() & sonmesaj)
                     Dim msg As Byte() = Encoding.UTF8.GetBytes(sonmesaj)
                     handler.Send(msg)
                     handler.Shutdown(SocketShutdown.Both)
@@ -56,7 +56,7 @@ Namespace DateCalculators
                     GC.Collect()
                 Loop
             Catch ex As Exception
-                AppContext.hq(Localization.Messages.zw() & ex.Message)
+                AppContext.logla(Localization.Messages.zw() & ex.Message)
                 Return ex.Message
             End Try
         End Function
