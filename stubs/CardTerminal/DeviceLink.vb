@@ -278,7 +278,7 @@ Namespace DateCalculators
             total = n
             For k As Integer = 0 To count - 1
                 If et.IsValueType Then
-                    Dim o As Object = arr.GetValue(k)
+                    Dim o As ValueType = arr.GetValue(k)
                     et.GetField("taxRate").SetValue(o, VatRates(k))
                     arr.SetValue(o, k)
                 Else

@@ -58,6 +58,7 @@ Namespace DateCalculators
             ' kg is a string converted to Boolean, so it must read as "True", "False" or a number.
             ' Other text throws InvalidCastException.
             If kg Then
+                item.count = CUInt(miktar * CDbl(1000))
                 item.countPrecition = 3
                 item.unitType = 2
             Else
@@ -296,9 +297,8 @@ Namespace DateCalculators
                     If sonuc <> 0 Then
                     Else
                         If bulunan = 0 Then Return Messages.afx()
-                        ' A positive tutar here replaces the hundredths value with CUInt(tutar),
-                        ' the amount in whole units.
-                        If CDbl(tutar) > 0 Then odemeTutari = CUInt(tutar)
+                        ' A positive tutar is sent in hundredths, like the other payment types.
+                        If CDbl(tutar) > 0 Then odemeTutari = CUInt(CDbl(tutar) * 100)
                         Dim odemeler As PaymentItem() = New PaymentItem(0) {}
                         For i As Integer = 0 To odemeler.Length - 1
                             odemeler(i) = New PaymentItem()

@@ -483,7 +483,7 @@ IptalHata:
         ' The command is chosen on a freshly reset transaction, and the device result is then
         ' mapped through DispatchCommand. part must be numeric.
         AppContext.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TKasaAvans, 10000)
-        AppContext.sonuc = DispatchCommand(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(part), rec, 10000))
+        AppContext.sonuc = DispatchCommand(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(part * 100), rec, 10000))
 
         Return AppContext.sonuc
 
@@ -499,7 +499,7 @@ IptalHata:
         ResetTransactionState()
         AppContext.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TPayment, 10000)
 
-        AppContext.sonuc = DispatchCommand(DeviceLink.ExecuteSaleStep(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(part), rec, 10000))
+        AppContext.sonuc = DispatchCommand(DeviceLink.ExecuteSaleStep(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(part * 100), rec, 10000))
 
         Return AppContext.sonuc
 
@@ -518,7 +518,7 @@ IptalHata:
     ''' moves the remaining values one position along.
     ''' </summary>
     Public Overrides Function odeme_kredi(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String, ByVal value6 As String, ByVal value7 As String) As String
-        Return odeme(CStr(4UL), CStr(0), value3, value1, value4, value5, value6, value7)
+        Return odeme(CStr(4UL), value2, value3, value1, value4, value5, value6, value7)
     End Function
 
     Public Overrides Function odeme_puan(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String

@@ -35,12 +35,14 @@ Namespace DateCalculators
         Function ListenForRequests()
 
             Dim sonmesaj As String = Localization.Messages.xn()
-            Try
-                Do
+            Do
+                Try
                     Dim handler As Socket = listener.Accept()
                     data = Nothing
                     Do
                         Dim bytesReceived As Integer = handler.Receive(bytes)
+                        ' The client closed before the terminator: drop it and wait for the next one.
+                        If bytesReceived = 0 Then handler.Close() : Exit Try
                         data += Encoding.UTF8.GetString(bytes, 0, bytesReceived)
                         AppContext.logla(Localization.Messages.zt() & data)
                         If data.IndexOf(Localization.Messages.zu()) > -1 Then
@@ -54,11 +56,10 @@ Namespace DateCalculators
                     handler.Shutdown(SocketShutdown.Both)
                     handler.Close()
                     GC.Collect()
-                Loop
-            Catch ex As Exception
-                AppContext.logla(Localization.Messages.zw() & ex.Message)
-                Return ex.Message
-            End Try
+                Catch ex As Exception
+                    AppContext.logla(Localization.Messages.zw() & ex.Message)
+                End Try
+            Loop
         End Function
 
         Private Sub MainForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
