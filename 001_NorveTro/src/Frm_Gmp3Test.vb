@@ -145,7 +145,7 @@ Public Class Frm_Gmp3Test
     Private Sub Button54_Click(sender As Object, e As EventArgs) Handles Button54.Click
         logla(Me.Name & " " & "BAĞLANTI YAPILIYOR")
         Application.DoEvents()
-        Dim sonuc = __KodCalistir("yazarkasayabagla(seriport,"",""" & "," & """" & ")")
+        Dim sonuc = __KodCalistir("yazarkasabagla(seriport,,)")
         If sonuc <> "0" Then
             logla(Me.Name & " " & sonuc)
         Else
@@ -270,7 +270,7 @@ Public Class Frm_Gmp3Test
             logla("Evrak Tutarından Fazla Tutar Gönderilemez")
             txt_tutarodeme.Text = FormatNumber(yazarkasa.evrak_aratoplam(), 2, TriState.True, TriState.False, TriState.False)
         End If
-        Dim sonuc = __KodCalistir("odeme_yemekceki(" & txt_tutarodeme.Text & ",0,0," & anlikdoviz & ",mesaj1,mesaj2,mesaj3)")
+        Dim sonuc = __KodCalistir("odeme_yemekceki(" & txt_tutarodeme.Text & ",0," & anlikdoviz & ",mesaj1,mesaj2,mesaj3)")
         Try
             If sonuc <> "0" Then
                 logla(Me.Name & " " & sonuc)
@@ -291,7 +291,7 @@ Public Class Frm_Gmp3Test
             logla("Evrak Tutarından Fazla Tutar Gönderilemez")
             txt_tutarodeme.Text = FormatNumber(yazarkasa.evrak_aratoplam(), 2, TriState.True, TriState.False, TriState.False)
         End If
-        Dim sonuc = __KodCalistir("odeme_hediyeceki(" & txt_tutarodeme.Text & ",0,0," & anlikdoviz & ",mesaj1,mesaj2,mesaj3)")
+        Dim sonuc = __KodCalistir("odeme_hediyeceki(" & txt_tutarodeme.Text & "," & anlikdoviz & ",mesaj1,mesaj2,mesaj3)")
         Try
             If sonuc <> "0" Then
                 logla(Me.Name & " " & sonuc)
@@ -375,7 +375,7 @@ Public Class Frm_Gmp3Test
             logla("Evrak Tutarından Fazla Tutar Gönderilemez")
             txt_tutarodeme.Text = FormatNumber(yazarkasa.evrak_aratoplam(), 2, TriState.True, TriState.False, TriState.False)
         End If
-        Dim sonuc = __KodCalistir("odeme_carihesap(" & txt_tutarodeme.Text & ",0,0," & anlikdoviz & ",mesaj1,mesaj2,mesaj3)")
+        Dim sonuc = __KodCalistir("odeme_carihesap(" & txt_tutarodeme.Text & "," & anlikdoviz & ",mesaj1,mesaj2,mesaj3)")
         Try
             If sonuc <> "0" Then
                 logla(Me.Name & " " & sonuc)

@@ -32,7 +32,7 @@ Partial Public Class Frm_Test
         ' Lets the form repaint so the log line shows before the connect call runs.
         Application.DoEvents()
         yoneticisifre = txt_yoneticisifre.Text
-        sonuc = __KodCalistir("yazarkasayabagla(" & okcbaglanti_tip & "," & cmb_port.Text & "," & txt_okcserino.Text & ",0," & yoneticisifre & ")")
+        sonuc = __KodCalistir("yazarkasabagla(" & okcbaglanti_tip & "," & cmb_port.Text & "," & txt_okcserino.Text & ",0," & yoneticisifre & ")")
         ' A reply of "0" means connected; any other reply is logged as it came.
         If sonuc <> "0" Then
             logla(Me.Name & " " & sonuc)
@@ -156,7 +156,7 @@ Partial Public Class Frm_Test
     End Sub
 
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
-        sonuc = __KodCalistir("odeme(" & cmb_odeme.Text & ", " & Replace(txt_tutarodeme.Text, ",", ".") & "," & anlikdoviz & "," & txt_okcmesaj1.Text & "," & txt_okcmesaj2.Text & "," & txt_okcmesaj3.Text & ")")
+        sonuc = __KodCalistir("odeme(" & cmb_odeme.Text & ",0,0," & Replace(txt_tutarodeme.Text, ",", ".") & "," & anlikdoviz & "," & txt_okcmesaj1.Text & "," & txt_okcmesaj2.Text & "," & txt_okcmesaj3.Text & ")")
         logla(Me.Name & " " & sonuc)
     End Sub
 

@@ -439,7 +439,7 @@ Partial Public Class Frm_Test
         logla(Me.Name & " Fiş Limiti : " & txt_fislimit.Text)
     End Sub
 
-    Private Sub Frm_Test_Load(sender As Object, e As EventArgs)
+    Private Sub Frm_Test_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         yazarkasa = New OKC_Token()
     End Sub
 

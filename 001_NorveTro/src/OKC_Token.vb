@@ -794,17 +794,8 @@ Public Class OKC_Token
         Else
             odemesonuc = type
         End If
-        ' Windows Forms controls must be updated on their owning thread, so the label is set
-        ' through Invoke when called from the device thread.
-        If Frm_Gmp3Test.lbl_sonuc.InvokeRequired Then
-            Frm_Gmp3Test.lbl_sonuc.Invoke(New MethodInvoker(Sub()
-                                                                Frm_Gmp3Test.lbl_sonuc.Text = "odemesonucu : " & odemesonuc
-                                                            End Sub))
-
-        Else
-            Frm_Gmp3Test.lbl_sonuc.Text = "odemesonucu : " & odemesonuc
-
-        End If
+        ' Shown in the result label of the open forms; logla sets it on the label's own thread.
+        Mitatec.logla("odemesonucu : " & odemesonuc)
 
     End Sub
 
