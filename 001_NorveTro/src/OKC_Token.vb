@@ -180,7 +180,7 @@ Public Class OKC_Token
 
         ' Starting a document discards any unsent basket. Document type 0 is a plain receipt.
         sepet = New TokenDLL.Basket
-        sepet.basketID = New Guid().ToString
+        sepet.basketID = Guid.NewGuid().ToString
         sepet.createInvoice = False
         sepet.documentType = 0
         sepet.isVoid = False
@@ -200,7 +200,7 @@ Public Class OKC_Token
         sepet = New TokenDLL.Basket
 
 
-        sepet.basketID = New Guid().ToString
+        sepet.basketID = Guid.NewGuid().ToString
         sepet.createInvoice = False
         ' Invoice basket uses document type 9005.
         sepet.documentType = 9005
@@ -226,7 +226,7 @@ Public Class OKC_Token
 
         sepet = New TokenDLL.Basket
 
-        sepet.basketID = New Guid().ToString
+        sepet.basketID = Guid.NewGuid().ToString
         sepet.createInvoice = False
         ' E-invoice basket uses document type 9006 and is marked as a waybill.
         sepet.documentType = 9006
@@ -251,7 +251,7 @@ Public Class OKC_Token
 
         sepet = New TokenDLL.Basket
 
-        sepet.basketID = New Guid().ToString
+        sepet.basketID = Guid.NewGuid().ToString
         sepet.createInvoice = False
         ' E-archive basket uses document type 9007.
         sepet.documentType = 9007
@@ -283,7 +283,7 @@ Public Class OKC_Token
         sepet = New TokenDLL.Basket
         Dim musteri2 As TokenDLL.CustomerInfo = New TokenDLL.CustomerInfo
 
-        sepet.basketID = New Guid().ToString
+        sepet.basketID = Guid.NewGuid().ToString
         sepet.createInvoice = False
         ' An advance receipt has no lines. Its amount goes in taxFreeAmount in hundredths: "50"
         ' becomes 5000.
@@ -325,7 +325,7 @@ Public Class OKC_Token
         ' Here serial and sequence are joined with no separator: "A" and "123" give "A123".
         bilgifisibilgitah.documentNo = seri & sirano
 
-        sepet.basketID = New Guid().ToString
+        sepet.basketID = Guid.NewGuid().ToString
         sepet.createInvoice = False
         ' A collection document uses type 9002. Like 9000, its amount travels in taxFreeAmount.
         sepet.documentType = 9002

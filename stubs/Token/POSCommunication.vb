@@ -1,7 +1,8 @@
-' STAND-IN for the Token device SDK's link class (namespace IntegrationHub), which can't be had. It is
-' a plain in-memory device: it connects at once, keeps the open receipt (lines and payments) and its
-' Z and receipt numbers, closes the receipt when it is paid in full and answers through the
-' serial-in callback with a ReceiptInfo JSON (type 3), or type 9 for a basket it won't process.
+' STAND-IN for the Token device SDK's link class (namespace IntegrationHub), which can't be had. Each
+' instance is a link that connects at once; the one in-memory device behind them (Shared) keeps the
+' open receipt (lines and payments), its Z and receipt numbers and its sections table, closes the
+' receipt when it is paid in full and answers through the serial-in callback with a ReceiptInfo
+' JSON (type 3), or type 9 for a basket it won't process (one whose ID it has already closed).
 Namespace IntegrationHub
     Public Delegate Sub DeviceStateCallback(isConnected As Boolean, id As String)
     Public Delegate Sub SerialInCallback(type As Integer, value As String)
@@ -13,11 +14,12 @@ Namespace IntegrationHub
         Private serialcb As SerialInCallback
         Private bagli As Boolean = True
         Private ReadOnly kuyruk As New List(Of String)
-        Private acik As Basket
-        Private ReadOnly biten As New HashSet(Of String)
-        Private zNo As Integer = 1
-        Private receiptNo As Integer = 0
-        Private ReadOnly bolumler As New FiscalInfo With {.sections = New List(Of Section) From {
+        Private Shared ReadOnly kilit As New Object
+        Private Shared acik As Basket
+        Private Shared ReadOnly biten As New HashSet(Of String)
+        Private Shared zNo As Integer = 1
+        Private Shared receiptNo As Integer = 0
+        Private Shared ReadOnly bolumler As New FiscalInfo With {.sections = New List(Of Section) From {
             New Section With {.sectionNo = 1, .taxPercent = 20, .name = "GENEL", .limit = 0, .type = 0},
             New Section With {.sectionNo = 2, .taxPercent = 1, .name = "GIDA", .limit = 0, .type = 0},
             New Section With {.sectionNo = 3, .taxPercent = 10, .name = "TEMEL GIDA", .limit = 0, .type = 0},
@@ -47,7 +49,7 @@ Namespace IntegrationHub
 
         Public Sub reConnect()
             bagli = True
-            SyncLock Me
+            SyncLock kilit
                 For Each json In kuyruk
                     isle(json)
                 Next
@@ -55,8 +57,14 @@ Namespace IntegrationHub
             End SyncLock
         End Sub
 
+        ''' <summary>Drops the link: getInstance then gives a new one.</summary>
         Public Sub deleteCommunication()
             bagli = False
+            SyncLock ornekler
+                For Each ad In ornekler.Where(Function(o) o.Value Is Me).Select(Function(o) o.Key).ToList()
+                    ornekler.Remove(ad)
+                Next
+            End SyncLock
             Dim cb = durumcb
             If cb IsNot Nothing Then Task.Run(Sub() cb(False, seriNo))
         End Sub
@@ -72,7 +80,7 @@ Namespace IntegrationHub
 
         ''' <summary>1 when taken, 0 when there is no link (the basket waits for reConnect).</summary>
         Public Function sendBasket(json As String) As Integer
-            SyncLock Me
+            SyncLock kilit
                 If Not bagli Then
                     kuyruk.Add(json)
                     Return 0
@@ -85,7 +93,7 @@ Namespace IntegrationHub
         ''' <summary>Adds a payment to the open receipt, or voids it; 1 when taken.</summary>
         Public Function sendPayment(json As String) As Integer
             Dim odeme = Newtonsoft.Json.JsonConvert.DeserializeObject(Of PaymentItem)(json)
-            SyncLock Me
+            SyncLock kilit
                 If Not bagli OrElse acik Is Nothing Then Return 0
                 If odeme.isVoid Then
                     acik = Nothing

@@ -1,0 +1,153 @@
+''' <summary>
+''' Part 001's jobs as the program joins them: text commands through Mitatec.__KodCalistir to the
+''' Token driver OKC_Token, on the Token device stand-in. Each test starts a new driver and connects.
+''' </summary>
+<Collection("Mitatec")>
+Public Class NorveTroTests
+    Public Sub New()
+        Mitatec.yazarkasa = New OKC_Token
+        Assert.Equal("0", K("yazarkasabagla(seriport,COM1,,0,)"))
+    End Sub
+
+    Private Shared Function K(kod As String) As String
+        Return Mitatec.__KodCalistir(kod)
+    End Function
+
+    <Fact>
+    Public Sub Baglanti_CihazBilgisiDepartmanlariDoldurur()
+        Assert.StartsWith("X30~Departmanlar---1|0.2|GENEL|0|False~2|0.01|GIDA|0|False~", K("yazarkasabilgial()"))
+        Assert.Equal("YEMEK", Mitatec.deps(5).isim)
+        Assert.Equal("True", Mitatec.deps(5).yemek)
+    End Sub
+
+    <Fact>
+    Public Sub Fis_IkiSatirNakitOdemeYazdirilir()
+        K("yazarkasabilgial()")
+        Assert.Equal("0", K("tip_fis()"))
+        Assert.Equal("0", K("evrak_satirsatis(GENEL,,1,1,12.50,0,0,0,949)"))
+        Assert.Equal("0", K("evrak_satirsatis(GIDA,,1.5,2,10.00,1,0,0,949)"))
+        Assert.Equal("27.5", K("evrak_aratoplam()"))
+        Assert.Equal("0", K("odeme_nakit(27.50,949,,,)"))
+        Assert.Equal("0", K("evrak_aratoplam()"))
+        Dim yanit = K("evrak_sepetyazdir()")
+        Assert.StartsWith("0~Ödeme Bilgisi :", yanit)
+        Assert.Contains("""type"":1,""amount"":2750", yanit)
+        Dim fisno = CInt(K("getfisno()"))
+        Assert.Equal("1", K("getzno()"))
+
+        ' The next receipt is a new basket for the device and gets the next number.
+        K("tip_fis()")
+        K("evrak_satirsatis(GENEL,,1,1,5,0,0,0,949)")
+        K("odeme_nakit(5,949,,,)")
+        Assert.StartsWith("0~", K("evrak_sepetyazdir()"))
+        Assert.Equal(CStr(fisno + 1), K("getfisno()"))
+    End Sub
+
+    <Fact>
+    Public Sub Belgeler_HerTurAcilipKapanir()
+        K("yazarkasabilgial()")
+        For Each belge In {"tip_fatura(12345678901,A,1,20240101,949)", "tip_efatura(12345678901,A,2,20240101,949)", "tip_earsiv(12345678901,A,3,20240101,949)"}
+            Assert.Equal("0", K(belge))
+            Assert.Equal("0", K("evrak_satirsatis(GENEL,,1,1,8,0,0,0,949)"))
+            Assert.Equal("0", K("odeme_nakit(8,949,,,)"))
+            Assert.StartsWith("0~", K("evrak_sepetyazdir()"))
+        Next
+        ' Advance and collection receipts carry their amount without lines.
+        Assert.Equal("0", K("tip_avansmakbuzu(MITATEC TEST,11111111111,50)"))
+        Assert.Equal("50", K("evrak_aratoplam()"))
+        K("odeme_nakit(50,949,,,)")
+        Assert.StartsWith("0~", K("evrak_sepetyazdir()"))
+        Assert.Equal("0", K("tip_tahsilat(MITATEC GRUP,11111111111,20,A,1234,15102024)"))
+        Assert.Equal("20", K("evrak_aratoplam()"))
+        K("odeme_kredi(20,0,0,949,,,)")
+        Assert.StartsWith("0~", K("evrak_sepetyazdir()"))
+        For Each belge In {"tip_irsaliye(1,A,1,20240101)", "tip_giderpusulasi()", "tip_yemekfisi()", "tip_kasagiris(5)", "tip_kasacikis(5)", "tip_kurumfaturatahsilat(1,2,3,4,5,6)"}
+            Assert.Equal("YOK", K(belge))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Odemeler_HerBiriTuruyleFiseGecer()
+        K("yazarkasabilgial()")
+        K("tip_fis()")
+        K("evrak_satirsatis(GENEL,,1,1,100,0,0,0,949)")
+        For Each odeme In {"odeme_kredi(10,0,0,949,,,)", "odeme_yemekceki(10,0,949,,,)", "odeme_hediyeceki(10,949,,,)", "odeme_carihesap(10,949,,,)",
+                           "odeme_puan(10,949,,,)", "odeme_mobil(10,949,,,)", "odeme_bankatransferi(10,949,,,)", "odeme(13,0,0,10,949,,,)"}
+            Assert.Equal("0", K(odeme))
+        Next
+        Assert.Equal("20", K("evrak_aratoplam()"))
+        K("odeme_nakit(20,949,,,)")
+        Assert.Contains("[{""type"":3,""amount"":1000},{""type"":7,""amount"":1000},{""type"":20,""amount"":1000},{""type"":17,", K("evrak_sepetyazdir()"))
+    End Sub
+
+    <Fact>
+    Public Sub Iptal_AcikBelgeIptalEdilir()
+        K("yazarkasabilgial()")
+        K("tip_fis()")
+        K("evrak_satirsatis(GENEL,,1,1,9,0,0,0,949)")
+        Assert.Equal("0", K("evrak_belgeiptal()"))
+        Assert.Equal("0", K("tip_fis()"))
+        Assert.Equal("0", K("evrak_aratoplam()"))
+    End Sub
+
+    <Fact>
+    Public Sub Raporlar_BuSurucudeYok()
+        For Each rapor In {"rapor_x()", "rapor_z()", "rapor_ekudetay()", "rapor_gunsonu(1)", "rapor_ekubelgeokumadonemsel(a,b,1)", "rapor_ekubelgeokumazno(1,2,0,0,1)",
+                           "rapor_ekubelgeokumafisno(1,1,1)", "rapor_malibellekraporutarih(a,b)", "rapor_malibellekraporuz(1,2)"}
+            Assert.Equal("YOK", K(rapor))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Ayarlar_OkunurYazmaBuSurucudeYok()
+        Assert.Contains("~6|0.1|YEMEK|0|True~7|0|MUAF|0|False~8|0.2|DIGER|500000|False~", K("programlama_departmanlistesi()"))
+        Assert.Equal("100000", K("programlama_fislimit()"))
+        For Each ayar In {"programlama_fisbaslik()", "programlama_kdvlistesi()", "programlama_bankalistesi()", "programlama_departmanyaz(1|0.2|A|0|0~)",
+                          "programlama_fislimityaz(5)", "programlama_fisbaslikyaz(a,b,c,d,e,f,g,h,i,j)", "programlama_doviz(0)", "programlama_dovizyaz(1,2,3,4)"}
+            Assert.Equal("YOK", K(ayar))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Kurallar_BelgeSinirVeBosSepetReddedilir()
+        Assert.Equal("Belge Başlatılmamış", K("evrak_satirsatis(GENEL,,1,1,5,0,0,0,949)"))
+        Assert.Equal("Belge Başlatılmamış", K("odeme_nakit(5,949,,,)"))
+        K("yazarkasabilgial()")
+        K("tip_fis()")
+        Assert.Equal("Sepet tutarı sıfır veya sıfırdan küçük olamaz!", K("evrak_sepetyazdir()"))
+        Assert.Equal("Departman Limiti Aşıldı", K("evrak_satirsatis(DIGER,,1,8,5000.01,0,0,0,949)"))
+        Assert.Equal("0", K("evrak_satirsatis(DIGER,,1,8,5000,0,0,0,949)"))
+        Assert.Equal("Fiş Limiti Aşıldı", K("evrak_satirsatis(GENEL,,1,1,4900.01,0,0,0,949)"))
+    End Sub
+
+    <Fact>
+    Public Sub Baglanti_KesilinceKomutlarReddedilirYenidenBaglanir()
+        Assert.Equal("Bağlantı Kesildi", K("yazarkasakapat(.)"))
+        For n = 1 To 100
+            If Not OKC_Token.cihazbagli Then Exit For
+            Threading.Thread.Sleep(20)
+        Next
+        Assert.Equal("Cihaz Bağlantısı Sağlanmalı", K("tip_fis()"))
+        Assert.Equal("0", K("yazarkasabagla(seriport,COM1,,0,)"))
+        Assert.Equal("0", K("tip_fis()"))
+    End Sub
+
+    <Fact>
+    Public Sub Komut_EksikArgumanBosFazlasiAtilirBaglantiDegerleriSaklanir()
+        Assert.Equal("0", K("yazarkasabagla(tcpip,10.0.0.5,SN1,1,1234,fazla)"))
+        Assert.Equal({"tcpip", "10.0.0.5", "SN1", "True", "1234"}, {Mitatec.okcbaglanti_tip, Mitatec.okcbaglanti_adres, Mitatec.okcbaglanti_serino, Mitatec.sepetsatis, Mitatec.yoneticisifre})
+        K("yazarkasabilgial()")
+        Assert.Equal("0", K("tip_fis(a,b)"))
+        Assert.Equal("0", K("evrak_satirsatis(GENEL,,1,1,5,0)"))
+        Assert.Equal("0", K("odeme_nakit(5)"))
+        Assert.Equal("0", K("evrak_aratoplam"))
+    End Sub
+
+    <Fact>
+    Public Sub Komut_BilinmeyenSurucuHatasiVeSurucuYokYanitOlur()
+        Assert.Equal("Komut bulunamadı: yazarkasayabagla", K("yazarkasayabagla(seriport,COM1,,0,)"))
+        Assert.StartsWith("Object reference not set to an instance of an object", K("getzno()"))
+        Mitatec.yazarkasa = Nothing
+        Assert.Equal("Yazarkasa sürücüsü yok: tip_fis", K("tip_fis()"))
+    End Sub
+End Class
