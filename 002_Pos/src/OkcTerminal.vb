@@ -410,7 +410,7 @@ Public Class OkcTerminal
 
     Public Overrides Function PrintPastFiscalReportByDates(Baslangic_Tarihi As String, Bitis_Tarihi As String) As String
         If Baslangic_Tarihi = Bitis_Tarihi Then
-            Bitis_Tarihi = Bitis_Tarihi + 1
+            Bitis_Tarihi = CDate(Bitis_Tarihi).AddDays(1)
         End If
         Dim date1 As FiscalReportDate, date2 As FiscalReportDate
         Dim dt As DateTime
@@ -586,7 +586,7 @@ Public Class OkcTerminal
     End Function
     Public Overrides Function GetFoodBankList() As String
         Dim cardList = New List(Of FoodCardOperatorId)
-        Return cardList.ToString
+        Return String.Join(Messages.rc(), cardList)
 
     End Function
     ''' <summary>
@@ -597,8 +597,8 @@ Public Class OkcTerminal
         Return kdvs.vat(0).vatRate & Messages.px() & kdvs.vat(1).vatRate & Messages.px() & kdvs.vat(2).vatRate & Messages.px() & kdvs.vat(3).vatRate & Messages.px() & kdvs.vat(4).vatRate & Messages.px() & kdvs.vat(5).vatRate & Messages.px() & kdvs.vat(6).vatRate & Messages.px() & kdvs.vat(7).vatRate
     End Function
     ''' <summary>
-    ''' Each section's vatId is matched against vatRate values. When nothing matches, kdvindice
-    ''' keeps the previous section's index, starting from 0.
+    ''' Each section's vatId is matched against VAT table positions (1-based). When nothing matches,
+    ''' kdvindice keeps the previous section's index, starting from 0.
     ''' </summary>
     Public Overrides Function LoadSectionsTable() As String
         Dim vat As VatsTable
@@ -614,12 +614,12 @@ Public Class OkcTerminal
             indice = 0
             Do
                 For kdvindex = 0 To vat.vat_count - 1
-                    If tmp.section(indice).vatId = vat.vat(kdvindex).vatRate Then
+                    If tmp.section(indice).vatId = kdvindex + 1 Then
                         kdvindice = kdvindex
                     End If
                 Next
                 Pos2.deps(indice).kdvid = kdvindice
-                Pos2.deps(indice).kdvorani = tmp.section(indice).vatId
+                Pos2.deps(indice).kdvorani = vat.vat(kdvindice).vatRate
                 Pos2.deps(indice).isim = Replace(tmp.section(indice).descr.ToString(), Messages.xd(), Messages.sn(), , , CompareMethod.Binary)
                 Pos2.deps(indice).limit = tmp.section(indice).limit
                 Pos2.deps(indice).IsFood = False
@@ -721,6 +721,10 @@ Public Class OkcTerminal
         Return MakePayment(Messages.xo(), 0, 0, Tutar, ParaBirimi, Birim_Fiyat, PrTip, Bekleme_Suresi)
     End Function
 
+    Public Overrides Function PayByOtherType(Tutar As String, ParaBirimi As String, Birim_Fiyat As String, PrTip As String, Bekleme_Suresi As String) As String
+        Return MakePayment(Messages.xl(), 0, 0, Tutar, ParaBirimi, Birim_Fiyat, PrTip, Bekleme_Suresi)
+    End Function
+
     Public Overrides Function GetStatusText(Durum As String) As String
         Return Messages.ya()
     End Function
@@ -751,6 +755,9 @@ Public Class OkcTerminal
         Return Messages.cw()
 
     End Function
+    Public Overrides Function CloseReceipt() As String
+        Return Messages.cw()
+    End Function
     Public Overrides Function BankBatchClose(Banka As String) As String
         Return controller.strerror(controller.bankBatchClose())
     End Function
@@ -773,7 +780,7 @@ Public Class OkcTerminal
         For i = 0 To 7
             Dim header As New HeaderInfo()
             ' cevap keeps only the status of the last line read.
-            cevap = controller.getHeaderLine(i + 1, header)
+            cevap = controller.getHeaderLine(i, header)
             lines(i) = header.descr
         Next
         Return Replace(lines(0) + Messages.px() + lines(1) + Messages.px() + lines(2) + Messages.px() + lines(3) + Messages.px() + lines(4) + Messages.px() + lines(5) + Messages.px() + lines(6) + Messages.px() + lines(7), Messages.xd(), Messages.sn(), , , CompareMethod.Binary)
@@ -784,6 +791,9 @@ Public Class OkcTerminal
         cevap = controller.setCurrencyTable(CType(2, CurrencyID), Messages.yc(), CDbl(Kur2))
         cevap = controller.setCurrencyTable(CType(3, CurrencyID), Messages.yd(), CDbl(Kur3))
         Return cevap
+    End Function
+    Public Overrides Function SetCurrencyTable(Profil As String) As String
+        Return GetCurrencyTable()
     End Function
     Public Overrides Function SetHeaderLines(Baslik_Satiri_1 As String, Baslik_Satiri_2 As String, Baslik_Satiri_3 As String, Baslik_Satiri_4 As String, Baslik_Satiri_5 As String, Baslik_Satiri_6 As String, Baslik_Satiri_7 As String, Baslik_Satiri_8 As String, Baslik_Satiri_9 As String, Baslik_Satiri_10 As String) As String
         cevap = controller.setHeaderLine(0, Baslik_Satiri_1, CType(3, HeaderStyle))

@@ -31,7 +31,7 @@ Module Pos2
         Dim Rate As String
     End Structure
     Public Structure Payment
-        Dim [Type] As Object
+        Dim tip As Object
         Dim tutar As Double
     End Structure
     Public Structure Department
@@ -42,6 +42,7 @@ Module Pos2
         Dim IsFood As Boolean
     End Structure
     Public timer As Timers.Timer
+    Public turkanlikdoviz As String = "949"
     Public sepetsatis As String = Messages.sp()
     Public indirim As Payment
     Public inposuygualamano As Integer = 1
@@ -86,8 +87,8 @@ Module Pos2
     End Function
 
     Sub LogMessage(message As String)
-        Forms2.ag().__nef4ec303bfe963cb6ac1bd8d().Items.Add(message)
-        Forms2.af().__n4fc050ef1d0f70e6d67e7dff().Items.Add(message)
+        Forms2.ag().ListBox1.Items.Add(message)
+        Forms2.af().LogList.Items.Add(message)
         ' The file is opened in append mode and its name comes from the current date in invariant
         ' culture, so each day gets its own file regardless of regional settings.
         Dim sw As New IO.StreamWriter(Messages.uj() + Now.ToString(Messages.uk(), Globalization.CultureInfo.InvariantCulture) + Messages.ul(), True)
@@ -102,14 +103,13 @@ Module Pos2
         End If
 
 
-        Forms2.ag().__nef4ec303bfe963cb6ac1bd8d().Items.Add(message)
         sw.Close()
 
     End Sub
 
     Sub LogRecord(message As String)
-        Forms2.ag().__nef4ec303bfe963cb6ac1bd8d().Items.Add(message)
-        Forms2.af().__n4fc050ef1d0f70e6d67e7dff().Items.Add(message)
+        Forms2.ag().ListBox1.Items.Add(message)
+        Forms2.af().LogList.Items.Add(message)
         ' This writes to a separate file prefix from LogMessage but uses the same daily date
         ' pattern. Every record ends with a line break.
         Dim sw As New IO.StreamWriter(Messages.uo() & Now.ToString(Messages.uk(), Globalization.CultureInfo.InvariantCulture) + Messages.ul(), True)
@@ -156,7 +156,7 @@ Module Pos2
     End Function
 
     Function DecodeUtf8(bytes() As Byte, start As Integer, len As Integer) As String
-        Return Text.Encoding.UTF8.GetString(bytes, start, bytes.Length)
+        Return Text.Encoding.UTF8.GetString(bytes, start, len)
     End Function
 
     Function ToHex(bytes() As Byte) As String
@@ -190,7 +190,7 @@ Module Pos2
         Dim crc As UInt16 = 0
 
         Dim k As Integer
-        For i As Integer = len To fin - 1
+        For i As Integer = start To fin - 1
             crc = crc Xor bytes(i)
             For k = 0 To 7
                 If ((crc And &H1) > 0) Then
@@ -205,7 +205,7 @@ Module Pos2
         Array.Reverse(crcBytes)
 
 
-        Return 0
+        Return crc
     End Function
 
     Function ComputeChecksum(bytes As Byte(), start As Integer, dat As Byte) As Byte
@@ -317,7 +317,7 @@ Module Pos2
             result = False
         ElseIf (Not Integer.TryParse(sur, res)) Then
             result = False
-        ElseIf (port < 1024 OrElse port > 65335) Then
+        ElseIf (port < 1024 OrElse port > 65535) Then
             result = False
         Else
             result = True
@@ -392,7 +392,7 @@ Module Pos2
         ElseIf (islemadi = Messages.vn()) Then
             result = CashRegister.AddItemByVat(degerler(0), Messages.sn(), Replace(degerler(2), Messages.ot(), Messages.os()), degerler(3), Replace(degerler(4), Messages.ot(), Messages.os()), degerler(5), degerler(6))
         ElseIf (islemadi = Messages.vo()) Then
-            result = CashRegister.VoidReceipt()
+            result = CashRegister.CancelReceipt()
         ElseIf (islemadi = Messages.vp()) Then
             result = CashRegister.GetSuccessMessageNoArgs()
         ElseIf (islemadi = Messages.vq()) Then
@@ -448,9 +448,9 @@ Module Pos2
         ElseIf (islemadi = Messages.wp()) Then
             result = CashRegister.GetBankList()
         ElseIf (islemadi = Messages.wq()) Then
-            result = CashRegister.GetPaymentList()
+            result = CashRegister.GetFoodBankList()
         ElseIf (islemadi = Messages.wr()) Then
-            result = CashRegister.GetCashierList()
+            result = CashRegister.GetVatsTable()
         ElseIf (islemadi = Messages.ws()) Then
             result = CashRegister.LoadSectionsTable()
         ElseIf (islemadi = Messages.wt()) Then
