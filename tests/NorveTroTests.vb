@@ -134,8 +134,8 @@ Public Class NorveTroTests
 
     <Fact>
     Public Sub Komut_EksikArgumanBosFazlasiAtilirBaglantiDegerleriSaklanir()
-        Assert.Equal("0", K("yazarkasabagla(tcpip,10.0.0.5,SN1,1,1234,fazla)"))
-        Assert.Equal({"tcpip", "10.0.0.5", "SN1", "True", "1234"}, {Mitatec.okcbaglanti_tip, Mitatec.okcbaglanti_adres, Mitatec.okcbaglanti_serino, Mitatec.sepetsatis, Mitatec.yoneticisifre})
+        Assert.Equal("0", K("yazarkasabagla(tcpip,127.0.0.1,SN1,1,1234,fazla)"))
+        Assert.Equal({"tcpip", "127.0.0.1", "SN1", "True", "1234"}, {Mitatec.okcbaglanti_tip, Mitatec.okcbaglanti_adres, Mitatec.okcbaglanti_serino, Mitatec.sepetsatis, Mitatec.yoneticisifre})
         K("yazarkasabilgial()")
         Assert.Equal("0", K("tip_fis(a,b)"))
         Assert.Equal("0", K("evrak_satirsatis(GENEL,,1,1,5,0)"))
