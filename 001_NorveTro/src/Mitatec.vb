@@ -63,7 +63,7 @@ Public Module Mitatec
             okcbaglanti_tip = argumanlar(0)
             okcbaglanti_adres = argumanlar(1)
             okcbaglanti_serino = argumanlar(2)
-            sepetsatis = CStr(Val(argumanlar(3)) <> 0)
+            sepetsatis = CStr(argumanlar(3) = "True" OrElse Val(argumanlar(3)) <> 0)
             yoneticisifre = argumanlar(4)
         End If
 
@@ -81,17 +81,22 @@ Public Module Mitatec
     ''' appends it to the day's log file.
     ''' </summary>
     Public Sub logla(mesaj As String)
-        For Each form As Form In Application.OpenForms.Cast(Of Form).ToArray()
+        Dim anaform As Form = If(Application.OpenForms.Count > 0, Application.OpenForms(0), Nothing)
+        If anaform IsNot Nothing AndAlso anaform.InvokeRequired Then
+            anaform.BeginInvoke(New MethodInvoker(Sub() etiketleregoster(mesaj)))
+        Else
+            etiketleregoster(mesaj)
+        End If
+        SyncLock logkilidi
+            IO.File.AppendAllText("mitatec_" & Now.ToString("yyyyMMdd", Globalization.CultureInfo.InvariantCulture) & ".log", Now.ToString("HH:mm:ss ") & mesaj & Environment.NewLine)
+        End SyncLock
+    End Sub
+
+    Private Sub etiketleregoster(mesaj As String)
+        For Each form As Form In Application.OpenForms
             For Each etiket In form.Controls.Find("lbl_sonuc", True)
-                If etiket.IsHandleCreated Then
-                    etiket.BeginInvoke(New MethodInvoker(Sub() etiket.Text = mesaj))
-                Else
-                    etiket.Text = mesaj
-                End If
+                etiket.Text = mesaj
             Next
         Next
-        SyncLock logkilidi
-            IO.File.AppendAllText("mitatec_" & Now.ToString("yyyyMMdd") & ".log", Now.ToString("HH:mm:ss ") & mesaj & Environment.NewLine)
-        End SyncLock
     End Sub
 End Module

@@ -15,9 +15,8 @@ Namespace DateCalculators
         Public Function QueryDeviceStatus(i As UInteger, ByRef h As ULong, flag As Byte, uniqueId As Byte(), uniqueIdLength As Integer, data1 As Byte(), length1 As Integer, data2 As Byte(), length2 As Integer, t As Integer) As UInteger
             NextHandle += 1UL
             Handle = NextHandle
-            LastHandle = Handle
-            TicketType = -1 : Voided = False : Discount = 0 : ExtraAmount = 0 : Plate = ""
-            Lines.Clear() : Payments.Clear() : PaymentTypes.Clear()
+            TicketType = -1 : Voided = False : Discount = 0 : ExtraAmount = 0
+            Lines.Clear() : Payments.Clear()
             h = Handle
             Return 0
         End Function
@@ -74,7 +73,6 @@ Namespace DateCalculators
         ''' <summary>Logs cashier number index (0-based, 0 to 9) in.</summary>
         Public Function QueryDeviceStatus(i As UInteger, index As Integer, password As String) As UInteger
             If index < 0 OrElse index > 9 Then Return ERR_NOT_FOUND
-            Cashier = index
             Return 0
         End Function
 
@@ -104,7 +102,6 @@ Namespace DateCalculators
 
         ''' <summary>Logs the cashier out.</summary>
         Public Function QueryPaymentTotals(i As UInteger) As UInteger
-            Cashier = -1
             Return 0
         End Function
 

@@ -30,9 +30,9 @@ Namespace DateCalculators
             Public name As String, deptIndex As Byte, amount As Long, voided As Boolean
         End Class
 
-        Friend Handle As ULong, LastHandle As ULong, TicketType As Integer = -1, Voided As Boolean
-        Friend Lines As New List(Of Line), Payments As New List(Of Long), PaymentTypes As New List(Of ULong)
-        Friend Discount As Long, ExtraAmount As Long, Printed As New List(Of String), Plate As String = ""
+        Friend Handle As ULong, TicketType As Integer = -1, Voided As Boolean
+        Friend Lines As New List(Of Line), Payments As New List(Of Long)
+        Friend Discount As Long, ExtraAmount As Long, Printed As New List(Of String)
         Friend ZNo As UInteger = 1, FNo As UInteger = 0
         Friend Header() As String = {"ORNEK MAGAZA", "", "CADDE 1", "", "ISTANBUL", "VD", "1234567890", "", "", ""}
         Friend VatRates() As UShort = {0, 100, 1000, 2000, 800, 1800, 0, 0}
@@ -42,7 +42,6 @@ Namespace DateCalculators
         Friend Profiles(3) As Object
         Friend Apps() As Object = {New Object() {1US, "BANKA A", 16}, New Object() {2US, "BANKA B", 16}, New Object() {3US, "YEMEK KARTI", 8}}
         Friend Params As New Dictionary(Of UInteger, Byte())
-        Friend Cashier As Integer = -1
 
         ''' <summary>
         ''' What is due: the lines less the discounts, plus cash in/out and advance amounts.
@@ -141,7 +140,6 @@ Namespace DateCalculators
                     Dim amount As Long = data.payAmount
                     If amount = 0 Then amount = Math.Max(Total() - Paid(), 0)
                     Payments.Add(amount)
-                    PaymentTypes.Add(data.typeOfPayment)
             End Select
             Return Fill(rec, 0)
         End Function
@@ -156,7 +154,6 @@ Namespace DateCalculators
         ''' <summary>Parking receipt: the plate.</summary>
         Public Function ExecuteCommand(i As UInteger, h As ULong, plate As String, rec As Object, t As Integer) As UInteger
             If Not IsOpen(h) Then Return Fill(rec, ERR_NO_TRANSACTION)
-            DeviceLink.Plate = plate
             Return Fill(rec, 0)
         End Function
 
@@ -328,7 +325,7 @@ Namespace DateCalculators
         Public Function ExecuteCommand(i As UInteger, h As ULong, index As UShort, rec As Object, t As Integer) As UInteger
             If Not IsOpen(h) Then Return Fill(rec, ERR_NO_TRANSACTION)
             If index < 1 OrElse index > Payments.Count Then Return Fill(rec, ERR_NOT_FOUND)
-            Payments.RemoveAt(index - 1) : PaymentTypes.RemoveAt(index - 1)
+            Payments.RemoveAt(index - 1)
             Return Fill(rec, 0)
         End Function
 
@@ -345,7 +342,7 @@ Namespace DateCalculators
         Public Function ExecuteSaleStep(i As UInteger, h As ULong, rec As Object, t As Integer) As UInteger
             If Not IsOpen(h) Then Return Fill(rec, ERR_NO_TRANSACTION)
             Voided = True
-            Lines.Clear() : Payments.Clear() : PaymentTypes.Clear() : Discount = 0 : ExtraAmount = 0
+            Lines.Clear() : Payments.Clear() : Discount = 0 : ExtraAmount = 0
             Return Fill(rec, 0)
         End Function
 

@@ -15,7 +15,6 @@ Namespace Arcelik.Okc.External
                                                      "Unknown receipt", "Invalid value", "Wrong password"}
 
         Private Shared ReadOnly Devices As New List(Of String)
-        Private Shared ReadOnly Ports As New List(Of String)
         Private Shared serviceStarted As Boolean
 
         Private Class Line
@@ -27,16 +26,14 @@ Namespace Arcelik.Okc.External
 
         Private ReadOnly serial As String
         Private paired As Boolean
-        Private paymentTimeout As Integer
         Private zNo As Integer = 1, receiptNo As Integer, receiptHandle As Integer
         Private receiptOpen As Boolean
         Private ReadOnly lines As New List(Of Line), basket As New List(Of Line)
         Private paid As Double
         Private lastStatus As ReceiptStatus
-        Private customer As String
         Private dailyTotal As Double, dailyCount As Integer, cardTotal As Double
         Private ReadOnly journal As New List(Of JournalEntry), zReports As New List(Of DateTime)
-        Private ReadOnly printout As New List(Of String), lcd As New List(Of String)
+        Private ReadOnly printout As New List(Of String)
         Private ReadOnly headers(9) As String
         Private ReadOnly vats() As Double = {0, 1, 10, 20, 0, 0, 0, 0}
         Private ReadOnly vatCount As Integer = 4
@@ -65,7 +62,6 @@ Namespace Arcelik.Okc.External
             Return ARStatus.OK
         End Function
         Public Shared Function addSerialPort(port As String) As ARStatus
-            If Not Ports.Contains(port) Then Ports.Add(port)
             Return ARStatus.OK
         End Function
         Public Shared Function startService() As ARStatus
@@ -95,7 +91,6 @@ Namespace Arcelik.Okc.External
         End Function
         Public Function setPaymentTimeout(seconds As Integer) As ARStatus
             If Not paired Then Return Status(NOT_PAIRED)
-            paymentTimeout = seconds
             Return ARStatus.OK
         End Function
         Public Function getNETLibVersion(ByRef version As String) As ARStatus
@@ -131,7 +126,7 @@ Namespace Arcelik.Okc.External
             receiptOpen = True
             receiptNo += 1
             receiptHandle += 1
-            lines.Clear() : basket.Clear() : paid = 0 : customer = Nothing
+            lines.Clear() : basket.Clear() : paid = 0
             lastStatus = New ReceiptStatus()
             printout.Add("RECEIPT " & receiptNo & " Z " & zNo)
             Return receiptHandle
@@ -293,11 +288,9 @@ Namespace Arcelik.Okc.External
         ' ---- screen ----
         Public Function printInfoLines(location As InfoLineLocation, style As InfoLineStyle, text As String) As ARStatus
             If Not paired Then Return Status(NOT_PAIRED)
-            lcd.Add(text)
             Return ARStatus.OK
         End Function
         Public Function closeLcdInfoScreen() As ARStatus
-            lcd.Clear()
             Return ARStatus.OK
         End Function
 
@@ -391,7 +384,6 @@ Namespace Arcelik.Okc.External
         Private Function SetCustomer(text As String) As ARStatus
             If Not paired Then Return Status(NOT_PAIRED)
             If Not receiptOpen Then Return Status(NO_RECEIPT)
-            customer = text
             printout.Add(text)
             Return ARStatus.OK
         End Function

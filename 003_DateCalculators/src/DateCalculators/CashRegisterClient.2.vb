@@ -14,7 +14,7 @@ Namespace DateCalculators
             Dim deptNo As Integer
 
             ' Departments are tried in index order, so when two share a rate the lower index
-            ' always wins. id must equal the whole-number rate that ReadFiscalNumber stores, e.g.
+            ' always wins. id must equal the whole-number rate that programlama_departmanlistesi stores, e.g.
             ' "18".
             If id = ExchangeService.deps(0).kdvorani Then
                 deptNo = 0
@@ -80,7 +80,7 @@ Namespace DateCalculators
                 Dim PluSatışStokBulunamadı As Integer = 0
                 ' Repeats the sale until the device answers with something other than afh, afi,
                 ' afj or afm. afh and afi reset the transaction state, and afj reruns a
-                ' WriteMerchantInfo overload before retrying. Neither path has an attempt limit.
+                ' yazarkasabagla before retrying. Neither path has an attempt limit.
                 While (1)
                     ExchangeService.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), item, ExtraIn, 10000)
                     If ExchangeService.sonuc = Messages.afh() Or ExchangeService.sonuc = Messages.afi() Then
@@ -382,7 +382,7 @@ Namespace DateCalculators
             Dim veri As Byte() = New Byte(5) {}
             ParseHexToBuffer(deger.PadLeft(12, "0"c), veri, 6)
             Dim uzunluk As Short = 6
-            ' Writes to the same parameter id that ReadVersion reads.
+            ' Writes to the same parameter id that programlama_fislimit reads.
             ExchangeService.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, 14675284UI, veri, CUShort(uzunluk))
             Return _hatakodlari(ExchangeService.sonuc)
         End Function
@@ -461,7 +461,7 @@ Namespace DateCalculators
                 For i As Integer = 0 To bolumAdedi - 1
                     ExchangeService.deps(i).kdvid = CInt(bolumler(i).u8TaxIndex.ToString())
                     ' CInt rounds half to even, so a rate of 850 is stored as 8, 950 as 10 and
-                    ' 1850 as 18. WriteMerchantInfo matches its id argument against this rounded
+                    ' 1850 as 18. evrak_satirsatiskdv matches its id argument against this rounded
                     ' whole number.
                     ExchangeService.deps(i).kdvorani = CInt(oranlar(bolumler(i).u8TaxIndex).taxRate / 100)
                     ExchangeService.deps(i).isim = bolumler(i).szDeptName.ToString()
@@ -497,7 +497,7 @@ Namespace DateCalculators
                 bolumler(i).u64Limit = CULng(alanlar(3))
                 bolumler(i).bLuchVoucher = CByte(alanlar(4))
             Next
-            ' jl ends the loop as success. age runs ReadHeaderLine (report type 2) and writes
+            ' jl ends the loop as success. age runs rapor_z (report type 2) and writes
             ' again, with no attempt limit. Any other answer ends the loop.
             While True
                 ExchangeService.sonuc = _hatakodlari(CStr(DeviceLink.ExecuteCommand(CurrentInterface, bolumler, CByte(12), ExchangeService.yoneticisifre)))

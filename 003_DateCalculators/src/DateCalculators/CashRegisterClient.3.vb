@@ -60,10 +60,6 @@ Partial Public Class CashRegisterClient
         Return TransactionHandle
     End Function
 
-    Public Sub SetTransactionHandle(ByVal handle As ULong)
-        TransactionHandle = handle
-    End Sub
-
     Public Property TransactionHandle As ULong
         Get
             Return ActiveTransactionHandle
@@ -238,7 +234,7 @@ IptalHata:
 
 
     ''' <summary>
-    ''' A code that matches no branch goes straight to ReadStatus. An exception is returned as its
+    ''' A code that matches no branch goes straight to _hatakodlari. An exception is returned as its
     ''' message text instead of a status.
     ''' </summary>
     Public Function DispatchCommand(ByVal islem As Object) As Object
@@ -506,7 +502,7 @@ IptalHata:
     End Function
 
     ''' <summary>
-    ''' Each of these wrappers calls the eight-argument WriteMerchantInfo with its own single-bit
+    ''' Each of these wrappers calls the eight-argument odeme with its own single-bit
     ''' value as the first argument.
     ''' </summary>
     Public Overrides Function odeme_nakit(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String

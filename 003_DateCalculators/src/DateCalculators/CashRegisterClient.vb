@@ -71,7 +71,7 @@ Partial Public Class CashRegisterClient
         sonuc = CStr(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CByte(0), iYazarKasaDurumu, 10000))
         sonuc = CStr(DeviceCommands.QueryDeviceStatus(CurrentInterface, transactionHandle, CByte(0), transactionUnique, transactionUnique.Length, Nothing, 0, Nothing, 0, 10000))
         ' Stores the handle that the call above wrote into transactionHandle.
-        SetTransactionHandle(transactionHandle)
+        Me.TransactionHandle = transactionHandle
 
         If sonuc = Messages.aff() Then
             Return Messages.afg()
@@ -85,7 +85,7 @@ Partial Public Class CashRegisterClient
         Dim iMaliOzetKaydi As New TransactionRequest
 
         Dim handle2 As ULong = 0
-        ' Source 0 is the only difference from QueryDeviceInfo (1) and QueryReceiptStatus (2). The
+        ' Source 0 is the only difference from tip_efatura (1) and tip_earsiv (2). The
         ' buffer filling and the TInvoice call are the same.
         iMaliOzetKaydi.source = Convert.ToByte(0)
         ' New Byte(24) holds 25 bytes, and that length is passed to CopyAsciiToBuffer as its
@@ -381,7 +381,7 @@ Partial Public Class CashRegisterClient
 
             ' Single-sale retry loop. afh or afi resets the state and resends. afj re-registers
             ' with the stored connection settings and resends. afm is resent up to three more
-            ' times, so there are at most four sends, after which SetDateTime runs. Any other
+            ' times, so there are at most four sends, after which evrak_belgeiptal runs. Any other
             ' result ends the loop.
             Do While True
                 sonuc = CStr(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), iDeptSale, iYazarKasaDurumu, 10000))
