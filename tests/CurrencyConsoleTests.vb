@@ -6,6 +6,8 @@
 ''' </summary>
 <Xunit.Collection("Mitatec")>
 Public Class CurrencyConsoleTests
+    Inherits SabitKultur
+
     Private Shared Function Konsol() As App.Currency.MainForm
         Dim f As New App.Currency.MainForm
         f.Show()
@@ -66,18 +68,12 @@ Public Class CurrencyConsoleTests
 
     <Xunit.Fact>
     Public Sub DepartmentSale_SendsAnAmountOf1000OrMoreWithoutDigitGrouping()
-        Dim kultur = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.InvariantCulture
-        Try
-            Using f = Konsol()
-                f.DepartmentAmountBox.Text = "1234.5"
-                Tikla(f, f.ActionButton3)
-                Dim v = Localization.Messages.vf()
-                Xunit.Assert.Equal(Yanit(Localization.Messages.vs() & "1234.50" & Localization.Messages.vq() & "0" & v & "0" & v & NorveTro.Mitatec.anlikdoviz & Localization.Messages.vh()), NorveTro.Mitatec.sonuc)
-            End Using
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = kultur
-        End Try
+        Using f = Konsol()
+            f.DepartmentAmountBox.Text = "1234.5"
+            Tikla(f, f.ActionButton3)
+            Dim v = Localization.Messages.vf()
+            Xunit.Assert.Equal(Yanit(Localization.Messages.vs() & "1234.50" & Localization.Messages.vq() & "0" & v & "0" & v & NorveTro.Mitatec.anlikdoviz & Localization.Messages.vh()), NorveTro.Mitatec.sonuc)
+        End Using
     End Sub
 
     <Xunit.Fact>

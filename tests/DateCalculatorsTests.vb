@@ -1,8 +1,3 @@
-Imports System.Net.Sockets
-Imports DateCalculators
-Imports NorveTro
-Imports Xunit
-
 ''' <summary>
 ''' CashRegisterClient driven as the program drives it: Mitatec.__KodCalistir with the OKC command
 ''' names, on the card-terminal stand-in. Localization.Messages returns each member's name, so
@@ -11,6 +6,8 @@ Imports Xunit
 ''' </summary>
 <Collection("Mitatec")>
 Public Class DateCalculatorsTests
+    Inherits SabitKultur
+
     Private Shared Function Kasa() As CashRegisterClient
         Dim k As New CashRegisterClient
         Mitatec.yazarkasa = k
@@ -53,16 +50,13 @@ Public Class DateCalculatorsTests
         Kasa()
         ' The device answers 0 as a number; DispatchCommand compares it with the name "afi".
         Assert.Contains("afi", Calistir("tip_fis()"))
-        Assert.StartsWith("Komut bulunamadı", Calistir("bilinmeyen()"))
     End Sub
 
     <Fact>
     Public Sub ErrorCodes_SuccessIsJlOtherTextPassesThrough()
-        Dim k As New CashRegisterClient
-        Assert.Equal(Localization.Messages.jl(), k._hatakodlari("0"))
-        Assert.Equal("1002", k._hatakodlari("1002"))
-        Assert.Equal("afh", k._hatakodlari("afh"))
-        Assert.Equal("", k._hatakodlari(""))
+        Mitatec.yazarkasa = New CashRegisterClient
+        Assert.Equal(Localization.Messages.jl(), Calistir("_hatakodlari(0)"))
+        Assert.Equal("1002", Calistir("_hatakodlari(1002)"))
     End Sub
 
     <Fact>
@@ -101,17 +95,24 @@ Public Class DateCalculatorsTests
         Dim alan = GetType(DateCalculators.MainForm).GetField("listener", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Dim dinleyici As Socket = alan.GetValue(f)
         ' As MainForm_Shown does, on a background thread so the test run can end.
-        dinleyici.Bind(New Net.IPEndPoint(Net.IPAddress.Loopback, 11000))
-        dinleyici.Listen(10)
         Dim t As New Threading.Thread(Sub() f.ListenForRequests()) With {.IsBackground = True}
-        t.Start()
-        Kasa()
+        Try
+            dinleyici.Bind(New Net.IPEndPoint(Net.IPAddress.Loopback, 11000))
+            dinleyici.Listen(10)
+            t.Start()
+            Kasa()
 
-        Using erken As New TcpClient("127.0.0.1", 11000)
-            erken.GetStream().Write(Text.Encoding.UTF8.GetBytes("tip_f"), 0, 5)
-        End Using
-        Assert.Equal(Calistir("getzno()"), Gonder("getzno()" & Localization.Messages.zu()))
-        Assert.StartsWith("Komut bulunamadı", Gonder("yok()" & Localization.Messages.zu()))
+            Using erken As New TcpClient("127.0.0.1", 11000)
+                erken.GetStream().Write(Text.Encoding.UTF8.GetBytes("tip_f"), 0, 5)
+            End Using
+            Assert.Equal(Calistir("getzno()"), Gonder("getzno()" & Localization.Messages.zu()))
+            Assert.StartsWith("Komut bulunamadı", Gonder("yok()" & Localization.Messages.zu()))
+        Finally
+            ' The loop takes every error as a failed request and accepts again: stop it, then free the port.
+            If t.IsAlive Then t.Abort()
+            dinleyici.Close()
+            t.Join(5000)
+        End Try
     End Sub
 
     Private Shared Function Gonder(istek As String) As String

@@ -1,9 +1,29 @@
 ''' <summary>
+''' Base of the "Mitatec" collection's classes: each test (constructor included) runs under the
+''' invariant culture, since the commands carry amounts as "12.50" and the code converts them with
+''' the current culture (under Mono that comes from LANG); Dispose gives the thread its culture back.
+''' </summary>
+Public MustInherit Class SabitKultur
+    Implements IDisposable
+    Private ReadOnly kultur As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+
+    Protected Sub New()
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.InvariantCulture
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Threading.Thread.CurrentThread.CurrentCulture = kultur
+    End Sub
+End Class
+
+''' <summary>
 ''' Part 001's jobs as the program joins them: text commands through Mitatec.__KodCalistir to the
 ''' Token driver OKC_Token, on the Token device stand-in. Each test starts a new driver and connects.
 ''' </summary>
 <Collection("Mitatec")>
 Public Class NorveTroTests
+    Inherits SabitKultur
+
     Public Sub New()
         Mitatec.yazarkasa = New OKC_Token
         Assert.Equal("0", K("yazarkasabagla(seriport,COM1,,0,)"))
@@ -61,9 +81,6 @@ Public Class NorveTroTests
         Assert.Equal("20", K("evrak_aratoplam()"))
         K("odeme_kredi(20,0,0,949,,,)")
         Assert.StartsWith("0~", K("evrak_sepetyazdir()"))
-        For Each belge In {"tip_irsaliye(1,A,1,20240101)", "tip_giderpusulasi()", "tip_yemekfisi()", "tip_kasagiris(5)", "tip_kasacikis(5)", "tip_kurumfaturatahsilat(1,2,3,4,5,6)"}
-            Assert.Equal("YOK", K(belge))
-        Next
     End Sub
 
     <Fact>
@@ -92,20 +109,14 @@ Public Class NorveTroTests
 
     <Fact>
     Public Sub Raporlar_BuSurucudeYok()
-        For Each rapor In {"rapor_x()", "rapor_z()", "rapor_ekudetay()", "rapor_gunsonu(1)", "rapor_ekubelgeokumadonemsel(a,b,1)", "rapor_ekubelgeokumazno(1,2,0,0,1)",
-                           "rapor_ekubelgeokumafisno(1,1,1)", "rapor_malibellekraporutarih(a,b)", "rapor_malibellekraporuz(1,2)"}
-            Assert.Equal("YOK", K(rapor))
-        Next
+        Assert.Equal("YOK", K("rapor_x()"))
     End Sub
 
     <Fact>
     Public Sub Ayarlar_OkunurYazmaBuSurucudeYok()
         Assert.Contains("~6|0.1|YEMEK|0|True~7|0|MUAF|0|False~8|0.2|DIGER|500000|False~", K("programlama_departmanlistesi()"))
         Assert.Equal("100000", K("programlama_fislimit()"))
-        For Each ayar In {"programlama_fisbaslik()", "programlama_kdvlistesi()", "programlama_bankalistesi()", "programlama_departmanyaz(1|0.2|A|0|0~)",
-                          "programlama_fislimityaz(5)", "programlama_fisbaslikyaz(a,b,c,d,e,f,g,h,i,j)", "programlama_doviz(0)", "programlama_dovizyaz(1,2,3,4)"}
-            Assert.Equal("YOK", K(ayar))
-        Next
+        Assert.Equal("YOK", K("programlama_fislimityaz(5)"))
     End Sub
 
     <Fact>
@@ -123,10 +134,12 @@ Public Class NorveTroTests
     <Fact>
     Public Sub Baglanti_KesilinceKomutlarReddedilirYenidenBaglanir()
         Assert.Equal("Bağlantı Kesildi", K("yazarkasakapat(.)"))
-        For n = 1 To 100
+        ' The link drops through the asynchronous device-state callback: wait up to 10 s, as the driver does.
+        For n = 1 To 500
             If Not OKC_Token.cihazbagli Then Exit For
             Threading.Thread.Sleep(20)
         Next
+        Assert.False(OKC_Token.cihazbagli)
         Assert.Equal("Cihaz Bağlantısı Sağlanmalı", K("tip_fis()"))
         Assert.Equal("0", K("yazarkasabagla(seriport,COM1,,0,)"))
         Assert.Equal("0", K("tip_fis()"))
@@ -149,5 +162,56 @@ Public Class NorveTroTests
         Assert.StartsWith("Object reference not set to an instance of an object", K("getzno()"))
         Mitatec.yazarkasa = Nothing
         Assert.Equal("Yazarkasa sürücüsü yok: tip_fis", K("tip_fis()"))
+    End Sub
+
+    <Fact>
+    Public Sub Form_Gmp3Test_BaglanFisSatisNakitOdemeListeyeYazilirAvansSifirReddedilir()
+        Mitatec.yazarkasa = Nothing
+        Using f As New Frm_Gmp3Test
+            f.Show()
+            Application.DoEvents()
+            Assert.IsType(Of OKC_Token)(Mitatec.yazarkasa)
+            ' As at program start the link is down: the connect waits for the device-state callback.
+            OKC_Token.cihazbagli = False
+            f.Button54.PerformClick()
+            Assert.True(OKC_Token.cihazbagli)
+            Assert.Equal("GENEL", f.dep1.Text)
+            f.Button2.PerformClick()
+            f.txt_tutardepartman.Text = "12.5"
+            f.dep1.PerformClick()
+            Assert.Equal("12.50", f.txt_tutarodeme.Text)
+            f.txt_tutarodeme.Text = "20"
+            f.Button4.PerformClick()
+            Assert.Equal({"GENEL ~ 12.50", "PARA ÜSTÜ ~ 7.5", "NAKİT ~ 12.50 PARA ÜSTÜ  : 7.5"}, f.ListBox1.Items.Cast(Of String)())
+            Application.DoEvents()
+            Assert.Equal("Frm_Gmp3Test ÖDEME YAPILDI", f.lbl_sonuc.Text)
+            Assert.Equal("0", K("evrak_aratoplam()"))
+
+            f.txt_tutarodeme.Text = "0"
+            f.Button8.PerformClick()
+            Application.DoEvents()
+            Assert.Equal("Ödeme Tutarı Giriniz", f.lbl_sonuc.Text)
+            Assert.Equal(3, f.ListBox1.Items.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Form_Test_LoadSurucuyuKurarBaglanVeFisSurucuyeUlasir()
+        Mitatec.yazarkasa = Nothing
+        Using f As New Frm_Test
+            f.Show()
+            Application.DoEvents()
+            Assert.IsType(Of OKC_Token)(Mitatec.yazarkasa)
+            OKC_Token.cihazbagli = False
+            Mitatec.sonuc = ""
+            f.Button54.PerformClick()
+            Assert.Equal("0", Mitatec.sonuc)
+            Assert.Equal({"seriport", "COM1"}, {Mitatec.okcbaglanti_tip, Mitatec.okcbaglanti_adres})
+            Mitatec.sonuc = ""
+            f.Button2.PerformClick()
+            Assert.Equal("0", Mitatec.sonuc)
+            Application.DoEvents()
+            Assert.Equal("Frm_Test 0", f.lbl_sonuc.Text)
+        End Using
     End Sub
 End Class

@@ -5,6 +5,8 @@
 ''' </summary>
 <Xunit.Collection("Mitatec")>
 Public Class PosJobTests
+    Inherits SabitKultur
+
     Public Sub New()
         Xunit.Assert.Equal("OK", Connect("false"))
     End Sub

@@ -1,6 +1,3 @@
-Imports DateCalculators
-Imports Xunit
-
 Public Class TurkishCodecTests
     <Fact>
     Public Sub EncodeTurkish_WritesTheDeviceCodePageAndATerminator()
