@@ -33,6 +33,16 @@ Public Class NorveTroTests
         Return Mitatec.__KodCalistir(kod)
     End Function
 
+    ''' <summary>Runs the job under tr-TR, whose decimal separator is a comma, then gives the thread the invariant culture back.</summary>
+    Private Shared Sub VirgulluKulturde(isler As Action)
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("tr-TR")
+        Try
+            isler()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.InvariantCulture
+        End Try
+    End Sub
+
     <Fact>
     Public Sub Baglanti_CihazBilgisiDepartmanlariDoldurur()
         Assert.StartsWith("X30~Departmanlar---1|0.2|GENEL|0|False~2|0.01|GIDA|0|False~", K("yazarkasabilgial()"))
@@ -61,6 +71,21 @@ Public Class NorveTroTests
         K("odeme_nakit(5,949,,,)")
         Assert.StartsWith("0~", K("evrak_sepetyazdir()"))
         Assert.Equal(CStr(fisno + 1), K("getfisno()"))
+    End Sub
+
+    <Fact>
+    Public Sub Fis_IlkYazdirmaCihazinCevabiniBekler()
+        K("yazarkasabilgial()")
+        K("tip_fis()")
+        K("evrak_satirsatis(GENEL,,1,1,5,0,0,0,949)")
+        K("odeme_nakit(5,949,,,)")
+        ' The device answers on a pool thread: keep the pool busy for a moment, as a slow device would.
+        Dim isci, gc As Integer
+        Threading.ThreadPool.GetMinThreads(isci, gc)
+        For n = 0 To isci + 1
+            Threading.ThreadPool.QueueUserWorkItem(Sub(x) Threading.Thread.Sleep(300))
+        Next
+        Assert.StartsWith("0~Ödeme Bilgisi :", K("evrak_sepetyazdir()"))
     End Sub
 
     <Fact>
@@ -123,6 +148,8 @@ Public Class NorveTroTests
     Public Sub Kurallar_BelgeSinirVeBosSepetReddedilir()
         Assert.Equal("Belge Başlatılmamış", K("evrak_satirsatis(GENEL,,1,1,5,0,0,0,949)"))
         Assert.Equal("Belge Başlatılmamış", K("odeme_nakit(5,949,,,)"))
+        Assert.Equal("Belge Başlatılmamış", K("evrak_sepetyazdir()"))
+        Assert.Equal("YOK", K("odeme_iptal(1)"))
         K("yazarkasabilgial()")
         K("tip_fis()")
         Assert.Equal("Sepet tutarı sıfır veya sıfırdan küçük olamaz!", K("evrak_sepetyazdir()"))
@@ -163,7 +190,8 @@ Public Class NorveTroTests
     <Fact>
     Public Sub Komut_BilinmeyenSurucuHatasiVeSurucuYokYanitOlur()
         Assert.Equal("Komut bulunamadı: yazarkasayabagla", K("yazarkasayabagla(seriport,COM1,,0,)"))
-        Assert.StartsWith("Object reference not set to an instance of an object", K("getzno()"))
+        Assert.Equal("Belge Bilgisi Alınmadı", K("getzno()"))
+        Assert.Equal("Belge Bilgisi Alınmadı", K("getfisno()"))
         Mitatec.yazarkasa = Nothing
         Assert.Equal("Yazarkasa sürücüsü yok: tip_fis", K("tip_fis()"))
     End Sub
@@ -197,6 +225,54 @@ Public Class NorveTroTests
             Assert.Equal("Ödeme Tutarı Giriniz", f.lbl_sonuc.Text)
             Assert.Equal(3, f.ListBox1.Items.Count)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub Form_Gmp3Test_VirgulluTutarlarTamGider()
+        VirgulluKulturde(
+            Sub()
+                Mitatec.yazarkasa = Nothing
+                Using f As New Frm_Gmp3Test
+                    f.Show()
+                    Application.DoEvents()
+                    f.Button54.PerformClick()
+                    f.Button2.PerformClick()
+                    f.txt_tutardepartman.Text = "12,5"
+                    f.dep1.PerformClick()
+                    Assert.Equal("12,50", f.txt_tutarodeme.Text)
+                    f.txt_tutarodeme.Text = "2,25"
+                    f.Button10.PerformClick()
+                    Assert.Equal("10,25", K("evrak_aratoplam()"))
+                    f.txt_tutarodeme.Text = "10,25"
+                    f.Button4.PerformClick()
+                    Assert.Equal("0", K("evrak_aratoplam()"))
+                    f.txt_tutarodeme.Text = "7,5"
+                    f.Button8.PerformClick()
+                    Assert.Equal("7,5", K("evrak_aratoplam()"))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Form_Test_BinlikVeVirgulluTutarlarTamGider()
+        VirgulluKulturde(
+            Sub()
+                Mitatec.yazarkasa = Nothing
+                Using f As New Frm_Test
+                    f.Show()
+                    Application.DoEvents()
+                    f.Button54.PerformClick()
+                    f.Button2.PerformClick()
+                    f.TabControl1.SelectedTab = f.TabPage2
+                    f.txt_tutardepartman.Text = "1000"
+                    f.Button3.PerformClick()
+                    Assert.Equal("1000", K("evrak_aratoplam()"))
+                    f.TabControl1.SelectedTab = f.TabPage1
+                    f.txt_tutarodeme.Text = "12,5"
+                    f.Button68.PerformClick()
+                    Assert.Equal("12,5", K("evrak_aratoplam()"))
+                End Using
+            End Sub)
     End Sub
 
     <Fact>

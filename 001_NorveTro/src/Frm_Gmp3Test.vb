@@ -24,25 +24,24 @@ Public Class Frm_Gmp3Test
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         Dim ustutar As Double = 0
         ' The subtotal is rounded to two decimals before comparing. If the text is not numeric the
-        ' check is skipped and the typed text goes to the device unchanged.
+        ' check is skipped and the typed text goes to the device, its decimal comma as a dot.
         If IsNumeric(txt_tutarodeme.Text) AndAlso CDbl(txt_tutarodeme.Text) > CDbl(FormatNumber(yazarkasa.evrak_aratoplam(), 2, TriState.True, TriState.False, TriState.False)) Then
             ' Worked example: a subtotal of 47.50 with 50 typed gives a change of 2.5. The box is
             ' then reset to the subtotal, so the device is told the exact amount due and the
             ' change only appears in the list.
             ustutar = txt_tutarodeme.Text - FormatNumber(yazarkasa.evrak_aratoplam(), 2, TriState.True, TriState.False, TriState.False)
             txt_tutarodeme.Text = FormatNumber(yazarkasa.evrak_aratoplam(), 2, TriState.True, TriState.False, TriState.False)
-            ListBox1.Items.Add("PARA ÜSTÜ" & " ~ " & ustutar)
         End If
-        Dim sonuc = __KodCalistir("odeme_nakit(" & txt_tutarodeme.Text & "," & anlikdoviz & ",mesaj1,mesaj2,mesaj3)")
+        Dim sonuc = __KodCalistir("odeme_nakit(" & Replace(txt_tutarodeme.Text, ",", ".") & "," & anlikdoviz & ",mesaj1,mesaj2,mesaj3)")
         If sonuc <> "0" Then
             logla(Me.Name & " " & sonuc)
         Else
             logla(Me.Name & " " & "ÖDEME YAPILDI")
+            If ustutar > 0 Then ListBox1.Items.Add("PARA ÜSTÜ" & " ~ " & ustutar)
             ListBox1.Items.Add("NAKİT" & " ~ " & txt_tutarodeme.Text & IIf(ustutar > 0, " PARA ÜSTÜ " & " : " & ustutar, ""))
-            ' "0,00" only matches when the current culture uses a comma as the decimal separator.
-            ' On the "300TR" model, a successful payment that leaves the box at zero clears the
+            ' On the "300TR" model, a successful payment that leaves the subtotal at zero clears the
             ' basket list.
-            If okcmodel = "300TR" And txt_tutarodeme.Text = "0,00" Then
+            If okcmodel = "300TR" AndAlso CDbl(yazarkasa.evrak_aratoplam()) = 0 Then
                 ListBox1.Items.Clear()
             End If
         End If
@@ -98,14 +97,14 @@ Public Class Frm_Gmp3Test
             logla("Evrak Tutarından Fazla Tutar Gönderilemez")
             txt_tutarodeme.Text = FormatNumber(yazarkasa.evrak_aratoplam(), 2, TriState.True, TriState.False, TriState.False)
         End If
-        Dim sonuc = __KodCalistir("odeme_kredi(" & txt_tutarodeme.Text & ",0,0," & anlikdoviz & ",mesaj1,mesaj2,mesaj3)")
+        Dim sonuc = __KodCalistir("odeme_kredi(" & Replace(txt_tutarodeme.Text, ",", ".") & ",0,0," & anlikdoviz & ",mesaj1,mesaj2,mesaj3)")
         Try
             If sonuc <> "0" Then
                 logla(Me.Name & " " & sonuc)
             Else
                 logla(Me.Name & " " & "ÖDEME YAPILDI")
                 ListBox1.Items.Add("KREDİ" & " ~ " & txt_tutarodeme.Text)
-                If okcmodel = "300TR" And txt_tutarodeme.Text = "0,00" Then
+                If okcmodel = "300TR" AndAlso CDbl(yazarkasa.evrak_aratoplam()) = 0 Then
                     ListBox1.Items.Clear()
                 End If
             End If
@@ -229,8 +228,7 @@ Public Class Frm_Gmp3Test
         Dim SonucListesi As New Dictionary(Of String, String)
         SonucListesi.Clear()
         ' This entry is added first, so the list always has at least one choice even when the
-        ' reply cannot be parsed. A reply that repeats this key throws in the loop below and stops
-        ' filling the rest.
+        ' reply cannot be parsed. A reply row with this key replaces it.
         SonucListesi.Add(949, "TRL")
         cmb.Items.Clear()
         cmb.DataSource = New BindingSource(SonucListesi, Nothing)
@@ -239,20 +237,20 @@ Public Class Frm_Gmp3Test
 
         Try
             ' Indexes 1 to Length - 1 are filled, so index 0 of kurs stays empty. In each record,
-            ' field 1 is not read, and a record with fewer than five fields ends the loop through
-            ' the empty Catch.
+            ' field 1 is not read, and a record with fewer than five fields is skipped.
             ReDim kurs(sonuc.Split("~").Length - 1)
             For i As Integer = 1 To sonuc.Split("~").Length - 1 Step +1
                 Dim kayit = sonuc.Split("~")(i)
+                If kayit.Split("|").Length < 5 Then Continue For
                 kurs(i).kod = kayit.Split("|")(0)
                 kurs(i).sembol = kayit.Split("|")(2)
                 kurs(i).kur = kayit.Split("|")(3)
                 kurs(i).numberOfCentDigit = kayit.Split("|")(4)
-                SonucListesi.Add(kurs(i).kod, kurs(i).sembol)
+                SonucListesi(kurs(i).kod) = kurs(i).sembol
             Next
         Catch ex As Exception
         End Try
-        cmb.Items.Clear()
+        cmb.DataSource = Nothing
         cmb.DataSource = New BindingSource(SonucListesi, Nothing)
         cmb.DisplayMember = "Value"
         cmb.ValueMember = "Key"
@@ -270,14 +268,14 @@ Public Class Frm_Gmp3Test
             logla("Evrak Tutarından Fazla Tutar Gönderilemez")
             txt_tutarodeme.Text = FormatNumber(yazarkasa.evrak_aratoplam(), 2, TriState.True, TriState.False, TriState.False)
         End If
-        Dim sonuc = __KodCalistir("odeme_yemekceki(" & txt_tutarodeme.Text & ",0," & anlikdoviz & ",mesaj1,mesaj2,mesaj3)")
+        Dim sonuc = __KodCalistir("odeme_yemekceki(" & Replace(txt_tutarodeme.Text, ",", ".") & ",0," & anlikdoviz & ",mesaj1,mesaj2,mesaj3)")
         Try
             If sonuc <> "0" Then
                 logla(Me.Name & " " & sonuc)
             Else
                 logla(Me.Name & " " & "YEMEK ÇEKİ YAPILDI")
                 ListBox1.Items.Add("YEMEK ÇEKİ" & " ~ " & txt_tutarodeme.Text)
-                If okcmodel = "300TR" And txt_tutarodeme.Text = "0,00" Then
+                If okcmodel = "300TR" AndAlso CDbl(yazarkasa.evrak_aratoplam()) = 0 Then
                     ListBox1.Items.Clear()
                 End If
             End If
@@ -291,14 +289,14 @@ Public Class Frm_Gmp3Test
             logla("Evrak Tutarından Fazla Tutar Gönderilemez")
             txt_tutarodeme.Text = FormatNumber(yazarkasa.evrak_aratoplam(), 2, TriState.True, TriState.False, TriState.False)
         End If
-        Dim sonuc = __KodCalistir("odeme_hediyeceki(" & txt_tutarodeme.Text & "," & anlikdoviz & ",mesaj1,mesaj2,mesaj3)")
+        Dim sonuc = __KodCalistir("odeme_hediyeceki(" & Replace(txt_tutarodeme.Text, ",", ".") & "," & anlikdoviz & ",mesaj1,mesaj2,mesaj3)")
         Try
             If sonuc <> "0" Then
                 logla(Me.Name & " " & sonuc)
             Else
                 logla(Me.Name & " " & "HEDİYE ÇEKİ YAPILDI")
                 ListBox1.Items.Add("HEDİYE ÇEKİ" & " ~ " & txt_tutarodeme.Text)
-                If okcmodel = "300TR" And txt_tutarodeme.Text = "0,00" Then
+                If okcmodel = "300TR" AndAlso CDbl(yazarkasa.evrak_aratoplam()) = 0 Then
                     ListBox1.Items.Clear()
                 End If
             End If
@@ -346,7 +344,7 @@ Public Class Frm_Gmp3Test
             Exit Sub
         End If
         Application.DoEvents()
-        Dim sonuc = __KodCalistir("tip_avansmakbuzu(MITATEC TEST,11111111111," & txt_tutarodeme.Text & ")")
+        Dim sonuc = __KodCalistir("tip_avansmakbuzu(MITATEC TEST,11111111111," & Replace(txt_tutarodeme.Text, ",", ".") & ")")
         If sonuc <> "0" Then
             logla(Me.Name & " " & sonuc)
         Else
@@ -361,7 +359,7 @@ Public Class Frm_Gmp3Test
             Exit Sub
         End If
         Application.DoEvents()
-        Dim sonuc = __KodCalistir("tip_tahsilat(MITATEC GRUP,11111111111," & txt_tutarodeme.Text & ",BRIVOTO,1234,15102024)")
+        Dim sonuc = __KodCalistir("tip_tahsilat(MITATEC GRUP,11111111111," & Replace(txt_tutarodeme.Text, ",", ".") & ",BRIVOTO,1234,15102024)")
         If sonuc <> "0" Then
             logla(Me.Name & " " & sonuc)
         Else
@@ -375,14 +373,14 @@ Public Class Frm_Gmp3Test
             logla("Evrak Tutarından Fazla Tutar Gönderilemez")
             txt_tutarodeme.Text = FormatNumber(yazarkasa.evrak_aratoplam(), 2, TriState.True, TriState.False, TriState.False)
         End If
-        Dim sonuc = __KodCalistir("odeme_carihesap(" & txt_tutarodeme.Text & "," & anlikdoviz & ",mesaj1,mesaj2,mesaj3)")
+        Dim sonuc = __KodCalistir("odeme_carihesap(" & Replace(txt_tutarodeme.Text, ",", ".") & "," & anlikdoviz & ",mesaj1,mesaj2,mesaj3)")
         Try
             If sonuc <> "0" Then
                 logla(Me.Name & " " & sonuc)
             Else
                 logla(Me.Name & " " & "CARİ HESAP ÖDEME YAPILDI")
                 ListBox1.Items.Add("CARİ HESAP ÖDEME" & " ~ " & txt_tutarodeme.Text)
-                If okcmodel = "300TR" And txt_tutarodeme.Text = "0,00" Then
+                If okcmodel = "300TR" AndAlso CDbl(yazarkasa.evrak_aratoplam()) = 0 Then
                     ListBox1.Items.Clear()
                 End If
             End If

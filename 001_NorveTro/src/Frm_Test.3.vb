@@ -9,14 +9,14 @@ Partial Public Class Frm_Test
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-        ' FormatNumber rounds to two decimals in the current culture, and the replace turns a
-        ' decimal comma into a dot, so "12,5" goes out as 12.50.
-        sonuc = __KodCalistir("evrak_satirsatis(DEPARTMAN1,"",1,1," & Replace(FormatNumber(txt_tutardepartman.Text, 2), ",", ".") & ",0," & indirim.tip & "," & indirim.tutar & "," & anlikdoviz & ")")
+        ' FormatNumber rounds to two decimals in the current culture with no digit grouping, and
+        ' the replace turns a decimal comma into a dot, so "12,5" goes out as 12.50.
+        sonuc = __KodCalistir("evrak_satirsatis(DEPARTMAN1,"",1,1," & Replace(FormatNumber(txt_tutardepartman.Text, 2, TriState.True, TriState.False, TriState.False), ",", ".") & ",0," & indirim.tip & "," & indirim.tutar & "," & anlikdoviz & ")")
         logla(Me.Name & " " & sonuc)
     End Sub
 
     Private Sub Button20_Click(sender As Object, e As EventArgs) Handles Button20.Click
-        sonuc = __KodCalistir("evrak_satirsatis(DEPARTMAN2,"",1,2," & Replace(FormatNumber(txt_tutardepartman.Text, 2), ",", ".") & ",0," & indirim.tip & "," & indirim.tutar & "," & anlikdoviz & ")")
+        sonuc = __KodCalistir("evrak_satirsatis(DEPARTMAN2,"",1,2," & Replace(FormatNumber(txt_tutardepartman.Text, 2, TriState.True, TriState.False, TriState.False), ",", ".") & ",0," & indirim.tip & "," & indirim.tutar & "," & anlikdoviz & ")")
         logla(Me.Name & " " & sonuc)
     End Sub
 
@@ -49,17 +49,17 @@ Partial Public Class Frm_Test
     Private Sub Button30_Click(sender As Object, e As EventArgs) Handles Button30.Click
         ' Unlike the DEPARTMAN1 to 4 buttons, this sends 1.555 as the third argument and 1 as the
         ' sixth.
-        sonuc = __KodCalistir("evrak_satirsatis(DEPARTMAN5,"",1.555,5," & Replace(FormatNumber(txt_tutardepartman.Text, 2), ",", ".") & ",1," & indirim.tip & "," & indirim.tutar & "," & anlikdoviz & ")")
+        sonuc = __KodCalistir("evrak_satirsatis(DEPARTMAN5,"",1.555,5," & Replace(FormatNumber(txt_tutardepartman.Text, 2, TriState.True, TriState.False, TriState.False), ",", ".") & ",1," & indirim.tip & "," & indirim.tutar & "," & anlikdoviz & ")")
         logla(Me.Name & " " & sonuc)
     End Sub
 
     Private Sub Button28_Click(sender As Object, e As EventArgs) Handles Button28.Click
-        sonuc = __KodCalistir("evrak_satirsatis(DEPARTMAN3,"",1,3," & Replace(FormatNumber(txt_tutardepartman.Text, 2), ",", ".") & ",0," & indirim.tip & "," & indirim.tutar & "," & anlikdoviz & ")")
+        sonuc = __KodCalistir("evrak_satirsatis(DEPARTMAN3,"",1,3," & Replace(FormatNumber(txt_tutardepartman.Text, 2, TriState.True, TriState.False, TriState.False), ",", ".") & ",0," & indirim.tip & "," & indirim.tutar & "," & anlikdoviz & ")")
         logla(Me.Name & " " & sonuc)
     End Sub
 
     Private Sub Button29_Click(sender As Object, e As EventArgs) Handles Button29.Click
-        sonuc = __KodCalistir("evrak_satirsatis(DEPARTMAN4,"",1,4," & Replace(FormatNumber(txt_tutardepartman.Text, 2), ",", ".") & ",0," & indirim.tip & "," & indirim.tutar & "," & anlikdoviz & ")")
+        sonuc = __KodCalistir("evrak_satirsatis(DEPARTMAN4,"",1,4," & Replace(FormatNumber(txt_tutardepartman.Text, 2, TriState.True, TriState.False, TriState.False), ",", ".") & ",0," & indirim.tip & "," & indirim.tutar & "," & anlikdoviz & ")")
         logla(Me.Name & " " & sonuc)
     End Sub
 
@@ -77,7 +77,7 @@ Partial Public Class Frm_Test
 
     Private Sub Button68_Click(sender As Object, e As EventArgs) Handles Button68.Click
         ' Val gives 0 for empty or non-numeric text, so those are refused too. "12,5" reads as 12
-        ' and passes.
+        ' and passes, and goes out as 12.5.
         If Val(txt_tutarodeme.Text) = 0 Then
             logla(Me.Name & " İçerik Sayfasında Tutar Giriniz...")
             Return
@@ -86,12 +86,12 @@ Partial Public Class Frm_Test
         Label13.Text = "MÜŞTERİ ADI GİRİNİZ"
         Application.DoEvents()
 
-        sonuc = __KodCalistir("tip_avansmakbuzu(" & txt_musteri_plaka.Text & "," & txt_tcvdno.Text & "," & txt_tutarodeme.Text & ")")
+        sonuc = __KodCalistir("tip_avansmakbuzu(" & txt_musteri_plaka.Text & "," & txt_tcvdno.Text & "," & Replace(txt_tutarodeme.Text, ",", ".") & ")")
         logla(Me.Name & " " & sonuc)
     End Sub
 
     Private Sub Button32_Click(sender As Object, e As EventArgs) Handles Button32.Click
-        sonuc = __KodCalistir("indirim_satir_yuzde(" & txt_tutarindirim.Text & ",0)")
+        sonuc = __KodCalistir("indirim_satir_yuzde(" & Replace(txt_tutarindirim.Text, ",", ".") & ",0)")
         logla(Me.Name & " " & sonuc)
     End Sub
 
@@ -101,7 +101,7 @@ Partial Public Class Frm_Test
     End Sub
 
     Private Sub Button35_Click(sender As Object, e As EventArgs) Handles Button35.Click
-        sonuc = __KodCalistir("indirim_yuzde(" & txt_tutarindirim2.Text & ")")
+        sonuc = __KodCalistir("indirim_yuzde(" & Replace(txt_tutarindirim2.Text, ",", ".") & ")")
         logla(Me.Name & " " & sonuc)
     End Sub
 
@@ -119,8 +119,7 @@ Partial Public Class Frm_Test
         Dim dic As New Dictionary(Of String, String)
         sonuc = __KodCalistir(kod)
         dic.Clear()
-        ' The integer key becomes the string "949", so a reply row with code 949 collides with it
-        ' and stops the loop below.
+        ' The integer key becomes the string "949", so a reply row with code 949 replaces it.
         dic.Add(949, "TRL")
         cmb.Items.Clear()
         cmb.DataSource = New BindingSource(dic, Nothing)
@@ -131,24 +130,24 @@ Partial Public Class Frm_Test
             ' The reply is split on "~" and part 0 is skipped. For "h~a~b" kurs gets indexes 0 to
             ' 2, and only 1 and 2 are filled, so kurs(0) stays empty.
             ReDim kurs(sonuc.Split("~").Length - 1)
-            ' Any exception in this loop ends it silently, such as a short row or a code already
-            ' in dic. Rows parsed before the failure stay in kurs and dic.
+            ' A row with fewer than five fields is skipped.
             For i = 1 To sonuc.Split("~").Length - 1
                 Dim satir As String
                 satir = sonuc.Split("~")(i)
+                If satir.Split("|").Length < 5 Then Continue For
                 ' Each row is split on "|". Field 0 is the code, 2 the symbol, 3 the rate and 4
                 ' the cent digits; field 1 is not read.
                 kurs(i).kod = satir.Split("|")(0)
                 kurs(i).sembol = satir.Split("|")(2)
                 kurs(i).kur = satir.Split("|")(3)
                 kurs(i).numberOfCentDigit = satir.Split("|")(4)
-                dic.Add(kurs(i).kod, kurs(i).sembol)
+                dic(kurs(i).kod) = kurs(i).sembol
             Next
         Catch ex As Exception
         End Try
 
 
-        cmb.Items.Clear()
+        cmb.DataSource = Nothing
         cmb.DataSource = New BindingSource(dic, Nothing)
         cmb.DisplayMember = "Value"
         cmb.ValueMember = "Key"
@@ -284,7 +283,7 @@ Partial Public Class Frm_Test
         Label13.Text = "MÜŞTERİ ADI GİRİNİZ"
         Application.DoEvents()
 
-        sonuc = __KodCalistir("tip_kurumfaturatahsilat(" & txt_tcvdno.Text & "," & txt_sira.Text & "," & Now.Date.ToString("yyyyMMdd") & "," & txt_tutarodeme.Text & "," & txt_musteri_plaka.Text & "," & txt_tutardepartman.Text & ")")
+        sonuc = __KodCalistir("tip_kurumfaturatahsilat(" & txt_tcvdno.Text & "," & txt_sira.Text & "," & Now.Date.ToString("yyyyMMdd") & "," & Replace(txt_tutarodeme.Text, ",", ".") & "," & txt_musteri_plaka.Text & "," & Replace(txt_tutardepartman.Text, ",", ".") & ")")
         logla(Me.Name & " " & sonuc)
     End Sub
 
@@ -294,7 +293,7 @@ Partial Public Class Frm_Test
         Label13.Text = "MÜŞTERİ ADI GİRİNİZ"
         Application.DoEvents()
 
-        sonuc = __KodCalistir("tip_irsaliye(" & txt_tcvdno.Text & "," & txt_seri.Text & "," & txt_sira.Text & "," & Now.Date.ToString("yyyyMMddHHmmss") & ")")
+        sonuc = __KodCalistir("tip_irsaliye(" & txt_tcvdno.Text & "," & txt_seri.Text & "," & txt_sira.Text & "," & Now.ToString("yyyyMMddHHmmss") & ")")
         logla(Me.Name & " " & sonuc)
     End Sub
 

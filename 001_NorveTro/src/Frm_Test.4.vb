@@ -53,7 +53,7 @@ Partial Public Class Frm_Test
             deps(7).limit = 9999.99
             ' Only departments 8 to 12 take kdvorani from the combo. Departments 1 to 7 keep the
             ' value last read by departmanal.
-            deps(7).kdvorani = cmb_dep8.SelectedValue
+            deps(7).kdvorani = cmb_dep8.SelectedItem
 
 
             Try
@@ -61,27 +61,27 @@ Partial Public Class Frm_Test
                 deps(8).isim = txt_dep9.Text
                 deps(8).yemek = chk_dep9.Checked.ToString
                 deps(8).limit = 9999.99
-                deps(8).kdvorani = cmb_dep9.SelectedValue
+                deps(8).kdvorani = cmb_dep9.SelectedItem
 
 
                 deps(9).kdvid = cmb_dep10.SelectedIndex
                 deps(9).isim = txt_dep10.Text
                 deps(9).yemek = chk_dep10.Checked.ToString
                 deps(9).limit = 9999.99
-                deps(9).kdvorani = cmb_dep10.SelectedValue
+                deps(9).kdvorani = cmb_dep10.SelectedItem
 
                 deps(10).kdvid = cmb_dep11.SelectedIndex
                 deps(10).isim = txt_dep11.Text
                 deps(10).yemek = chk_dep11.Checked.ToString
                 deps(10).limit = 9999.99
-                deps(10).kdvorani = cmb_dep11.SelectedValue
+                deps(10).kdvorani = cmb_dep11.SelectedItem
 
 
                 deps(11).kdvid = cmb_dep12.SelectedIndex
                 deps(11).isim = txt_dep12.Text
                 deps(11).yemek = chk_dep12.Checked.ToString
                 deps(11).limit = 9999.99
-                deps(11).kdvorani = cmb_dep12.SelectedValue
+                deps(11).kdvorani = cmb_dep12.SelectedItem
             Catch ex As Exception
                 Try
                     deps(8).kdvid = cmb_dep9.SelectedIndex
@@ -145,9 +145,8 @@ Partial Public Class Frm_Test
         ' One element means the reply held no "~". deps and the form then keep whatever they held
         ' before.
         If deps0.Length = 1 Then Exit Sub
-        ' This gives one more slot than there are records, and the last slot is never filled here.
-        ' It is still serialized when departments are saved.
-        ReDim deps(deps0.Length - 1)
+        ' One slot per record.
+        ReDim deps(deps0.Length - 2)
         For i As Integer = 0 To deps0.Length - 2
             deps(i).kdvid = deps0(i).Split("|")(0)
             deps(i).kdvorani = deps0(i).Split("|")(1)
@@ -274,28 +273,28 @@ Partial Public Class Frm_Test
         End Try
     End Sub
     Private Sub Button39_Click(sender As Object, e As EventArgs) Handles Button39.Click
-        ' The amount is rounded to two decimals, and a comma decimal is sent as a dot, so "12,5"
-        ' goes out as "12.50".
-        sonuc = __KodCalistir("evrak_satirsatiskdv(KDV 0,"",1,0," & Replace(FormatNumber(txt_tutardepartman.Text, 2), ",", ".") & ",0," & anlikdoviz & ")")
+        ' The amount is rounded to two decimals with no digit grouping, and a comma decimal is sent
+        ' as a dot, so "12,5" goes out as "12.50".
+        sonuc = __KodCalistir("evrak_satirsatiskdv(KDV 0,"",1,0," & Replace(FormatNumber(txt_tutardepartman.Text, 2, TriState.True, TriState.False, TriState.False), ",", ".") & ",0," & anlikdoviz & ")")
         logla(Me.Name & " " & sonuc)
     End Sub
 
     Private Sub Button40_Click(sender As Object, e As EventArgs) Handles Button40.Click
-        sonuc = __KodCalistir("evrak_satirsatiskdv(KDV 1,"",1,1," & Replace(FormatNumber(txt_tutardepartman.Text, 2), ",", ".") & ",0," & anlikdoviz & ")")
+        sonuc = __KodCalistir("evrak_satirsatiskdv(KDV 1,"",1,1," & Replace(FormatNumber(txt_tutardepartman.Text, 2, TriState.True, TriState.False, TriState.False), ",", ".") & ",0," & anlikdoviz & ")")
         logla(Me.Name & " " & sonuc)
     End Sub
 
     Private Sub Button41_Click(sender As Object, e As EventArgs) Handles Button41.Click
-        sonuc = __KodCalistir("evrak_satirsatiskdv(KDV 10,"",1,10," & Replace(FormatNumber(txt_tutardepartman.Text, 2), ",", ".") & ",0," & anlikdoviz & ")")
+        sonuc = __KodCalistir("evrak_satirsatiskdv(KDV 10,"",1,10," & Replace(FormatNumber(txt_tutardepartman.Text, 2, TriState.True, TriState.False, TriState.False), ",", ".") & ",0," & anlikdoviz & ")")
         logla(Me.Name & " " & sonuc)
     End Sub
 
     Private Sub Button42_Click(sender As Object, e As EventArgs) Handles Button42.Click
-        sonuc = __KodCalistir("evrak_satirsatiskdv(KDV 20,"",1,20," & Replace(FormatNumber(txt_tutardepartman.Text, 2), ",", ".") & ",0," & anlikdoviz & ")")
+        sonuc = __KodCalistir("evrak_satirsatiskdv(KDV 20,"",1,20," & Replace(FormatNumber(txt_tutardepartman.Text, 2, TriState.True, TriState.False, TriState.False), ",", ".") & ",0," & anlikdoviz & ")")
         logla(Me.Name & " " & sonuc)
     End Sub
     Private Sub Button43_Click(sender As Object, e As EventArgs) Handles Button43.Click
-        sonuc = __KodCalistir("evrak_satirsatiskdv(KDV 20,"",1,20," & Replace(FormatNumber(txt_tutardepartman.Text, 2), ",", ".") & ",0," & anlikdoviz & ")")
+        sonuc = __KodCalistir("evrak_satirsatiskdv(KDV 20,"",1,20," & Replace(FormatNumber(txt_tutardepartman.Text, 2, TriState.True, TriState.False, TriState.False), ",", ".") & ",0," & anlikdoviz & ")")
         logla(Me.Name & " " & sonuc)
     End Sub
     Private Sub Button44_Click(sender As Object, e As EventArgs) Handles Button44.Click
@@ -304,9 +303,9 @@ Partial Public Class Frm_Test
         logla(Me.Name & " " & sonuc)
     End Sub
     Private Sub Button47_Click(sender As Object, e As EventArgs) Handles Button47.Click
-        ' The amount text is inserted unconverted, so it must already use a dot decimal. A comma
-        ' would split it into two arguments.
-        sonuc = __KodCalistir("tip_kasagiris(" & txt_tutarodeme.Text & ")")
+        ' A decimal comma in the amount is sent as a dot, since a comma would split it into two
+        ' arguments.
+        sonuc = __KodCalistir("tip_kasagiris(" & Replace(txt_tutarodeme.Text, ",", ".") & ")")
         logla(Me.Name & " " & sonuc)
     End Sub
 
@@ -363,8 +362,8 @@ Partial Public Class Frm_Test
     End Sub
 
     Private Sub Button52_Click(sender As Object, e As EventArgs) Handles Button52.Click
-        ' Same rule as cash in: txt_tutarodeme must hold a dot decimal.
-        sonuc = __KodCalistir("tip_kasacikis(" & txt_tutarodeme.Text & ")")
+        ' Same rule as cash in: a decimal comma is sent as a dot.
+        sonuc = __KodCalistir("tip_kasacikis(" & Replace(txt_tutarodeme.Text, ",", ".") & ")")
         logla(Me.Name & " " & sonuc)
 
     End Sub

@@ -129,15 +129,18 @@ Public Class OKC_Token
     Public Overrides Function getzno() As String
         If cihazbagli = False Then
             Return "Cihaz Bağlantısı Sağlanmalı"
+        ElseIf belgebilgisi Is Nothing Then
+            ' belgebilgisi is set only when a receipt result arrives; before that there is no number.
+            Return "Belge Bilgisi Alınmadı"
         End If
-        ' belgebilgisi is set only when a receipt result arrives. Before that, this reads an unset
-        ' object.
         Return belgebilgisi.zNo
     End Function
 
     Public Overrides Function getfisno() As String
         If cihazbagli = False Then
             Return "Cihaz Bağlantısı Sağlanmalı"
+        ElseIf belgebilgisi Is Nothing Then
+            Return "Belge Bilgisi Alınmadı"
         End If
         Return belgebilgisi.receiptNo
     End Function
@@ -293,7 +296,7 @@ Public Class OKC_Token
         musteri2.taxID = vdtcno
         musteri2.name = isim
         sepet.customerInfo = musteri2
-        sepet.taxFreeAmount = tutar * 100
+        sepet.taxFreeAmount = Double.Parse(tutar, Globalization.CultureInfo.InvariantCulture) * 100
 
         Return "0"
 
@@ -335,7 +338,7 @@ Public Class OKC_Token
         musteritah.name = isim
         sepet.infoReceiptInfo = bilgifisibilgitah
         sepet.customerInfo = musteritah
-        sepet.taxFreeAmount = tutar * 100
+        sepet.taxFreeAmount = Double.Parse(tutar, Globalization.CultureInfo.InvariantCulture) * 100
         Return "0"
     End Function
 
@@ -419,12 +422,12 @@ Public Class OKC_Token
             Return "Cihaz Bağlantısı Sağlanmalı"
         ElseIf (sepet Is Nothing) Then
             Return "Belge Başlatılmamış"
-        ElseIf (sepet.calculatePrice() + (tutar * 100)) > 990000 Then
+        ElseIf (sepet.calculatePrice() + (Double.Parse(tutar, Globalization.CultureInfo.InvariantCulture) * 100)) > 990000 Then
 
             Return "Fiş Limiti Aşıldı"
         ElseIf sepet.items.Count > 59 Then
             Return "Satır Sayısı Aşıldı"
-        ElseIf (deps((departman) - 1).limit <> 0 And (((tutar * 100) > deps((departman) - 1).limit))) Then
+        ElseIf (deps((departman) - 1).limit <> 0 And (((Double.Parse(tutar, Globalization.CultureInfo.InvariantCulture) * 100) > deps((departman) - 1).limit))) Then
 
             Return "Departman Limiti Aşıldı"
         Else
@@ -435,12 +438,12 @@ Public Class OKC_Token
                 .barcode = "",
                 .name = isim,
                 .pluNo = 0,
-                .price = tutar * 100,
+                .price = Double.Parse(tutar, Globalization.CultureInfo.InvariantCulture) * 100,
                 .sectionNo = Val(departman),
                 .taxPercent = deps((departman) - 1).kdvorani * 100,
                 .vatID = deps(departman - 1).kdvid,
                 .unit = IIf(tartilabilir, "Kilogram", "Adet"),
-                .quantity = miktar * 1000
+                .quantity = Double.Parse(miktar, Globalization.CultureInfo.InvariantCulture) * 1000
                 })
             Return "0"
         End If
@@ -449,6 +452,8 @@ Public Class OKC_Token
     Public Overrides Function evrak_sepetyazdir() As String
         If cihazbagli = False Then
             Return "Cihaz Bağlantısı Sağlanmalı"
+        ElseIf sepet Is Nothing Then
+            Return "Belge Başlatılmamış"
         Else
             ' Cleared before sending so the wait loop below only reacts to a result for this
             ' basket.
@@ -461,7 +466,7 @@ Public Class OKC_Token
                 ' thread.
                 For k = 0 To 10800
                     System.Threading.Thread.Sleep(10)
-                    If belgebilgisi Is Nothing Then
+                    If belgebilgisi Is Nothing AndAlso odemesonuc <> "" Then
                         'belge bilgisi sıfırlandı ise ödeme sonucunuda bildir
 
                         Return odemesonuc
@@ -554,7 +559,7 @@ Public Class OKC_Token
         ' Amount is in hundredths. Installments, bank or company id and currency are not used
         ' here. The type code comes from the odeme_ wrapper.
         sepet.paymentItems.Add(New TokenDLL.PaymentItem() With {
-            .amount = tutar * 100,
+            .amount = Double.Parse(tutar, Globalization.CultureInfo.InvariantCulture) * 100,
             .type = odemetipi
             })
 
@@ -627,9 +632,11 @@ Public Class OKC_Token
         If (okcmodel = "X30") Then
             Return "YOK"
         ElseIf (okcmodel = "300TR") Then
+            If sepet Is Nothing Then Return "Belge Başlatılmamış"
             sepet.isVoid = True
+            Return sepetgonder(sepet)
         End If
-
+        Return "YOK"
     End Function
 
     Public Overrides Function programlama_fislimityaz(tutar As String) As String
@@ -764,7 +771,6 @@ Public Class OKC_Token
                 ' and the wait loop in evrak_sepetyazdir read this latest receipt. A parse failure
                 ' sets "ERROR", which the wait loop returns.
                 Dim odemesonucu As TokenDLL.ReceiptInfo = _ReceiptInfoFromJson(v2)
-                odemesonuc = v2
 
                 If odemesonucu.status = 0 Then
                     If sepet.paymentItems.Count > 0 Then
