@@ -52,6 +52,32 @@ Public Class PosJobTests
     End Sub
 
     <Xunit.Fact>
+    Public Sub EJReports_ByZNumbersAndByDates_FindTheDaysReceipt()
+        Run(Pos.Messages.vd())
+        Run(Pos.Messages.vm(), "SU", "", "1", "1", "5", "", "0", "0", "0")
+        Xunit.Assert.Equal("0", Run(Pos.Messages.vx(), "5", "0", "", "", ""))
+        Xunit.Assert.Equal("OK", Run(Pos.Messages.wh(), "1", "2", "0"))
+        Dim today As String = Now.ToString("yyyy-MM-dd")
+        Xunit.Assert.Equal("OK", Run(Pos.Messages.wk(), today, today, "0"))
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub SaleWithBillInfo_TakesAnElevenDigitPersonalNumber()
+        Xunit.Assert.Equal("OK", Run(Pos.Messages.vf(), "ALI VELI", "ADRES", "12345678901", "VD", "1"))
+        Xunit.Assert.Equal("OK", Run(Pos.Messages.vm(), "SU", "", "1", "1", "5", "", "0", "0", "0"))
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub CardPayment_WhoseStatusNeverEnds_GivesUpAfterThePaymentTimeout()
+        Run(Pos.Messages.vd())
+        ' A second begin fails and leaves its status as the receipt ID, which the device does not know.
+        Xunit.Assert.Equal("A receipt is already open", Run(Pos.Messages.vd()))
+        Dim pay As Task(Of String) = Task.Run(Function() Run(Pos.Messages.vy(), "10", "0", "0", "0", "", "", ""))
+        Xunit.Assert.True(pay.Wait(TimeSpan.FromSeconds(150)))
+        Xunit.Assert.Equal(Pos.Messages.xk(), pay.Result)
+    End Sub
+
+    <Xunit.Fact>
     Public Sub Void_DropsTheOpenReceiptSoTheNextOneCanStart()
         Run(Pos.Messages.vd())
         Run(Pos.Messages.vm(), "SU", "", "1", "1", "5", "", "0", "0", "0")
@@ -77,6 +103,8 @@ Public Class PosJobTests
         Dim px As String = Pos.Messages.px()
         Xunit.Assert.Equal("OK", Run(Pos.Messages.wt(), "3|x|GIDA|100~"))
         Dim rows() As String = Run(Pos.Messages.ws()).Split(New String() {Pos.Messages.rc()}, StringSplitOptions.None)
+        ' The device has four sections programmed; each row ends with rc.
+        Xunit.Assert.Equal(5, rows.Length)
         Xunit.Assert.Equal(Pos.Messages.sn() & String.Join(px, "3", "20", "GIDA", "100", "False"), rows(0))
         Xunit.Assert.Equal(String.Join(px, "1", "1", "DEPARTMAN 2", "0", "False"), rows(1))
         Xunit.Assert.Equal(String.Join(px, "0", "1", "10", "20", "0", "0", "0", "0"), Run(Pos.Messages.wr()))
@@ -87,7 +115,14 @@ Public Class PosJobTests
     Public Sub HeaderLines_WrittenThenRead_ComeBackFromTheFirstLine()
         ' "wo" & "ut" holds "ou" with the stand-in table, so Pos2 cannot parse this one: call its target.
         Xunit.Assert.Equal("OK", Pos.Pos2.CashRegister.SetHeaderLines("A", "B", "C", "D", "E", "F", "G", "H", "I", "J"))
-        Xunit.Assert.Equal(String.Join(Pos.Messages.px(), "A", "B", "C", "D", "E", "F", "G", "H"), Run(Pos.Messages.vc()))
+        Xunit.Assert.Equal(String.Join(Pos.Messages.px(), "A", "B", "C", "D", "E", "F", "G", "H", "I", "J"), Run(Pos.Messages.vc()))
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub CurrencyList_LoadedIntoTheCombo_SelectsTL()
+        Dim f As Pos.SalesForm = Pos.Forms2.af()
+        f.LoadCurrencyList(Cmd(Pos.Messages.wl()), f.CurrencyCombo)
+        Xunit.Assert.Equal("TL", f.CurrencyCombo.SelectedValue)
     End Sub
 
     <Xunit.Fact>

@@ -24,6 +24,10 @@ Public Class OkcTerminal
     ''' Passed to waitForDevicePaired in Connect as its wait limit.
     ''' </summary>
     Const MAX_CONNECTION_DURATION As Integer = 90
+    ''' <summary>
+    ''' Passed to setPaymentTimeout in Connect; MakePayment polls a card payment's status no longer.
+    ''' </summary>
+    Const PAYMENT_TIMEOUT As Integer = 120
     Dim kdvs As VatsTable
 
 #End Region
@@ -49,7 +53,7 @@ Public Class OkcTerminal
         GMP3Protocol.startService()
         cevap = controller.strerror(controller.waitForDevicePaired(MAX_CONNECTION_DURATION)).ToString
 
-        MsgBox(controller.setPaymentTimeout(120))
+        MsgBox(controller.setPaymentTimeout(PAYMENT_TIMEOUT))
         Return cevap
     End Function
     Public Overrides Function PrintCenteredLine(EKU_Tuketim_Frmtrii_Sistem_No As String, Kapatacag_Gun_Tarihi As String) As String
@@ -149,11 +153,12 @@ Public Class OkcTerminal
     End Function
 
     ''' <summary>
-    ''' The same argument is the admin login value and the new cashier password. The admin login
-    ''' status is not checked before setCashier runs.
+    ''' Logs in as admin with Pos2.yoneticisifre, as PrintDailyZReport does; a failed login is
+    ''' returned and the password is not changed.
     ''' </summary>
     Public Function SetCashier(yasifre As Object, y_ayenisifre As Object) As Object
-        controller.strerror(controller.loginAdmin(CInt(y_ayenisifre)))
+        Dim adminStatus As ARStatus = controller.loginAdmin(CInt(Pos2.yoneticisifre))
+        If adminStatus <> CType(0, ARStatus) Then Return controller.strerror(adminStatus)
         Return controller.strerror(controller.setCashier(CType(CInt(yasifre), CashierID), Messages.xf(), CStr(y_ayenisifre), CashierStatus.CASHIER_PASSWORD_CHANGE))
     End Function
     ''' <summary>
@@ -167,16 +172,16 @@ Public Class OkcTerminal
         Return Messages.cw()
     End Function
     ''' <summary>
-    ''' The tax number goes through CInt. Anything above 2,147,483,647, such as an 11-digit number,
-    ''' throws OverflowException after the receipt is already open. Only the basket-creation status
-    ''' is returned; the billInfoReceipt status is discarded.
+    ''' The tax number is passed on as text, as collectionInfoReceipt takes it, so an 11-digit
+    ''' personal number fits. Only the basket-creation status is returned; the billInfoReceipt
+    ''' status is discarded.
     ''' </summary>
     Public Overrides Function SaleWithBillInfo(MusteriAd_Soyad_UnvaniBilgi As String, MusteriAdres As String, MusteriVergiNo_TC_VergiNo As String, MusteriVergiDairesi As String, F_Tipi As String) As String
         receiptID = controller.beginSaleReceipt()
         If (receiptID < 0) Then
             Return controller.strerror(CType(receiptID, ARStatus)).ToString
         End If
-        controller.strerror(controller.billInfoReceipt(MusteriAd_Soyad_UnvaniBilgi, MusteriAdres, CInt(MusteriVergiNo_TC_VergiNo))).ToString()
+        controller.strerror(controller.billInfoReceipt(MusteriAd_Soyad_UnvaniBilgi, MusteriAdres, MusteriVergiNo_TC_VergiNo)).ToString()
         Return controller.strerror(controller.createBasketWithDiscount(receiptID))
     End Function
 
@@ -347,8 +352,8 @@ Public Class OkcTerminal
     End Function
 
     ''' <summary>
-    ''' Each field is read after .Date, so the minutes and hour passed are always 0. Dates are
-    ''' parsed with the current culture.
+    ''' Each field is read after .Date, so the start is 00:00 of its day; the end is 23:59 of its
+    ''' day, so that day's records are in the report. Dates are parsed with the current culture.
     ''' </summary>
     Public Overrides Function PrintEJReportByDates(Baslangic_Tarihi As String, Bitis_Tarihi As String, Rapor_Tipi As String) As String
         Dim ejDateStart As EJReportDate, ejDateEnd As EJReportDate
@@ -372,10 +377,10 @@ Public Class OkcTerminal
         Dim year = dt.Year
         ejDateStart = New EJReportDate(minutes, hour, day, month, year)
         dt = Convert.ToDateTime(Bitis_Tarihi.ToString())
-        dt = dt.Date
+        dt = dt.Date.AddDays(1).AddMinutes(-1)
         Dim minute1 = dt.Minute
         dt = Convert.ToDateTime(Bitis_Tarihi.ToString())
-        dt = dt.Date
+        dt = dt.Date.AddDays(1).AddMinutes(-1)
         Dim hour1 = dt.Hour
         dt = Convert.ToDateTime(Bitis_Tarihi.ToString())
         dt = dt.Date
@@ -403,9 +408,9 @@ Public Class OkcTerminal
 
     Public Overrides Function PrintEJReportByZNo(Baslangic_Z_No As String, Bitis_Z_No As String, Bilgi_Tipi As String) As String
         Dim report_mode = EJReportMode.FULL_REPORT
-        ' Bitis_Z_No fills the second and third arguments, and Baslangic_Z_No the fourth and
-        ' fifth. PrintEJReportByZReceiptNo uses a different layout.
-        Return controller.strerror(controller.printEJReportBetweenZReceiptNo(report_mode, CInt(Bitis_Z_No), CInt(Bitis_Z_No), CInt(Baslangic_Z_No), CInt(Baslangic_Z_No))).ToString
+        ' Baslangic_Z_No fills the second and third arguments, and Bitis_Z_No the fourth and
+        ' fifth, as in PrintEJReportByZReceiptNo.
+        Return controller.strerror(controller.printEJReportBetweenZReceiptNo(report_mode, CInt(Baslangic_Z_No), CInt(Baslangic_Z_No), CInt(Bitis_Z_No), CInt(Bitis_Z_No))).ToString
     End Function
 
     Public Overrides Function PrintPastFiscalReportByDates(Baslangic_Tarihi As String, Bitis_Tarihi As String) As String
@@ -488,14 +493,15 @@ Public Class OkcTerminal
                                Return Messages.ye() + CStr(CInt(status))
                            End If
                        End Function
-            result = controller.strerror(controller.paymentItemCreditDetailed(Messages.xi(), currency, receiptID, callback, CDbl(Tutar), CType(0, BankOperatorId)))
+            result = controller.strerror(controller.paymentItemCreditDetailed(Messages.xi(), currency, receiptID, callback, CDbl(Tutar), bankOperator))
             ' xj() means the payment did not start, so no polling is done.
             If result = Messages.xj() Then
                 Return result
             End If
-            ' Polls about every 100 ms. The loop exits only on status 5 (the LCD screen is closed
-            ' and the result returned), 3 (returns xk()) or 4 (returns the device description).
-            ' Any other status keeps it polling indefinitely.
+            ' Polls about every 100 ms. The loop exits on status 5 (the LCD screen is closed and
+            ' the result returned), 3 (returns xk()) or 4 (returns the device description). With
+            ' none of these within PAYMENT_TIMEOUT seconds it returns xk(), as for status 3.
+            Dim waitUntil As DateTime = Now.AddSeconds(PAYMENT_TIMEOUT)
             Do
                 Thread.Sleep(100)
                 Dim statusInfo As New ReceiptStatus()
@@ -511,7 +517,8 @@ Public Class OkcTerminal
                     Return statusInfo.descr
                 End If
                 Thread.Sleep(1)
-            Loop
+            Loop While Now < waitUntil
+            Return Messages.xk()
         ElseIf OdemeTipi = Messages.xl() Then
             If controller IsNot Nothing Then
                 result = CStr(controller.paymentItemDetailed(Messages.xl(), CType(5, PaymentType), currency, receiptID, payDetails, CDbl(Tutar), CType(0, BankOperatorId)))
@@ -524,7 +531,9 @@ Public Class OkcTerminal
                     Return result
                 End If
                 ' Polls once a second. Statuses 5, 3 and 4 all return the same result, and only 5
-                ' closes the LCD screen.
+                ' closes the LCD screen. With none of these within PAYMENT_TIMEOUT seconds it returns
+                ' xk(), as the card branch does.
+                Dim waitUntil As DateTime = Now.AddSeconds(PAYMENT_TIMEOUT)
                 Do
                     Thread.Sleep(1000)
                     Dim foodStatusInfo As New ReceiptStatus()
@@ -541,7 +550,8 @@ Public Class OkcTerminal
                         Return result
                     End If
                     Thread.Sleep(1)
-                Loop
+                Loop While Now < waitUntil
+                Return Messages.xk()
             End If
         ElseIf OdemeTipi = Messages.xo() Then
             If controller IsNot Nothing Then
@@ -552,7 +562,7 @@ Public Class OkcTerminal
         End If
 
         ' Only the cash, third and fifth branches reach this point. The card and food-card
-        ' branches return from inside their loops.
+        ' branches return inside or right after their loops.
         If payDetails.is_payment_completed Then
             If CBool(Pos2.sepetsatis) Then
                 controller.strerror(controller.clearBasketWithDiscount(receiptID))
@@ -564,8 +574,8 @@ Public Class OkcTerminal
 
     End Function
     ''' <summary>
-    ''' Rows are numbered by list position, not by operator ID. An error status is returned only if
-    ''' the list has entries; an empty list returns an empty string even on failure.
+    ''' Rows are numbered by list position, not by operator ID. An error status is returned as it
+    ''' came; an empty list read without error returns an empty string.
     ''' </summary>
     Public Overrides Function GetBankList() As String
         Dim cardList As New List(Of OperatorIdBankPair)
@@ -582,6 +592,7 @@ Public Class OkcTerminal
 
             End If
         Next
+        If cardList.Count = 0 And Not ((cevap = Messages.cw()) Or (cevap = Messages.wx())) Then Return cevap
         Return returnBanks
     End Function
     Public Overrides Function GetFoodBankList() As String
@@ -612,7 +623,7 @@ Public Class OkcTerminal
 
         Try
             indice = 0
-            Do
+            Do While indice < tmp.section_count
                 For kdvindex = 0 To vat.vat_count - 1
                     If tmp.section(indice).vatId = kdvindex + 1 Then
                         kdvindice = kdvindex
@@ -627,7 +638,7 @@ Public Class OkcTerminal
                 depslist = depslist & Pos2.deps(indice).kdvid & Messages.px() & Pos2.deps(indice).kdvorani & Messages.px() & Pos2.deps(indice).isim & Messages.px() & Pos2.deps(indice).limit & Messages.px() & Pos2.deps(indice).IsFood & Messages.rc()
 
                 indice = indice + 1
-            Loop While indice <= 7
+            Loop
 
             Return depslist
 
@@ -775,15 +786,15 @@ Public Class OkcTerminal
         Return CStr(controller.setReceiptLimit(limit))
     End Function
     Public Overrides Function GetHeaderLines() As String
-        Dim lines(7) As String
+        Dim lines(9) As String
         Dim i As Integer = 0
-        For i = 0 To 7
+        For i = 0 To 9
             Dim header As New HeaderInfo()
             ' cevap keeps only the status of the last line read.
             cevap = controller.getHeaderLine(i, header)
             lines(i) = header.descr
         Next
-        Return Replace(lines(0) + Messages.px() + lines(1) + Messages.px() + lines(2) + Messages.px() + lines(3) + Messages.px() + lines(4) + Messages.px() + lines(5) + Messages.px() + lines(6) + Messages.px() + lines(7), Messages.xd(), Messages.sn(), , , CompareMethod.Binary)
+        Return Replace(lines(0) + Messages.px() + lines(1) + Messages.px() + lines(2) + Messages.px() + lines(3) + Messages.px() + lines(4) + Messages.px() + lines(5) + Messages.px() + lines(6) + Messages.px() + lines(7) + Messages.px() + lines(8) + Messages.px() + lines(9), Messages.xd(), Messages.sn(), , , CompareMethod.Binary)
     End Function
     Public Overrides Function SetCurrencyRates(Kur1 As String, Kur2 As String, Kur3 As String) As String
         ' Sets currency IDs 1 to 3 in order. Only the raw code of the third call is returned.
@@ -805,6 +816,7 @@ Public Class OkcTerminal
         cevap = controller.setHeaderLine(6, Baslik_Satiri_7, CType(1, HeaderStyle))
         cevap = controller.setHeaderLine(7, Baslik_Satiri_8, CType(1, HeaderStyle))
         cevap = controller.setHeaderLine(8, Baslik_Satiri_9, CType(1, HeaderStyle))
+        cevap = controller.setHeaderLine(9, Baslik_Satiri_10, CType(1, HeaderStyle))
         Return controller.strerror(CType(CInt(cevap), ARStatus))
     End Function
     Public Overrides Function GetVersionInfo() As String

@@ -156,7 +156,7 @@ Public Class SalesForm
         If ret <> "EVET" Then
             Pos2.LogRecord(ret)
         Else
-            Pos2.LogRecord("1555" & FormatNumber(1.555, 2))
+            Pos2.LogRecord("3" & FormatNumber(DepartmentAmountBox.Text, 2))
             Pos2.indirim.tutar = 0
         End If
     End Sub
@@ -249,7 +249,7 @@ Public Class SalesForm
         If cevap <> "EVET" Then
             Pos2.LogRecord(cevap)
         Else
-            Pos2.LogRecord(BankCombo.SelectedItem & " Mod Seçilmiştir")
+            Pos2.LogRecord(BankCombo.GetItemText(BankCombo.SelectedItem) & " Mod Seçilmiştir")
         End If
 
     End Sub
@@ -295,13 +295,14 @@ Public Class SalesForm
         tercih.Clear()
         ' Bound first so the box still offers TL if the reply cannot be parsed. Under late binding
         ' the key becomes the string "949", so a device entry with code 949 stops the loop as a
-        ' duplicate.
+        ' duplicate. The members are named before the data source is set, so the
+        ' SelectedIndexChanged that binding raises already reads the value.
         tercih.Add(949, "TL")
         cmb.DataSource = Nothing
         cmb.Items.Clear()
-        cmb.DataSource = New BindingSource(tercih, Nothing)
         cmb.DisplayMember = "key"
         cmb.ValueMember = "value"
+        cmb.DataSource = New BindingSource(tercih, Nothing)
         Try
             ' The upper bound is the part count minus one. For "h,A,B" the array is 0..2, slots 1
             ' and 2 are filled, and slot 0 stays default.
@@ -321,9 +322,9 @@ Public Class SalesForm
         ' Rebinding is needed because the dictionary changed after the first binding.
         cmb.DataSource = Nothing
         cmb.Items.Clear()
-        cmb.DataSource = New BindingSource(tercih, Nothing)
         cmb.DisplayMember = "key"
         cmb.ValueMember = "value"
+        cmb.DataSource = New BindingSource(tercih, Nothing)
     End Sub
 
     Private Sub Button36_Click(sender As Object, e As EventArgs) Handles Button36.Click

@@ -45,7 +45,8 @@ Namespace Arcelik.Okc.External
 
         Public Sub New(serial As String)
             Me.serial = serial
-            For i As Integer = 0 To 7
+            ' A new device has one section programmed for each VAT rate; the other slots stay empty.
+            For i As Integer = 0 To vatCount - 1
                 sections(i).descr = "DEPARTMAN " & (i + 1)
                 sections(i).vatId = 1 + (i Mod vatCount)
             Next
@@ -131,7 +132,7 @@ Namespace Arcelik.Okc.External
             printout.Add("RECEIPT " & receiptNo & " Z " & zNo)
             Return receiptHandle
         End Function
-        Public Function billInfoReceipt(name As String, address As String, taxNo As Integer) As ARStatus
+        Public Function billInfoReceipt(name As String, address As String, taxNo As String) As ARStatus
             Return SetCustomer(name & " " & address & " " & taxNo)
         End Function
         Public Function e_BillInfoReceipt(name As String, dispatch As dispatchSelection) As ARStatus
@@ -243,6 +244,7 @@ Namespace Arcelik.Okc.External
             Return Pay(label, currency, id, amount, details)
         End Function
         Public Function queryReceiptStatus(id As Integer, ByRef state As ReceiptStatus) As ARStatus
+            If id <> receiptHandle Then Return Status(WRONG_RECEIPT)
             state = lastStatus
             Return ARStatus.OK
         End Function
@@ -324,7 +326,7 @@ Namespace Arcelik.Okc.External
         Public Function getSectionsTable(ByRef table As SectionsTable) As ARStatus
             If Not paired Then Return Status(NOT_PAIRED)
             table.section = CType(sections.Clone(), SectionInfo())
-            table.section_count = sections.Length
+            table.section_count = Array.FindLastIndex(sections, Function(s) s.descr IsNot Nothing) + 1
             Return ARStatus.OK
         End Function
         ''' <summary>Section 1 to 8; vatId is 1-based in the VAT table.</summary>
@@ -437,7 +439,7 @@ Namespace Arcelik.Okc.External
             Return ARStatus.OK
         End Function
         Private Function EJ(entries As List(Of JournalEntry), valid As Boolean) As ARStatus
-            If Not valid Then Return Status(INVALID_VALUE)
+            If Not valid OrElse entries.Count = 0 Then Return Status(INVALID_VALUE)
             Dim s As ARStatus = Report("EKU " & entries.Count & " FIS")
             If s = ARStatus.OK Then entries.ForEach(Sub(e) printout.Add("Z " & e.z & " FIS " & e.no & " " & e.total.ToString("0.00")))
             Return s
