@@ -530,9 +530,9 @@ Public Class OkcTerminal
                 If result = Messages.xj() Then
                     Return result
                 End If
-                ' Polls once a second. Statuses 5, 3 and 4 all return the same result, and only 5
-                ' closes the LCD screen. With none of these within PAYMENT_TIMEOUT seconds it returns
-                ' xk(), as the card branch does.
+                ' Polls once a second. As in the card branch, status 5 closes the LCD screen and
+                ' returns the result, 3 returns xk() and 4 the device description. With none of these
+                ' within PAYMENT_TIMEOUT seconds it returns xk().
                 Dim waitUntil As DateTime = Now.AddSeconds(PAYMENT_TIMEOUT)
                 Do
                     Thread.Sleep(1000)
@@ -544,10 +544,10 @@ Public Class OkcTerminal
                         Return result
                     End If
                     If foodStatusInfo.statusCode = 3 Then
-                        Return result
+                        Return Messages.xk()
                     End If
                     If foodStatusInfo.statusCode = 4 Then
-                        Return result
+                        Return foodStatusInfo.descr
                     End If
                     Thread.Sleep(1)
                 Loop While Now < waitUntil
