@@ -90,6 +90,39 @@ Public Class DateCalculatorsTests
     End Sub
 
     <Fact>
+    Public Sub VatSale_WithFewerThanTwelveDepartmentsAndNoMatchingRateIsRefused()
+        Dim adlar = DeviceLink.DeptNames
+        Try
+            Kasa()
+            DeviceLink.DeptNames = adlar.Take(3).ToArray()
+            Calistir("programlama_departmanlistesi()")
+            Assert.Equal(3, Mitatec.deps.Length)
+            Calistir("tip_fis()")
+            Assert.Equal(Localization.Messages.afv(), Calistir("evrak_satirsatiskdv(PEYNIR,,1,99,10.00,0,949)"))
+        Finally
+            DeviceLink.DeptNames = adlar
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Dispatch_AfhTakesTheHandleOfTheDevicesOpenTransaction()
+        Kasa()
+        Calistir("tip_fis()")
+        ' A second driver (each form's Load installs one) meets the receipt the first one opened.
+        Dim ikinci As New CashRegisterClient
+        ikinci.DispatchCommand(Localization.Messages.afh())
+        Assert.Equal(DeviceLink.Handle, ikinci.TransactionHandle)
+    End Sub
+
+    <Fact>
+    Public Sub Dispatch_AgiStartsATransactionAndKeepsItsHandle()
+        Dim k = Kasa()
+        Assert.Equal(Localization.Messages.agi(), k.DispatchCommand(Localization.Messages.agi()))
+        Assert.NotEqual(0UL, DeviceLink.Handle)
+        Assert.Equal(DeviceLink.Handle, k.TransactionHandle)
+    End Sub
+
+    <Fact>
     Public Sub Listener_RepliesWithTheDispatchersAnswerAndSurvivesAnEarlyClose()
         Dim f As New DateCalculators.MainForm
         Dim alan = GetType(DateCalculators.MainForm).GetField("listener", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)

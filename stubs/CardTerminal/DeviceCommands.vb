@@ -29,10 +29,9 @@ Namespace DateCalculators
             Return 0
         End Function
 
-        ''' <summary>Reads the amount paid so far on the open transaction.</summary>
+        ''' <summary>Reads item what of the device (7: the handle of its open transaction, 0 if none).</summary>
         Public Function QueryDeviceStatus(i As UInteger, h As ULong, ByRef value As ULong, what As ULong, reserved As ULong, t As Integer) As UInteger
-            If Not IsOpen(h) Then Return ERR_NO_TRANSACTION
-            value = CULng(Paid())
+            value = Handle
             Return 0
         End Function
 

@@ -270,7 +270,7 @@ Namespace DateCalculators
         Public Function ExecuteCommand(i As UInteger, ByRef count As Integer, ByRef total As Integer, table As Object, max As Integer) As UInteger
             Dim arr As Array = table
             Dim et As Type = arr.GetType().GetElementType()
-            Dim n As Integer = If(et.Name = "ProductItem", 12, VatRates.Length)
+            Dim n As Integer = If(et.Name = "ProductItem", DeptNames.Length, VatRates.Length)
             count = Math.Min(Math.Min(n, max), arr.Length)
             total = n
             For k As Integer = 0 To count - 1

@@ -16,29 +16,29 @@ Namespace DateCalculators
             ' Departments are tried in index order, so when two share a rate the lower index
             ' always wins. id must equal the whole-number rate that programlama_departmanlistesi stores, e.g.
             ' "18".
-            If id = ExchangeService.deps(0).kdvorani Then
+            If ExchangeService.deps.Length > 0 AndAlso id = ExchangeService.deps(0).kdvorani Then
                 deptNo = 0
-            ElseIf id = ExchangeService.deps(1).kdvorani Then
+            ElseIf ExchangeService.deps.Length > 1 AndAlso id = ExchangeService.deps(1).kdvorani Then
                 deptNo = 1
-            ElseIf id = ExchangeService.deps(2).kdvorani Then
+            ElseIf ExchangeService.deps.Length > 2 AndAlso id = ExchangeService.deps(2).kdvorani Then
                 deptNo = 2
-            ElseIf id = ExchangeService.deps(3).kdvorani Then
+            ElseIf ExchangeService.deps.Length > 3 AndAlso id = ExchangeService.deps(3).kdvorani Then
                 deptNo = 3
-            ElseIf id = ExchangeService.deps(4).kdvorani Then
+            ElseIf ExchangeService.deps.Length > 4 AndAlso id = ExchangeService.deps(4).kdvorani Then
                 deptNo = 4
-            ElseIf id = ExchangeService.deps(5).kdvorani Then
+            ElseIf ExchangeService.deps.Length > 5 AndAlso id = ExchangeService.deps(5).kdvorani Then
                 deptNo = 5
-            ElseIf id = ExchangeService.deps(6).kdvorani Then
+            ElseIf ExchangeService.deps.Length > 6 AndAlso id = ExchangeService.deps(6).kdvorani Then
                 deptNo = 6
-            ElseIf id = ExchangeService.deps(7).kdvorani Then
+            ElseIf ExchangeService.deps.Length > 7 AndAlso id = ExchangeService.deps(7).kdvorani Then
                 deptNo = 7
-            ElseIf id = ExchangeService.deps(8).kdvorani Then
+            ElseIf ExchangeService.deps.Length > 8 AndAlso id = ExchangeService.deps(8).kdvorani Then
                 deptNo = 8
-            ElseIf id = ExchangeService.deps(9).kdvorani Then
+            ElseIf ExchangeService.deps.Length > 9 AndAlso id = ExchangeService.deps(9).kdvorani Then
                 deptNo = 9
-            ElseIf id = ExchangeService.deps(10).kdvorani Then
+            ElseIf ExchangeService.deps.Length > 10 AndAlso id = ExchangeService.deps(10).kdvorani Then
                 deptNo = 10
-            ElseIf id = ExchangeService.deps(11).kdvorani Then
+            ElseIf ExchangeService.deps.Length > 11 AndAlso id = ExchangeService.deps(11).kdvorani Then
                 deptNo = 11
             Else
                 Return Messages.afv()
@@ -88,8 +88,8 @@ Namespace DateCalculators
                     ElseIf (ExchangeService.sonuc = Messages.afm() And PluSatışStokBulunamadı < 3) Then
                         PluSatışStokBulunamadı += 1
                     ElseIf (ExchangeService.sonuc = Messages.afm() And PluSatışStokBulunamadı >= 3) Then
-                        ExchangeService.sonuc = Messages.afn()
                         evrak_belgeiptal()
+                        ExchangeService.sonuc = Messages.afn()
                         Exit While
                     ElseIf ExchangeService.sonuc = Messages.afj() Then
                         yazarkasabagla(ExchangeService.okcbaglanti_tip, ExchangeService.okcbaglanti_adres, ExchangeService.okcbaglanti_serino, ExchangeService.sepetsatis, ExchangeService.yoneticisifre)

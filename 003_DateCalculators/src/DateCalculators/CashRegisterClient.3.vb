@@ -252,7 +252,7 @@ IptalHata:
                     Dim rec As New ReceiptData
 
                     durum = DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CurRes, 7UL, 0UL, 10000)
-                    TransactionHandle = ResolveTransactionHandle(CurrentInterface)
+                    TransactionHandle = CurRes
                     islemSonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), rec, 10000)
 
                     islem = Messages.jl()
@@ -265,13 +265,14 @@ IptalHata:
                 Dim yeniHandle As ULong = 0
                 ResetTransactionState()
                 durum = DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), yeniHandle, 7UL, 0UL, 10000)
-                TransactionHandle = ResolveTransactionHandle(CurrentInterface)
+                TransactionHandle = yeniHandle
                 If ResolveTransactionHandle(CurrentInterface) = 0 Then
                     islem = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), rec, 10000)
                 Else
                     Dim handle As ULong
-                    Dim uniqueId As Byte()
+                    Dim uniqueId As Byte() = {255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255}
                     durum = DeviceCommands.QueryDeviceStatus(CurrentInterface, handle, 0, uniqueId, uniqueId.Length, Nothing, 0, Nothing, 0, 10000)
+                    TransactionHandle = handle
                 End If
 
             ElseIf islem = Messages.afj() Then

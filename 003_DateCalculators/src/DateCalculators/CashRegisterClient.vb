@@ -391,8 +391,8 @@ Partial Public Class CashRegisterClient
                     retryCount = retryCount + 1
                 Else
                     If sonuc = Messages.afm() And retryCount >= 3 Then
-                        sonuc = Messages.afn()
                         evrak_belgeiptal()
+                        sonuc = Messages.afn()
                         Exit Do
                     Else
                         If sonuc = Messages.afj() Then
