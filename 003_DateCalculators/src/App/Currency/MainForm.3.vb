@@ -57,6 +57,7 @@ Partial Public Class MainForm
         ' With no entries, both combos keep their previous items and binding.
         If entries.Count = 0 Then Exit Sub
 
+        primaryCombo.DataSource = Nothing
         primaryCombo.Items.Clear()
         ' A BindingSource over a Dictionary lists KeyValuePair items. DisplayMember and
         ' ValueMember name properties of those pairs.
@@ -66,6 +67,7 @@ Partial Public Class MainForm
 
         If secondaryCombo IsNot Nothing Then
             Try
+                secondaryCombo.DataSource = Nothing
                 secondaryCombo.Items.Clear()
                 secondaryCombo.DataSource = New BindingSource(entries, Nothing)
                 secondaryCombo.DisplayMember = Localization.Messages.wm()
