@@ -295,6 +295,7 @@ Namespace DateCalculators
                     Next
                     sonuc = DeviceLink.ExecuteCommand(CurrentInterface, uygulamaSayisi, bulunan, uygulamalar, CUShort(8))
                     If sonuc <> 0 Then
+                        Return _hatakodlari(CStr(sonuc))
                     Else
                         If bulunan = 0 Then Return Messages.afx()
                         ' A positive tutar is sent in hundredths, like the other payment types.
@@ -361,8 +362,7 @@ Namespace DateCalculators
                 Case Else
                     Return Messages.afz()
             End Select
-            ' Reached only when the application query in the code-8 case fails, since that case
-            ' then leaves the Select without returning.
+            ' Every case returns, so this is not reached.
             Return Messages.xn()
         End Function
 

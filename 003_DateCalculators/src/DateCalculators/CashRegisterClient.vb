@@ -39,8 +39,9 @@ Partial Public Class CashRegisterClient
         ' The format from Messages.aey() is read by position: two characters at offsets 0, 3 and 6
         ' for the date and at 9, 12 and 15 for the time, skipping one character between fields. A
         ' format shorter than 17 characters makes Substring throw.
-        Dim date1 As String = Now.ToString(DateTimeFormat).Substring(0, 2) & Now.ToString(DateTimeFormat).Substring(3, 2) & Now.ToString(DateTimeFormat).Substring(6, 2)
-        Dim time1 As String = Now.ToString(DateTimeFormat).Substring(9, 2) & Now.ToString(DateTimeFormat).Substring(12, 2) & Now.ToString(DateTimeFormat).Substring(15, 2)
+        Dim simdi As String = Now.ToString(DateTimeFormat)
+        Dim date1 As String = simdi.Substring(0, 2) & simdi.Substring(3, 2) & simdi.Substring(6, 2)
+        Dim time1 As String = simdi.Substring(9, 2) & simdi.Substring(12, 2) & simdi.Substring(15, 2)
         iYazarKasaIdIcinKonfigurasyon.szExternalDeviceBrand = Messages.aez()
         iYazarKasaIdIcinKonfigurasyon.szExternalDeviceModel = Messages.afa()
         iYazarKasaIdIcinKonfigurasyon.szExternalDeviceSerialNumber = Messages.afb()

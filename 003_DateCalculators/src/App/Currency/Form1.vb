@@ -59,7 +59,7 @@ Partial Public Class MainForm
             ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yg())
             ' If the reply has fewer than ten fields, indexing throws at the first missing one.
             ' Boxes set before that point keep the new text, the rest keep their old text, and the
-            ' exception is dropped.
+            ' exception is logged.
             TitleTextBox1.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(0)
             TitleTextBox2.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(1)
             TitleTextBox3.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(2)
@@ -71,6 +71,7 @@ Partial Public Class MainForm
             RegistryNoTextBox.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(8)
             ReportTextBox.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(9)
         Catch ex As Exception
+            ExchangeService.logla(Name + Localization.Messages.vd() + ex.Message)
 
         End Try
 
@@ -165,7 +166,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub SendTextRequest(sender As Object, e As EventArgs) Handles Button46.Click
-        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yr() + Message1Box.Text + Localization.Messages.vh())
+        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yr() + Replace(Message1Box.Text, Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vh())
         ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
     End Sub
 

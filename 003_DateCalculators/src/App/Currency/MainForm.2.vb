@@ -26,15 +26,14 @@ Partial Public Class MainForm
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
     Private Sub SendConvertedQuote(sender As Object, e As EventArgs) Handles ActionButton4.Click
-        ' vf() also joins the fields, so any vf() inside the amount is replaced with vg(). If it
-        ' were left in, it would split the amount into extra fields. The message boxes are sent
-        ' unchanged.
+        ' vf() also joins the fields, so any vf() inside the amount or a message box is replaced
+        ' with vg(). If it were left in, it would split the value into extra fields.
         sonuc = __KodCalistir(Localization.Messages.ve() &
                        Replace(PaymentAmountBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vf() &
                        anlikdoviz & Localization.Messages.vf() &
-                       Message1Box.Text & Localization.Messages.vf() &
-                       Message2Box.Text & Localization.Messages.vf() &
-                       Message3Box.Text & Localization.Messages.vh())
+                       Replace(Message1Box.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vf() &
+                       Replace(Message2Box.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vf() &
+                       Replace(Message3Box.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vh())
 
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
@@ -80,16 +79,16 @@ Partial Public Class MainForm
     Private Sub SendSelectedCurrencyQuote(sender As Object, e As EventArgs) Handles ActionButton10.Click
         ' With nothing selected, SelectedValue is Nothing, which & turns into an empty field.
         sonuc = __KodCalistir(Localization.Messages.vp() & Replace(PaymentAmountBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vq() & BankPaymentComboBox.SelectedValue & Localization.Messages.vf() & anlikdoviz & Localization.Messages.vf() &
-                       Message1Box.Text & Localization.Messages.vf() &
-                       Message2Box.Text & Localization.Messages.vf() &
-                       Message3Box.Text & Localization.Messages.vh())
+                       Replace(Message1Box.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vf() &
+                       Replace(Message2Box.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vf() &
+                       Replace(Message3Box.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vh())
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
     Private Sub SendSelectedRateQuote(sender As Object, e As EventArgs) Handles ActionButton37.Click
         sonuc = __KodCalistir(Localization.Messages.vr() & Replace(PaymentAmountBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vf() & MealCardPaymentComboBox.SelectedValue & Localization.Messages.vf() & anlikdoviz & Localization.Messages.vf() &
-                       Message1Box.Text & Localization.Messages.vf() &
-                       Message2Box.Text & Localization.Messages.vf() &
-                       Message3Box.Text & Localization.Messages.vh())
+                       Replace(Message1Box.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vf() &
+                       Replace(Message2Box.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vf() &
+                       Replace(Message3Box.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vh())
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
 
@@ -149,15 +148,15 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub SendAmountDependentQuote(sender As Object, e As EventArgs) Handles Button68.Click
-        ' Val reads only a leading number with a period as decimal point. An empty box, plain text
-        ' or "0,50" all give 0, so the handler stops here before anything is sent.
-        If Val(PaymentAmountBox.Text) = 0 Then
+        ' The amount is read in the current culture. An empty box, plain text or a zero amount
+        ' stops the handler here before anything is sent.
+        If Not IsNumeric(PaymentAmountBox.Text) OrElse CDbl(PaymentAmountBox.Text) = 0 Then
             logla(Name & Localization.Messages.wd())
             Exit Sub
         End If
         Label13.Text = Localization.Messages.ki()
         Application.DoEvents()
-        sonuc = __KodCalistir(Localization.Messages.we() & CustomerPlateTextBox.Text & Localization.Messages.vf() & IdNumberTextBox.Text & Localization.Messages.vf() & PaymentAmountBox.Text & Localization.Messages.vh())
+        sonuc = __KodCalistir(Localization.Messages.we() & CustomerPlateTextBox.Text & Localization.Messages.vf() & IdNumberTextBox.Text & Localization.Messages.vf() & Replace(PaymentAmountBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vh())
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
 
@@ -197,8 +196,8 @@ Partial Public Class MainForm
         cmbox.DataSource = New BindingSource(sozluk, Nothing)
         cmbox.DisplayMember = Localization.Messages.wm()
         cmbox.ValueMember = Localization.Messages.wn()
-        ' Any exception ends parsing silently. The combo then lists the seed entry and any records
-        ' added before the failure.
+        ' Any exception ends parsing and is logged. The combo then lists the seed entry and any
+        ' records added before the failure.
         Try
             ' The array gets one slot per part of the reply, but the loop starts at 1, so slot 0
             ' and the part before the first wo() are never filled. A reply that splits into 3
@@ -218,6 +217,7 @@ Partial Public Class MainForm
                 sozluk.Add(kurs(kontrol).kod, kurs(kontrol).sembol)
             Next
         Catch ex As Exception
+            logla(Name & Localization.Messages.vd() & ex.Message)
         End Try
         ' Rebound after parsing so the combo shows the codes added to sozluk in the loop, not just
         ' the seed entry.
@@ -231,7 +231,7 @@ Partial Public Class MainForm
     Private Sub SendComboQuote(sender As Object, e As EventArgs) Handles ActionButton7.Click
         ' PaymentComboBox sends its display text, not SelectedValue as the bank and meal card
         ' combos do.
-        sonuc = __KodCalistir(Localization.Messages.wq() & PaymentComboBox.Text & Localization.Messages.wr() & Replace(PaymentAmountBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vf() & anlikdoviz & Localization.Messages.vf() & Message1Box.Text & Localization.Messages.vf() & Message2Box.Text & Localization.Messages.vf() & Message3Box.Text & Localization.Messages.vh())
+        sonuc = __KodCalistir(Localization.Messages.wq() & PaymentComboBox.Text & Localization.Messages.wr() & Replace(PaymentAmountBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vf() & anlikdoviz & Localization.Messages.vf() & Replace(Message1Box.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vf() & Replace(Message2Box.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vf() & Replace(Message3Box.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vh())
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
     Private Sub OKCSetAutoRefreshHistory(sender As Object, e As EventArgs) Handles Button24.Click

@@ -93,9 +93,10 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub PromptAndSendValue(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton36.Click
-        ' InputBox returns an empty string when cancelled, and that empty value is still sent
-        ' between xf() and vh().
-        sonuc = __KodCalistir(Localization.Messages.xf() & InputBox(Localization.Messages.xg(), Localization.Messages.xh(), 0) & Localization.Messages.vh())
+        ' InputBox returns an empty string when cancelled; then nothing is sent.
+        Dim deger As String = InputBox(Localization.Messages.xg(), Localization.Messages.xh(), 0)
+        If deger = "" Then Exit Sub
+        sonuc = __KodCalistir(Localization.Messages.xf() & deger & Localization.Messages.vh())
         logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
 
@@ -246,9 +247,8 @@ Partial Public Class MainForm
 
             Dim payload = Localization.Messages.xn()
             Try
-                ' Every slot of deps is written, including the empty last slot left by
-                ' LoadSettings. Fields go out in the order kdvid, kdvorani, isim, limit, yemek,
-                ' which is the order LoadSettings reads back.
+                ' Every slot of deps is written. Fields go out in the order kdvid, kdvorani, isim,
+                ' limit, yemek, which is the order LoadSettings reads back.
                 For i As Integer = 0 To deps.Length - 1
                     payload &= deps(i).kdvid & Localization.Messages.wp() & deps(i).kdvorani & Localization.Messages.wp() & deps(i).isim & Localization.Messages.wp() & deps(i).limit & Localization.Messages.wp() & deps(i).yemek & Localization.Messages.wo()
                 Next
@@ -276,11 +276,10 @@ Partial Public Class MainForm
         ' the current deps and controls as they are.
         If _device_array.Length = 1 Then Exit Sub
 
-        ' ReDim without Preserve clears deps and makes one slot per segment. The loop below fills
-        ' only up to Length - 2, so the slot after the last separator stays default. For example,
-        ' 12 records plus a trailing separator give 13 segments: slots 0 to 11 are filled and slot
-        ' 12 is left empty.
-        ReDim deps(_device_array.Length - 1)
+        ' ReDim without Preserve clears deps and makes one slot per record. Each record ends with
+        ' the separator, so 12 records give 13 segments, the last one empty: slots 0 to 11 are
+        ' filled from the first 12.
+        ReDim deps(_device_array.Length - 2)
 
         For i As Integer = 0 To _device_array.Length - 2
 
