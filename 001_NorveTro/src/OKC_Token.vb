@@ -771,6 +771,7 @@ Public Class OKC_Token
                 ' and the wait loop in evrak_sepetyazdir read this latest receipt. A parse failure
                 ' sets "ERROR", which the wait loop returns.
                 Dim odemesonucu As TokenDLL.ReceiptInfo = _ReceiptInfoFromJson(v2)
+                odemesonuc = v2
 
                 If odemesonucu.status = 0 Then
                     If sepet.paymentItems.Count > 0 Then
