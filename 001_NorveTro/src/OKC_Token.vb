@@ -758,7 +758,7 @@ Public Class OKC_Token
 
     Public Sub _serialInCallback(ByVal type As Integer, <MarshalAs(UnmanagedType.BStr)> ByVal value As String)
         ' Works on a separate copy of the marshalled BSTR.
-        Dim v2 As String = String.Copy(value)
+        Dim cevap As String = String.Copy(value)
 
         ' Type 9 means the basket was not processed, and type 3 carries receipt JSON. Any other
         ' type is reported as its number.
@@ -770,8 +770,8 @@ Public Class OKC_Token
                 ' _ReceiptInfoFromJson also stores the result in belgebilgisi, so getzno, getfisno
                 ' and the wait loop in evrak_sepetyazdir read this latest receipt. A parse failure
                 ' sets "ERROR", which the wait loop returns.
-                Dim odemesonucu As TokenDLL.ReceiptInfo = _ReceiptInfoFromJson(v2)
-                odemesonuc = v2
+                Dim odemesonucu As TokenDLL.ReceiptInfo = _ReceiptInfoFromJson(cevap)
+                odemesonuc = cevap
 
                 If odemesonucu.status = 0 Then
                     If sepet.paymentItems.Count > 0 Then
@@ -807,13 +807,13 @@ Public Class OKC_Token
     End Sub
 
     Public Sub _serialInCallbacktaskkk(ByVal type As Integer, <MarshalAs(UnmanagedType.BStr)> ByVal value As String)
-        Dim v2 As String = String.Copy(value)
+        Dim cevap As String = String.Copy(value)
         If type = 9 Then
             odemesonuc = "Sepet POS tarafından işlenemedi lütfen POS uygulamasının açık olduğuna emin olup tekrar deneyiniz!"
 
         ElseIf type = 3 Then
             Try
-                Dim odemesonucu As TokenDLL.ReceiptInfo = _ReceiptInfoFromJson(v2)
+                Dim odemesonucu As TokenDLL.ReceiptInfo = _ReceiptInfoFromJson(cevap)
                 odemesonuc = odemesonucu.message
 
                 If odemesonucu.status = 0 Then
@@ -853,11 +853,11 @@ Public Class OKC_Token
         ' The state is updated on a pool thread, so the value returned below is the state before
         ' this notification. yazarkasabagla polls the shared flag to see the change.
         Task.Run(Sub()
-                     Dim v2 As String = String.Copy(id)
+                     Dim seri As String = String.Copy(id)
                      Mitatec.cihazbaglistr = String.Copy(isConnected.ToString())
-                     okcseri = v2
+                     okcseri = seri
                      If isConnected = True Then
-                         Console.WriteLine(v2)
+                         Console.WriteLine(seri)
                          Mitatec.logla("Cihaz Bağlı")
                          cihazbagli = True
                          ' The serial callback is registered again on every connect notification.
