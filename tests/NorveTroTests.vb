@@ -17,7 +17,7 @@ Public MustInherit Class SabitKultur
 End Class
 
 ''' <summary>
-''' Part 001's jobs as the program joins them: text commands through Mitatec.__KodCalistir to the
+''' NorveTro's jobs as the program joins them: text commands through Mitatec.__KodCalistir to the
 ''' Token driver OKC_Token, on the Token device stand-in. Each test starts a new driver and connects.
 ''' </summary>
 <Collection("Mitatec")>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Plain layout for Frm_Test, whose designer code did not come with it. Every declared control is
+''' Plain layout for Frm_Test. Every declared control is
 ''' created on its tab page (page membership follows the declarations) by a FlowLayoutPanel per page;
 ''' "|" ends a row. A button shows the command its handler sends, a label the name of the field after
 ''' it, a check box its own name.
