@@ -141,18 +141,18 @@ Partial Public Class Frm_Test
         Dim kdvlistesi As String = __KodCalistir("programlama_kdvlistesi()")
         ' Each record ends with "~", so the split leaves an empty last element: 12 records give 13
         ' elements, and only the first Length - 1 are parsed.
-        Dim deps0 As String() = __KodCalistir("programlama_departmanlistesi()").Split("~")
+        Dim kayitlar As String() = __KodCalistir("programlama_departmanlistesi()").Split("~")
         ' One element means the reply held no "~". deps and the form then keep whatever they held
         ' before.
-        If deps0.Length = 1 Then Exit Sub
+        If kayitlar.Length = 1 Then Exit Sub
         ' One slot per record.
-        ReDim deps(deps0.Length - 2)
-        For i As Integer = 0 To deps0.Length - 2
-            deps(i).kdvid = deps0(i).Split("|")(0)
-            deps(i).kdvorani = deps0(i).Split("|")(1)
-            deps(i).isim = deps0(i).Split("|")(2)
-            deps(i).limit = deps0(i).Split("|")(3)
-            deps(i).yemek = deps0(i).Split("|")(4)
+        ReDim deps(kayitlar.Length - 2)
+        For i As Integer = 0 To kayitlar.Length - 2
+            deps(i).kdvid = kayitlar(i).Split("|")(0)
+            deps(i).kdvorani = kayitlar(i).Split("|")(1)
+            deps(i).isim = kayitlar(i).Split("|")(2)
+            deps(i).limit = kayitlar(i).Split("|")(3)
+            deps(i).yemek = kayitlar(i).Split("|")(4)
         Next
 
         txt_dep1.Text = deps(0).isim
