@@ -120,7 +120,7 @@ Public Class PosJobTests
 
     <Xunit.Fact>
     Public Sub CurrencyList_LoadedIntoTheCombo_SelectsTL()
-        Dim f As Pos.SalesForm = Pos.Forms2.af()
+        Dim f As Pos.SalesForm = Pos.DefaultForms.SalesScreen()
         f.LoadCurrencyList(Cmd(Pos.Messages.wl()), f.CurrencyCombo)
         Xunit.Assert.Equal("TL", f.CurrencyCombo.SelectedValue)
     End Sub
@@ -142,10 +142,10 @@ Public Class PosJobTests
 
     <Xunit.Fact>
     Public Sub LogMessage_AddsEachLineOnceToEachFormList()
-        Dim a As Integer = Pos.Forms2.af().LogList.Items.Count, g As Integer = Pos.Forms2.ag().ListBox1.Items.Count
+        Dim a As Integer = Pos.DefaultForms.SalesScreen().LogList.Items.Count, g As Integer = Pos.DefaultForms.Gmp3TestScreen().ListBox1.Items.Count
         Pos.Pos2.LogMessage("x")
-        Xunit.Assert.Equal(a + 1, Pos.Forms2.af().LogList.Items.Count)
-        Xunit.Assert.Equal(g + 1, Pos.Forms2.ag().ListBox1.Items.Count)
+        Xunit.Assert.Equal(a + 1, Pos.DefaultForms.SalesScreen().LogList.Items.Count)
+        Xunit.Assert.Equal(g + 1, Pos.DefaultForms.Gmp3TestScreen().ListBox1.Items.Count)
     End Sub
 End Class
 

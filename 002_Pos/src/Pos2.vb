@@ -57,16 +57,16 @@ Module Pos2
     Sub Main(args As String())
         Application.EnableVisualStyles()
         Try
-            ' With no arguments, args(0) throws and the catch opens Forms2.af(). If the first
-            ' argument matches neither value, no form runs and the process exits.
+            ' With no arguments, args(0) throws and the catch opens DefaultForms.SalesScreen(). If
+            ' the first argument matches neither value, no form runs and the process exits.
             If (args(0) = Messages.uh()) Then
-                Application.Run(Forms2.ae())
+                Application.Run(DefaultForms.OperatorConsole())
             ElseIf (args(0) = Messages.jc()) Then
-                Application.Run(Forms2.ag())
+                Application.Run(DefaultForms.Gmp3TestScreen())
             End If
         Catch ex As Exception
             ' Exceptions thrown while either form above is running also end up here.
-            Application.Run(Forms2.af())
+            Application.Run(DefaultForms.SalesScreen())
         End Try
     End Sub
     Function GetStatus() As Object
@@ -87,8 +87,8 @@ Module Pos2
     End Function
 
     Sub LogMessage(message As String)
-        Forms2.ag().ListBox1.Items.Add(message)
-        Forms2.af().LogList.Items.Add(message)
+        DefaultForms.Gmp3TestScreen().ListBox1.Items.Add(message)
+        DefaultForms.SalesScreen().LogList.Items.Add(message)
         ' The file is opened in append mode and its name comes from the current date in invariant
         ' culture, so each day gets its own file regardless of regional settings.
         Dim sw As New IO.StreamWriter(Messages.uj() + Now.ToString(Messages.uk(), Globalization.CultureInfo.InvariantCulture) + Messages.ul(), True)
@@ -108,8 +108,8 @@ Module Pos2
     End Sub
 
     Sub LogRecord(message As String)
-        Forms2.ag().ListBox1.Items.Add(message)
-        Forms2.af().LogList.Items.Add(message)
+        DefaultForms.Gmp3TestScreen().ListBox1.Items.Add(message)
+        DefaultForms.SalesScreen().LogList.Items.Add(message)
         ' This writes to a separate file prefix from LogMessage but uses the same daily date
         ' pattern. Every record ends with a line break.
         Dim sw As New IO.StreamWriter(Messages.uo() & Now.ToString(Messages.uk(), Globalization.CultureInfo.InvariantCulture) + Messages.ul(), True)
