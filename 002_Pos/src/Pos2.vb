@@ -201,28 +201,24 @@ Module Pos2
             Next
         Next
 
-        Dim crcBytes() As Byte = BitConverter.GetBytes(crc)
-        Array.Reverse(crcBytes)
-
-
         Return crc
     End Function
 
-    Function ComputeChecksum(bytes As Byte(), start As Integer, dat As Byte) As Byte
+    Function ComputeChecksum(bytes As Byte(), start As Integer, len As Byte) As Byte
         If ((bytes Is Nothing) OrElse (bytes.Length = 0)) Then
             Return 0
         End If
 
-        If (dat < 0) Then
+        If (len < 0) Then
             Return 0
         End If
 
-        ' A start of 0 means "the last dat bytes". For example, 10 bytes with dat 4 gives start 6.
+        ' A start of 0 means "the last len bytes". For example, 10 bytes with len 4 gives start 6.
         If start = 0 Then
-            start = bytes.Length - dat
+            start = bytes.Length - len
         End If
 
-        Dim fin As Integer = start + dat
+        Dim fin As Integer = start + len
         ' Out-of-range input also returns 0, which is also a valid checksum whenever the bytes sum
         ' to a multiple of 256.
         If (fin > bytes.Length) Then
@@ -262,8 +258,7 @@ Module Pos2
             Dim sourceEncoding As System.Text.Encoding = System.Text.Encoding.UTF8
 
             Dim utfBytes() As Byte = sourceEncoding.GetBytes(text)
-            Dim isoBytes() As Byte = System.Text.Encoding.Convert(sourceEncoding, targetEncoding, utfBytes)
-            Return isoBytes
+            Return System.Text.Encoding.Convert(sourceEncoding, targetEncoding, utfBytes)
         Else
             Return Nothing
         End If
@@ -311,11 +306,11 @@ Module Pos2
 
     Function IsValidPort(port As Integer) As Boolean
         Dim result As Boolean = True
-        Dim sur As String = port.ToString
+        Dim portText As String = port.ToString
         Dim res As Integer
-        If (Object.Equals(sur, Messages.sn())) Then
+        If (Object.Equals(portText, Messages.sn())) Then
             result = False
-        ElseIf (Not Integer.TryParse(sur, res)) Then
+        ElseIf (Not Integer.TryParse(portText, res)) Then
             result = False
         ElseIf (port < 1024 OrElse port > 65535) Then
             result = False
@@ -328,16 +323,15 @@ Module Pos2
 
     Function ExecuteCommand(command As String) As String
         Dim logText As String = command
-        Dim commandName As String = command.Split(New String() {Messages.ut()}, StringSplitOptions.None)(0)
+        Dim islemadi As String = command.Split(New String() {Messages.ut()}, StringSplitOptions.None)(0)
         ' Only the name is logged for these two commands, which keeps their arguments, including
         ' the password stored below, out of the screen and file logs.
-        If (commandName = Messages.uu() Or commandName = Messages.wu()) Then
-            logText = commandName
+        If (islemadi = Messages.uu() Or islemadi = Messages.wu()) Then
+            logText = islemadi
         End If
         LogMessage(Messages.us() + logText)
         Application.DoEvents()
         Dim result As String
-        Dim islemadi As String = command.Split(New String() {Messages.ut()}, StringSplitOptions.None)(0)
         ' Arguments are the text before Messages.ou(), after the first name separator, split on
         ' Messages.os(). A command with no name separator throws here before any dispatch.
         Dim degerler() As String = command.Split(New String() {Messages.ou()}, StringSplitOptions.None)(0).Split(New String() {Messages.ut()}, StringSplitOptions.None)(1).Split(New String() {Messages.os()}, StringSplitOptions.None)
@@ -456,7 +450,7 @@ Module Pos2
         ElseIf (islemadi = Messages.wt()) Then
             result = CashRegister.SetSectionTable(degerler(0))
         ElseIf (islemadi = Messages.wu()) Then
-            result = CashRegister.LoginCashier(degerler(0), degerler(1)).ToString
+            result = CashRegister.LoginCashier(degerler(0), degerler(1))
         ElseIf (islemadi = Messages.wv()) Then
             result = CashRegister.GetSuccessMessage()
         Else
