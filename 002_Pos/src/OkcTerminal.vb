@@ -39,7 +39,7 @@ Public Class OkcTerminal
     Dim cevap As String = Messages.sn()
     Public Sub New()
     End Sub
-#Region "IBarkod Interface"
+#Region "ICashRegister"
 
     ''' <summary>
     ''' Device and port must be registered and the service started before waiting for pairing. The
@@ -51,7 +51,7 @@ Public Class OkcTerminal
         GMP3Protocol.addDevice(Gonderici_Eku_No)
         GMP3Protocol.addSerialPort(E_COM_Port)
         GMP3Protocol.startService()
-        cevap = controller.strerror(controller.waitForDevicePaired(MAX_CONNECTION_DURATION)).ToString
+        cevap = controller.strerror(controller.waitForDevicePaired(MAX_CONNECTION_DURATION))
 
         MsgBox(controller.setPaymentTimeout(PAYMENT_TIMEOUT))
         Return cevap
@@ -62,8 +62,8 @@ Public Class OkcTerminal
         ' gives 6.5 → 6. Text over 24 chars gets no padding but is still sent in full.
         Dim charbegin As Integer = (24 - Mid(EKU_Tuketim_Frmtrii_Sistem_No, 1, 24).Length) / 2
         ' The raw integer code from printInfoLines is returned, not strerror text.
-        Dim str As Integer = controller.printInfoLines(InfoLineLocation.INFOLINE_CENTER, InfoLineStyle.INFOLINE_NORMAL, Space(charbegin) + EKU_Tuketim_Frmtrii_Sistem_No)
-        Return str
+        Dim code As Integer = controller.printInfoLines(InfoLineLocation.INFOLINE_CENTER, InfoLineStyle.INFOLINE_NORMAL, Space(charbegin) + EKU_Tuketim_Frmtrii_Sistem_No)
+        Return code
     End Function
 
 
@@ -128,7 +128,7 @@ Public Class OkcTerminal
     ''' </summary>
     Public Function GetNetLibVersion()
         Dim sonuc As String = Messages.sn()
-        controller.strerror(controller.getNETLibVersion(sonuc)).ToString()
+        controller.strerror(controller.getNETLibVersion(sonuc))
         Return sonuc
     End Function
     Public Function GetOkcSoftwareVersion()
@@ -137,7 +137,7 @@ Public Class OkcTerminal
         Return version
     End Function
     Public Function GetAppVersion()
-        Return Application.ProductVersion.ToString()
+        Return Application.ProductVersion
     End Function
     ''' <summary>
     ''' Uses SUBTOTAL_VAT, while FinishBasketSubtotal uses SUBTOTAL_PAYMENT.
@@ -156,10 +156,10 @@ Public Class OkcTerminal
     ''' Logs in as admin with Pos2.yoneticisifre, as PrintDailyZReport does; a failed login is
     ''' returned and the password is not changed.
     ''' </summary>
-    Public Function SetCashier(yasifre As Object, y_ayenisifre As Object) As Object
+    Public Function SetCashier(kasiyer As Object, yenisifre As Object) As Object
         Dim adminStatus As ARStatus = controller.loginAdmin(CInt(Pos2.yoneticisifre))
-        If adminStatus <> CType(0, ARStatus) Then Return controller.strerror(adminStatus)
-        Return controller.strerror(controller.setCashier(CType(CInt(yasifre), CashierID), Messages.xf(), CStr(y_ayenisifre), CashierStatus.CASHIER_PASSWORD_CHANGE))
+        If adminStatus <> ARStatus.OK Then Return controller.strerror(adminStatus)
+        Return controller.strerror(controller.setCashier(CType(CInt(kasiyer), CashierID), Messages.xf(), CStr(yenisifre), CashierStatus.CASHIER_PASSWORD_CHANGE))
     End Function
     ''' <summary>
     ''' A negative receiptID is a status code and is translated. It still stays in receiptID.
@@ -167,7 +167,7 @@ Public Class OkcTerminal
     Public Overrides Function BeginSale() As String
         receiptID = controller.beginSaleReceipt()
         If (receiptID < 0) Then
-            Return controller.strerror(CType(receiptID, ARStatus)).ToString
+            Return controller.strerror(CType(receiptID, ARStatus))
         End If
         Return Messages.cw()
     End Function
@@ -179,9 +179,9 @@ Public Class OkcTerminal
     Public Overrides Function SaleWithBillInfo(MusteriAd_Soyad_UnvaniBilgi As String, MusteriAdres As String, MusteriVergiNo_TC_VergiNo As String, MusteriVergiDairesi As String, F_Tipi As String) As String
         receiptID = controller.beginSaleReceipt()
         If (receiptID < 0) Then
-            Return controller.strerror(CType(receiptID, ARStatus)).ToString
+            Return controller.strerror(CType(receiptID, ARStatus))
         End If
-        controller.strerror(controller.billInfoReceipt(MusteriAd_Soyad_UnvaniBilgi, MusteriAdres, MusteriVergiNo_TC_VergiNo)).ToString()
+        controller.strerror(controller.billInfoReceipt(MusteriAd_Soyad_UnvaniBilgi, MusteriAdres, MusteriVergiNo_TC_VergiNo))
         Return controller.strerror(controller.createBasketWithDiscount(receiptID))
     End Function
 
@@ -192,9 +192,9 @@ Public Class OkcTerminal
 
         receiptID = controller.beginSaleReceipt()
         If (receiptID < 0) Then
-            Return controller.strerror(CType(receiptID, ARStatus)).ToString
+            Return controller.strerror(CType(receiptID, ARStatus))
         End If
-        controller.strerror(controller.e_BillInfoReceipt(MusteriAd_Soyad_UnvaniBilgi, dispatchSelection.SendBoth)).ToString()
+        controller.strerror(controller.e_BillInfoReceipt(MusteriAd_Soyad_UnvaniBilgi, dispatchSelection.SendBoth))
         Return controller.strerror(controller.createBasketWithDiscount(receiptID))
     End Function
     ''' <summary>
@@ -204,9 +204,9 @@ Public Class OkcTerminal
     Public Overrides Function ArchiveInfoReceipt(MusteriAd_Soyad_UnvaniBilgi As String, MusteriAdres As String, MusteriVergiNo_TC_VergiNo As String, MusteriVergiDairesi As String, F_Tipi As String) As String
         receiptID = controller.beginSaleReceipt()
         If (receiptID < 0) Then
-            Return controller.strerror(CType(receiptID, ARStatus)).ToString
+            Return controller.strerror(CType(receiptID, ARStatus))
         End If
-        controller.strerror(controller.e_ArchiveInfoReceipt(MusteriAd_Soyad_UnvaniBilgi, dispatchSelection.SendBoth)).ToString()
+        controller.strerror(controller.e_ArchiveInfoReceipt(MusteriAd_Soyad_UnvaniBilgi, dispatchSelection.SendBoth))
         Return controller.strerror(controller.createBasketWithDiscount(receiptID))
     End Function
 
@@ -217,7 +217,7 @@ Public Class OkcTerminal
     Public Overrides Function AdvanceInfoReceipt(FaturaFisiNo As String, FaturaFisiTarihi As String, OdemeTutari As String) As String
         receiptID = controller.beginSaleReceipt()
         If (receiptID < 0) Then
-            Return controller.strerror(CType(receiptID, ARStatus)).ToString
+            Return controller.strerror(CType(receiptID, ARStatus))
         End If
         Return controller.strerror(controller.advanceInfoReceipt(FaturaFisiTarihi, FaturaFisiNo, CDbl(OdemeTutari)))
     End Function
@@ -229,7 +229,7 @@ Public Class OkcTerminal
         Dim bill_date As DateTime = CDate(Fatura_Giris_Tarihi)
         receiptID = controller.beginSaleReceipt()
         If (receiptID < 0) Then
-            Return controller.strerror(CType(receiptID, ARStatus)).ToString
+            Return controller.strerror(CType(receiptID, ARStatus))
         End If
         Return controller.strerror(controller.collectionInfoReceipt(MusteriAd_Soyad_UnvaniBilgi, MusteriAdres, CDbl(Tahsilat_Tutari), MusteriVergiNo_TC_VergiNo, New BillDate(bill_date.Date.Day, bill_date.Date.Month, bill_date.Date.Year)))
     End Function
@@ -246,7 +246,7 @@ Public Class OkcTerminal
 
 
         Dim get_subtotal As Double
-        controller.strerror(controller.receiptSubtotal(receiptID, get_subtotal, SubtotalType.SUBTOTAL_PAYMENT)).ToString()
+        controller.strerror(controller.receiptSubtotal(receiptID, get_subtotal, SubtotalType.SUBTOTAL_PAYMENT))
 
         If (get_subtotal = 0.0) Then
             controller.strerror(controller.closeLcdInfoScreen())
@@ -261,9 +261,9 @@ Public Class OkcTerminal
     Public Overrides Function CancelReceipt() As String
         Dim str
         If Not CBool(Pos2.sepetsatis) Then
-            str = controller.strerror(controller.printReceiptVoid()).ToString
+            str = controller.strerror(controller.printReceiptVoid())
         Else
-            str = controller.strerror(controller.clearBasketWithDiscount(receiptID)).ToString
+            str = controller.strerror(controller.clearBasketWithDiscount(receiptID))
         End If
 
         controller.strerror(controller.closeLcdInfoScreen())
@@ -283,13 +283,13 @@ Public Class OkcTerminal
             ' The fifth argument, which carries the VAT rate in AddItemByVat, is 0.0 here. The
             ' item is identified by section Depno instead.
             saleItem = New Item(ProductName, 0, CDbl(ProductPrice), CInt(Depno), 0.0, CDbl(ProductQuantity), Messages.sn(), 0)
-            str = controller.strerror(controller.printProductItem(saleItem)).ToString
+            str = controller.strerror(controller.printProductItem(saleItem))
         Else
             Dim item_with_discount As ItemWithDiscount
             ' Val yields 0 for a non-numeric IsSaleDiscount, so discount type 0 is used. CDbl on
             ' Indi throws if it is empty.
             item_with_discount = New ItemWithDiscount(ProductName, 0, CDbl(ProductPrice), CInt(Depno), CType(Val(IsSaleDiscount), DiscountType), CDbl(Indi), 0.0, CDbl(ProductQuantity), Messages.sn(), 0)
-            str = controller.strerror(controller.addItem2BasketWithDiscount(receiptID, item_with_discount)).ToString
+            str = controller.strerror(controller.addItem2BasketWithDiscount(receiptID, item_with_discount))
             controller.printProductItems(receiptID)
 
         End If
@@ -312,11 +312,11 @@ Public Class OkcTerminal
         If Not CBool(Pos2.sepetsatis) Then
             Dim item1 As Item
             item1 = New Item(ProductName, 0, CDbl(ProductPrice), SectionID.DEFAULT, CDbl(VatRate), CDbl(ProductQuantity), Messages.sn(), 0)
-            Return controller.strerror(controller.printProductItemByVat(item1, receiptID)).ToString
+            Return controller.strerror(controller.printProductItemByVat(item1, receiptID))
         Else
             Dim item2 As Item
             item2 = New Item(ProductName, 0, CDbl(ProductPrice), SectionID.DEFAULT, CDbl(VatRate), CDbl(ProductQuantity), Messages.sn(), 0)
-            Return controller.strerror(controller.addItem2BasketByVat(receiptID, item2)).ToString
+            Return controller.strerror(controller.addItem2BasketByVat(receiptID, item2))
         End If
     End Function
 
@@ -341,14 +341,14 @@ Public Class OkcTerminal
     End Function
 
     Public Overrides Function PrintDailyXReport() As String
-        Return controller.strerror(controller.printDailyXReport).ToString
+        Return controller.strerror(controller.printDailyXReport)
     End Function
 
     Public Overrides Function PrintDailyZReport() As String
         ' The Z report is preceded by an admin login with Pos2.yoneticisifre. CInt throws if that
         ' value is not numeric, and the login status is not checked.
         controller.strerror(controller.loginAdmin(CInt(Pos2.yoneticisifre)))
-        Return controller.strerror(controller.printDailyZReport).ToString
+        Return controller.strerror(controller.printDailyZReport)
     End Function
 
     ''' <summary>
@@ -396,21 +396,21 @@ Public Class OkcTerminal
         ' Only FULL_REPORT is ever requested. Rapor_Tipi does not affect the mode.
         report_mode = EJReportMode.FULL_REPORT
 
-        Return controller.strerror(controller.printfEJReportBetweenDates(report_mode, ejDateStart, ejDateEnd)).ToString
+        Return controller.strerror(controller.printfEJReportBetweenDates(report_mode, ejDateStart, ejDateEnd))
     End Function
 
     Public Overrides Function PrintEJReportByZRange(Baslangic_Z_No As String, Bitis_Z_No As String, Bilgi_Tipi As String, IPTALFIS As String, IsSeperate As String) As String
         Dim report_mode = EJReportMode.FULL_REPORT
 
         ' The string end number plus 1 is numeric addition: "5" + 1 gives 6.
-        Return controller.strerror(controller.printEJReportBetweenZReceiptNo(report_mode, CInt(Baslangic_Z_No), Bitis_Z_No + 1, CInt(Bilgi_Tipi), CInt(IPTALFIS))).ToString
+        Return controller.strerror(controller.printEJReportBetweenZReceiptNo(report_mode, CInt(Baslangic_Z_No), Bitis_Z_No + 1, CInt(Bilgi_Tipi), CInt(IPTALFIS)))
     End Function
 
     Public Overrides Function PrintEJReportByZNo(Baslangic_Z_No As String, Bitis_Z_No As String, Bilgi_Tipi As String) As String
         Dim report_mode = EJReportMode.FULL_REPORT
         ' Baslangic_Z_No fills the second and third arguments, and Bitis_Z_No the fourth and
         ' fifth, as in PrintEJReportByZReceiptNo.
-        Return controller.strerror(controller.printEJReportBetweenZReceiptNo(report_mode, CInt(Baslangic_Z_No), CInt(Baslangic_Z_No), CInt(Bitis_Z_No), CInt(Bitis_Z_No))).ToString
+        Return controller.strerror(controller.printEJReportBetweenZReceiptNo(report_mode, CInt(Baslangic_Z_No), CInt(Baslangic_Z_No), CInt(Bitis_Z_No), CInt(Bitis_Z_No)))
     End Function
 
     Public Overrides Function PrintPastFiscalReportByDates(Baslangic_Tarihi As String, Bitis_Tarihi As String) As String
@@ -442,7 +442,7 @@ Public Class OkcTerminal
         dt = dt.Date
         Dim year1 = dt.Year
         date2 = New FiscalReportDate(day1, month1, year1)
-        Return controller.strerror(controller.printPastFiscalReportBetweenDates(date1, date2)).ToString
+        Return controller.strerror(controller.printPastFiscalReportBetweenDates(date1, date2))
     End Function
 
     Public Overrides Function PrintPastFiscalReportByZNo(Baslangic_Z_No As String, Bitis_Z_No As String) As String
@@ -451,12 +451,12 @@ Public Class OkcTerminal
             Bitis_Z_No = Bitis_Z_No + 1
         End If
 
-        Return controller.strerror(controller.printPastFiscalReportBetweenZNo(CInt(Baslangic_Z_No), CInt(Bitis_Z_No))).ToString
+        Return controller.strerror(controller.printPastFiscalReportBetweenZNo(CInt(Baslangic_Z_No), CInt(Bitis_Z_No)))
     End Function
 
     Public Overrides Function PrintEJReport() As String
         Dim report_mode As EJReportMode = EJReportMode.FULL_REPORT
-        Return controller.strerror(controller.printEJReport(report_mode)).ToString
+        Return controller.strerror(controller.printEJReport(report_mode))
     End Function
     ''' <summary>
     ''' The info line always prints first, even when the payment type is rejected. A currency of
@@ -485,7 +485,7 @@ Public Class OkcTerminal
             ' On status 0 the callback stores details in the captured payDetails. Any other status
             ' produces ye() followed by the numeric code.
             callback = Function(status As ARStatus, details As PaymentDetails)
-                           If status = CType(0, ARStatus) Then
+                           If status = ARStatus.OK Then
                                Thread.Sleep(100)
                                payDetails = details
                                Return result
@@ -654,13 +654,12 @@ Public Class OkcTerminal
     ''' the limit. For example, "0|x|Food|100~" sets section 1 to Food with VAT ID 1 and limit 100.
     ''' </summary>
     Public Overrides Function SetSectionTable(DepUranlari As String) As String
-        Dim deps() As String = DepUranlari.Split(CChar("~"))
+        Dim deps() As String = DepUranlari.Split("~"c)
         Dim index As Integer = 0
 
         For index = 0 To deps.Length - 2
-            Dim d = deps(index)
-            Dim ostackDeps As String() = d.Split(CChar("|"))
-            cevap = controller.strerror(controller.setSectionTable(ostackDeps(2), CType(index + 1, SectionID), 1.0, CInt(CDbl(ostackDeps(0)) + 1), CDbl(ostackDeps(3))))
+            Dim fields As String() = deps(index).Split("|"c)
+            cevap = controller.strerror(controller.setSectionTable(fields(2), CType(index + 1, SectionID), 1.0, CInt(CDbl(fields(0)) + 1), CDbl(fields(3))))
 
         Next index
         ' Only the status of the last section written is returned.
@@ -748,7 +747,7 @@ Public Class OkcTerminal
 
         ' The start Z number fills the second and third arguments, and the end Z number the fourth
         ' and fifth.
-        Return controller.strerror(controller.printEJReportBetweenZReceiptNo(report_mode, CInt(Baslangic_Z_No), CInt(Baslangic_Z_No), CInt(Bitis_Z_No), CInt(Bitis_Z_No))).ToString
+        Return controller.strerror(controller.printEJReportBetweenZReceiptNo(report_mode, CInt(Baslangic_Z_No), CInt(Baslangic_Z_No), CInt(Bitis_Z_No), CInt(Bitis_Z_No)))
     End Function
 
 
@@ -782,8 +781,7 @@ Public Class OkcTerminal
         Return limit
     End Function
     Public Overrides Function SetReceiptLimit(Fis_Limiti As String) As String
-        Dim limit As Double = CDbl(Fis_Limiti)
-        Return CStr(controller.setReceiptLimit(limit))
+        Return CStr(controller.setReceiptLimit(CDbl(Fis_Limiti)))
     End Function
     Public Overrides Function GetHeaderLines() As String
         Dim lines(9) As String
