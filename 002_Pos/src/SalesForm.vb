@@ -24,9 +24,9 @@ Public Class SalesForm
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
-        Dim testceva As String = Pos2.ExecuteCommand("50*EVET*" & DiscountAmountBox.Text & "*" & anlikdoviz & "*ONAY")
-        If testceva <> "EVET" Then
-            Pos2.LogRecord(testceva)
+        Dim ret As String = Pos2.ExecuteCommand("50*EVET*" & DiscountAmountBox.Text & "*" & anlikdoviz & "*ONAY")
+        If ret <> "EVET" Then
+            Pos2.LogRecord(ret)
         Else
             Pos2.LogRecord("EVET1")
         End If
@@ -53,7 +53,7 @@ Public Class SalesForm
         End If
     End Sub
 
-    Private Sub indirimmeciye_Click(sender As Object, e As EventArgs) Handles Button14.Click
+    Private Sub Button14_Click(sender As Object, e As EventArgs) Handles Button14.Click
         DiscountAmountBox.Text = 0
 
         Application.DoEvents()
@@ -129,7 +129,7 @@ Public Class SalesForm
         End If
     End Sub
 
-    Private Sub INDIRYM_REPORT(sender As Object, e As EventArgs) Handles Button54.Click
+    Private Sub Button54_Click(sender As Object, e As EventArgs) Handles Button54.Click
 
         Pos2.LogRecord("KUPON BASIM KODU VERİLECEK")
         Application.DoEvents()
@@ -293,11 +293,11 @@ Public Class SalesForm
         Dim degistir As String = Pos2.ExecuteCommand(degis)
         Dim tercih As New Dictionary(Of String, String)
         tercih.Clear()
-        ' Bound first so the box still offers TL if the reply cannot be parsed. Under late binding
-        ' the key becomes the string "949", so a device entry with code 949 stops the loop as a
+        ' Bound first so the box still offers TL if the reply cannot be parsed. The key is
+        ' Pos2.turkanlikdoviz ("949"), so a device entry with code 949 stops the loop as a
         ' duplicate. The members are named before the data source is set, so the
         ' SelectedIndexChanged that binding raises already reads the value.
-        tercih.Add(949, "TL")
+        tercih.Add(Pos2.turkanlikdoviz, "TL")
         cmb.DataSource = Nothing
         cmb.Items.Clear()
         cmb.DisplayMember = "key"
