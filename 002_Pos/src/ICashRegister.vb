@@ -1,6 +1,6 @@
 ''' <summary>
-''' Base of the cash-register drivers that Pos2 sends every command to. Written from what OkcTerminal
-''' overrides and Pos2 calls: every parameter and every result is text.
+''' Base of the cash-register drivers that Pos2 sends every command to: every parameter and every
+''' result is text.
 ''' </summary>
 Public MustInherit Class ICashRegister
     Public MustOverride Function Connect(EKU_Tuketim_Frmtrii_Sistem_No As String, E_COM_Port As String, Gonderici_Eku_No As String, Running_True_Offline_False As String, Log_File_Path As String) As String
