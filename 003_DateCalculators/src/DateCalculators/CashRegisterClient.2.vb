@@ -16,29 +16,29 @@ Namespace DateCalculators
             ' Departments are tried in index order, so when two share a rate the lower index
             ' always wins. id must equal the whole-number rate that programlama_departmanlistesi stores, e.g.
             ' "18".
-            If ExchangeService.deps.Length > 0 AndAlso id = ExchangeService.deps(0).kdvorani Then
+            If Mitatec.deps.Length > 0 AndAlso id = Mitatec.deps(0).kdvorani Then
                 deptNo = 0
-            ElseIf ExchangeService.deps.Length > 1 AndAlso id = ExchangeService.deps(1).kdvorani Then
+            ElseIf Mitatec.deps.Length > 1 AndAlso id = Mitatec.deps(1).kdvorani Then
                 deptNo = 1
-            ElseIf ExchangeService.deps.Length > 2 AndAlso id = ExchangeService.deps(2).kdvorani Then
+            ElseIf Mitatec.deps.Length > 2 AndAlso id = Mitatec.deps(2).kdvorani Then
                 deptNo = 2
-            ElseIf ExchangeService.deps.Length > 3 AndAlso id = ExchangeService.deps(3).kdvorani Then
+            ElseIf Mitatec.deps.Length > 3 AndAlso id = Mitatec.deps(3).kdvorani Then
                 deptNo = 3
-            ElseIf ExchangeService.deps.Length > 4 AndAlso id = ExchangeService.deps(4).kdvorani Then
+            ElseIf Mitatec.deps.Length > 4 AndAlso id = Mitatec.deps(4).kdvorani Then
                 deptNo = 4
-            ElseIf ExchangeService.deps.Length > 5 AndAlso id = ExchangeService.deps(5).kdvorani Then
+            ElseIf Mitatec.deps.Length > 5 AndAlso id = Mitatec.deps(5).kdvorani Then
                 deptNo = 5
-            ElseIf ExchangeService.deps.Length > 6 AndAlso id = ExchangeService.deps(6).kdvorani Then
+            ElseIf Mitatec.deps.Length > 6 AndAlso id = Mitatec.deps(6).kdvorani Then
                 deptNo = 6
-            ElseIf ExchangeService.deps.Length > 7 AndAlso id = ExchangeService.deps(7).kdvorani Then
+            ElseIf Mitatec.deps.Length > 7 AndAlso id = Mitatec.deps(7).kdvorani Then
                 deptNo = 7
-            ElseIf ExchangeService.deps.Length > 8 AndAlso id = ExchangeService.deps(8).kdvorani Then
+            ElseIf Mitatec.deps.Length > 8 AndAlso id = Mitatec.deps(8).kdvorani Then
                 deptNo = 8
-            ElseIf ExchangeService.deps.Length > 9 AndAlso id = ExchangeService.deps(9).kdvorani Then
+            ElseIf Mitatec.deps.Length > 9 AndAlso id = Mitatec.deps(9).kdvorani Then
                 deptNo = 9
-            ElseIf ExchangeService.deps.Length > 10 AndAlso id = ExchangeService.deps(10).kdvorani Then
+            ElseIf Mitatec.deps.Length > 10 AndAlso id = Mitatec.deps(10).kdvorani Then
                 deptNo = 10
-            ElseIf ExchangeService.deps.Length > 11 AndAlso id = ExchangeService.deps(11).kdvorani Then
+            ElseIf Mitatec.deps.Length > 11 AndAlso id = Mitatec.deps(11).kdvorani Then
                 deptNo = 11
             Else
                 Return Messages.afv()
@@ -70,36 +70,36 @@ Namespace DateCalculators
 
             ' In basket mode the item is only encoded into a 1024-byte buffer and appended to the
             ' basket frame. plusatis is the encoded length, and nothing is retried.
-            If ExchangeService.sepetsatis Then
+            If Mitatec.sepetsatis Then
                 Dim b As Byte()
                 b = New Byte(1023) {}
                 Dim plusatis As Integer = 0
                 plusatis = DeviceLink.ExecuteCommand(b, b.Length, item)
-                ExchangeService.sonuc = AppendBasketFrame(Messages.afl(), b, plusatis)
+                Mitatec.sonuc = AppendBasketFrame(Messages.afl(), b, plusatis)
             Else
                 Dim PluSatışStokBulunamadı As Integer = 0
                 ' Repeats the sale until the device answers with something other than afh, afi,
                 ' afj or afm. afh and afi reset the transaction state, and afj reruns a
                 ' yazarkasabagla before retrying. Neither path has an attempt limit.
                 While (1)
-                    ExchangeService.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), item, ExtraIn, 10000)
-                    If ExchangeService.sonuc = Messages.afh() Or ExchangeService.sonuc = Messages.afi() Then
+                    Mitatec.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), item, ExtraIn, 10000)
+                    If Mitatec.sonuc = Messages.afh() Or Mitatec.sonuc = Messages.afi() Then
                         ResetTransactionState()
-                    ElseIf (ExchangeService.sonuc = Messages.afm() And PluSatışStokBulunamadı < 3) Then
+                    ElseIf (Mitatec.sonuc = Messages.afm() And PluSatışStokBulunamadı < 3) Then
                         PluSatışStokBulunamadı += 1
-                    ElseIf (ExchangeService.sonuc = Messages.afm() And PluSatışStokBulunamadı >= 3) Then
+                    ElseIf (Mitatec.sonuc = Messages.afm() And PluSatışStokBulunamadı >= 3) Then
                         evrak_belgeiptal()
-                        ExchangeService.sonuc = Messages.afn()
+                        Mitatec.sonuc = Messages.afn()
                         Exit While
-                    ElseIf ExchangeService.sonuc = Messages.afj() Then
-                        yazarkasabagla(ExchangeService.okcbaglanti_tip, ExchangeService.okcbaglanti_adres, ExchangeService.okcbaglanti_serino, ExchangeService.sepetsatis, ExchangeService.yoneticisifre)
+                    ElseIf Mitatec.sonuc = Messages.afj() Then
+                        yazarkasabagla(Mitatec.okcbaglanti_tip, Mitatec.okcbaglanti_adres, Mitatec.okcbaglanti_serino, Mitatec.sepetsatis, Mitatec.yoneticisifre)
                     Else
                         Exit While
                     End If
                 End While
             End If
 
-            Return DispatchCommand(ExchangeService.sonuc)
+            Return DispatchCommand(Mitatec.sonuc)
         End Function
 
         Public Overrides Function indirim_satir_yuzde(ByVal sayac As String, ByVal tr As String) As String
@@ -165,7 +165,7 @@ Namespace DateCalculators
         ''' </summary>
         Public Function SendReportRequest(ByVal reportType As Integer, ByVal startFNo As Integer, ByVal endFNo As Integer, ByVal startZNo As Integer, ByVal endZNo As Integer, ByVal startDate As DateTime, ByVal endDate As DateTime, ByVal ekuNo As Integer) As Object
             Dim report As New EkuReport()
-            report.Password.supervisor = ExchangeService.yoneticisifre
+            report.Password.supervisor = Mitatec.yoneticisifre
             If reportType = 22 Or reportType = 16 Then
                 report.start.date.year = CUShort(startDate.Year)
                 report.start.date.month = CByte(startDate.Month)
@@ -213,8 +213,8 @@ Namespace DateCalculators
             ' The status query result is not checked, and the report runs either way.
             DeviceCommands.QueryLastStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), 10000)
             ' Reports get a 120000 ms timeout, against 10000 ms for other commands.
-            ExchangeService.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, reportType, report, 120000)
-            Return DispatchCommand(ExchangeService.sonuc)
+            Mitatec.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, reportType, report, 120000)
+            Return DispatchCommand(Mitatec.sonuc)
         End Function
 
         Public Overrides Function rapor_x() As String
@@ -329,7 +329,7 @@ Namespace DateCalculators
                     Dim bulunan As Byte = 0
                     Dim uygulamalar As ApplicationInfo() = New ApplicationInfo(23) {}
                     ' The query result is stored but not checked before the payment is built.
-                    ExchangeService.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, uygulamaSayisi, bulunan, uygulamalar, CByte(24))
+                    Mitatec.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, uygulamaSayisi, bulunan, uygulamalar, CByte(24))
                     Dim odemeler As PaymentItem() = New PaymentItem(0) {}
                     For i As Integer = 0 To odemeler.Length - 1
                         odemeler(i) = New PaymentItem()
@@ -383,8 +383,8 @@ Namespace DateCalculators
             ParseHexToBuffer(deger.PadLeft(12, "0"c), veri, 6)
             Dim uzunluk As Short = 6
             ' Writes to the same parameter id that programlama_fislimit reads.
-            ExchangeService.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, 14675284UI, veri, CUShort(uzunluk))
-            Return _hatakodlari(ExchangeService.sonuc)
+            Mitatec.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, 14675284UI, veri, CUShort(uzunluk))
+            Return _hatakodlari(Mitatec.sonuc)
         End Function
 
         Public Overrides Function programlama_bankalistesi() As String
@@ -393,18 +393,18 @@ Namespace DateCalculators
             Dim uygulamalar As ApplicationInfo() = New ApplicationInfo(23) {}
             Dim sonuc As UInteger = DeviceLink.ExecuteCommand(CurrentInterface, uygulamaSayisi, bulunan, uygulamalar, CByte(24))
             If sonuc <> 0 Then
-                ExchangeService.sonuc = Messages.aga()
+                Mitatec.sonuc = Messages.aga()
             ElseIf bulunan = 0 Then
-                ExchangeService.sonuc = Messages.agb()
+                Mitatec.sonuc = Messages.agb()
             Else
                 ' On success sonuc is 0, so the list always starts with "0", followed by one
                 ' id-and-name entry per application found.
-                ExchangeService.sonuc = CStr(sonuc)
+                Mitatec.sonuc = CStr(sonuc)
                 For i As Integer = 0 To bulunan - 1
-                    ExchangeService.sonuc = ExchangeService.sonuc & Messages.wo() & uygulamalar(i).u16AppId.ToString() & Messages.wp() & Replace(Encoding.GetEncoding(Messages.agc()).GetString(uygulamalar(i).name), Messages.agd(), Messages.xn())
+                    Mitatec.sonuc = Mitatec.sonuc & Messages.wo() & uygulamalar(i).u16AppId.ToString() & Messages.wp() & Replace(Encoding.GetEncoding(Messages.agc()).GetString(uygulamalar(i).name), Messages.agd(), Messages.xn())
                 Next
             End If
-            Return ExchangeService.sonuc
+            Return Mitatec.sonuc
         End Function
 
         Public Overrides Function programlama_yemekcekilistesi() As String
@@ -416,19 +416,19 @@ Namespace DateCalculators
                 uygulamalar(i) = New ApplicationInfo()
             Next
             sonuc = DeviceLink.ExecuteCommand(CurrentInterface, uygulamaSayisi, bulunan, uygulamalar, CUShort(8))
-            ' On failure nothing is assigned, so the previous ExchangeService.sonuc is returned.
+            ' On failure nothing is assigned, so the previous Mitatec.sonuc is returned.
             ' With no applications a message box is shown, and the previous value is returned as
             ' well.
             If sonuc <> 0 Then
             ElseIf bulunan = 0 Then
                 MessageBox.Show(Messages.afx(), Messages.km(), MessageBoxButtons.OK)
             Else
-                ExchangeService.sonuc = CStr(sonuc)
+                Mitatec.sonuc = CStr(sonuc)
                 For i As Integer = 0 To bulunan - 1
-                    ExchangeService.sonuc = ExchangeService.sonuc & Messages.wo() & uygulamalar(i).u16AppId.ToString() & Messages.wp() & Replace(Encoding.GetEncoding(Messages.agc()).GetString(uygulamalar(i).name), Messages.agd(), Messages.xn())
+                    Mitatec.sonuc = Mitatec.sonuc & Messages.wo() & uygulamalar(i).u16AppId.ToString() & Messages.wp() & Replace(Encoding.GetEncoding(Messages.agc()).GetString(uygulamalar(i).name), Messages.agd(), Messages.xn())
                 Next
             End If
-            Return ExchangeService.sonuc
+            Return Mitatec.sonuc
         End Function
 
         Public Overrides Function programlama_kdvlistesi() As String
@@ -457,17 +457,17 @@ Namespace DateCalculators
             Try
                 ' deps is resized to exactly the number of departments read, replacing earlier
                 ' entries. A count of 0 gives an empty array.
-                ReDim ExchangeService.deps(bolumAdedi - 1)
+                ReDim Mitatec.deps(bolumAdedi - 1)
                 For i As Integer = 0 To bolumAdedi - 1
-                    ExchangeService.deps(i).kdvid = CInt(bolumler(i).u8TaxIndex.ToString())
+                    Mitatec.deps(i).kdvid = CInt(bolumler(i).u8TaxIndex.ToString())
                     ' CInt rounds half to even, so a rate of 850 is stored as 8, 950 as 10 and
                     ' 1850 as 18. evrak_satirsatiskdv matches its id argument against this rounded
                     ' whole number.
-                    ExchangeService.deps(i).kdvorani = CInt(oranlar(bolumler(i).u8TaxIndex).taxRate / 100)
-                    ExchangeService.deps(i).isim = bolumler(i).szDeptName.ToString()
-                    ExchangeService.deps(i).limit = bolumler(i).u64Limit
-                    ExchangeService.deps(i).yemek = bolumler(i).bLuchVoucher <> 0
-                    liste = liste & CStr(ExchangeService.deps(i).kdvid) & Messages.wp() & CStr(ExchangeService.deps(i).kdvorani) & Messages.wp() & ExchangeService.deps(i).isim & Messages.wp() & CStr(ExchangeService.deps(i).limit) & Messages.wp() & CStr(ExchangeService.deps(i).yemek) & Messages.wo()
+                    Mitatec.deps(i).kdvorani = CInt(oranlar(bolumler(i).u8TaxIndex).taxRate / 100)
+                    Mitatec.deps(i).isim = bolumler(i).szDeptName.ToString()
+                    Mitatec.deps(i).limit = bolumler(i).u64Limit
+                    Mitatec.deps(i).yemek = bolumler(i).bLuchVoucher <> 0
+                    liste = liste & CStr(Mitatec.deps(i).kdvid) & Messages.wp() & CStr(Mitatec.deps(i).kdvorani) & Messages.wp() & Mitatec.deps(i).isim & Messages.wp() & CStr(Mitatec.deps(i).limit) & Messages.wp() & CStr(Mitatec.deps(i).yemek) & Messages.wo()
                 Next
                 sonuc = liste
             Catch ex As Exception
@@ -500,17 +500,17 @@ Namespace DateCalculators
             ' jl ends the loop as success. age runs rapor_z (report type 2) and writes
             ' again, with no attempt limit. Any other answer ends the loop.
             While True
-                ExchangeService.sonuc = _hatakodlari(CStr(DeviceLink.ExecuteCommand(CurrentInterface, bolumler, CByte(12), ExchangeService.yoneticisifre)))
-                If ExchangeService.sonuc = Messages.jl() Then
+                Mitatec.sonuc = _hatakodlari(CStr(DeviceLink.ExecuteCommand(CurrentInterface, bolumler, CByte(12), Mitatec.yoneticisifre)))
+                If Mitatec.sonuc = Messages.jl() Then
                     Exit While
-                ElseIf ExchangeService.sonuc = Messages.age() Then
+                ElseIf Mitatec.sonuc = Messages.age() Then
                     rapor_z()
                 Else
-                    _hatakodlari(ExchangeService.sonuc)
+                    _hatakodlari(Mitatec.sonuc)
                     Exit While
                 End If
             End While
-            Return ExchangeService.sonuc
+            Return Mitatec.sonuc
         End Function
     End Class
 End Namespace

@@ -12,32 +12,32 @@ Partial Public Class CashRegisterClient
 
         Dim excgrec(4 - 1) As ExchangeProfile
 
-        AppContext.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, excgrec)
-        If AppContext.sonuc = 0 Then
+        Mitatec.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, excgrec)
+        If Mitatec.sonuc = 0 Then
 
             ' kurs is replaced on every successful read. profileIndex is converted to an index
             ' into the four profiles and must be 0 to 3.
-            ReDim AppContext.kurs(excgrec(profileIndex).ExchangeRecords.Length - 1)
+            ReDim Mitatec.kurs(excgrec(profileIndex).ExchangeRecords.Length - 1)
 
             Dim iag As Integer = 0
 
             For iag = 0 To excgrec(profileIndex).ExchangeRecords.Length - 1
-                AppContext.kurs(iag).kod = excgrec(profileIndex).ExchangeRecords(iag).code
-                AppContext.kurs(iag).sembol = Trim(excgrec(profileIndex).ExchangeRecords(iag).prefix)
-                AppContext.kurs(iag).isim = Trim(excgrec(profileIndex).ExchangeRecords(iag).sign)
+                Mitatec.kurs(iag).kod = excgrec(profileIndex).ExchangeRecords(iag).code
+                Mitatec.kurs(iag).sembol = Trim(excgrec(profileIndex).ExchangeRecords(iag).prefix)
+                Mitatec.kurs(iag).isim = Trim(excgrec(profileIndex).ExchangeRecords(iag).sign)
                 ' Rates come as integers scaled by 10^numberOfCentDigit. For example, rate 345678
                 ' with 4 digits gives 34.5678.
-                AppContext.kurs(iag).kur = excgrec(profileIndex).ExchangeRecords(iag).rate / (10 ^ excgrec(profileIndex).ExchangeRecords(iag).numberOfCentDigit)
-                AppContext.kurs(iag).numberOfCentDigit = excgrec(profileIndex).ExchangeRecords(iag).numberOfCentDigit
+                Mitatec.kurs(iag).kur = excgrec(profileIndex).ExchangeRecords(iag).rate / (10 ^ excgrec(profileIndex).ExchangeRecords(iag).numberOfCentDigit)
+                Mitatec.kurs(iag).numberOfCentDigit = excgrec(profileIndex).ExchangeRecords(iag).numberOfCentDigit
             Next
 
             Try
 
                 ' The output is the result code, then one record per rate. Fields are separated by
                 ' Messages.wp(), and each record ends with Messages.wo().
-                str = AppContext.sonuc & Messages.wo() & str
-                For iag = 0 To AppContext.kurs.Length - 1
-                    str = str & AppContext.kurs(iag).kod & Messages.wp() & AppContext.kurs(iag).sembol & Messages.wp() & AppContext.kurs(iag).isim & Messages.wp() & AppContext.kurs(iag).kur & Messages.wp() & AppContext.kurs(iag).numberOfCentDigit & Messages.wo()
+                str = Mitatec.sonuc & Messages.wo() & str
+                For iag = 0 To Mitatec.kurs.Length - 1
+                    str = str & Mitatec.kurs(iag).kod & Messages.wp() & Mitatec.kurs(iag).sembol & Messages.wp() & Mitatec.kurs(iag).isim & Messages.wp() & Mitatec.kurs(iag).kur & Messages.wp() & Mitatec.kurs(iag).numberOfCentDigit & Messages.wo()
                 Next
 
                 Return str
@@ -47,7 +47,7 @@ Partial Public Class CashRegisterClient
 
         Else
 
-            Return _hatakodlari(AppContext.sonuc)
+            Return _hatakodlari(Mitatec.sonuc)
 
         End If
 
@@ -75,11 +75,11 @@ Partial Public Class CashRegisterClient
 
             ' Only items(0) is sent, with a 120-second wait, so items must hold at least one
             ' element.
-            AppContext.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ActiveTransactionHandle, items(0), rec, 120000)
+            Mitatec.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ActiveTransactionHandle, items(0), rec, 120000)
 
             ' A result equal to Messages.afh() opens a fresh transaction through
             ' ResetTransactionState and retries. Any other result ends the loop.
-            If AppContext.sonuc <> Messages.afh() Then Exit Do
+            If Mitatec.sonuc <> Messages.afh() Then Exit Do
             ResetTransactionState()
         Loop
 
@@ -91,7 +91,7 @@ Partial Public Class CashRegisterClient
         ' KasaAvansAmount replaces it first, then a nonzero invoiceAmount. The UInteger sum throws
         ' OverflowException if it goes past the type's range.
         Dim faturatutarim As UInteger = rec.TotalReceiptAmount + rec.KatkiPayiAmount
-        Select Case AppContext.sonuc
+        Select Case Mitatec.sonuc
             Case 0
                 If rec.KasaAvansAmount <> 0 Then
                     faturatutarim = rec.KasaAvansAmount
@@ -101,12 +101,12 @@ Partial Public Class CashRegisterClient
                 ' The closing steps run only when the payments cover the amount due. Otherwise the
                 ' payment result is reported as it is.
                 If rec.TotalReceiptPayment >= faturatutarim Then
-                    AppContext.sonuc = DeviceCommands.QueryItemTotals(CurrentInterface, ResolveTransactionHandle(CurrentInterface), 10000)
+                    Mitatec.sonuc = DeviceCommands.QueryItemTotals(CurrentInterface, ResolveTransactionHandle(CurrentInterface), 10000)
                     ' 2080 is accepted here the same as 0. Any other code skips the remaining
                     ' steps and is reported.
-                    If AppContext.sonuc <> 0 AndAlso AppContext.sonuc <> 2080 Then GoTo IptalHata
-                    AppContext.sonuc = DeviceCommands.QueryPaymentTotals(CurrentInterface, ResolveTransactionHandle(CurrentInterface), 10000)
-                    If AppContext.sonuc <> 0 AndAlso AppContext.sonuc <> 2080 Then GoTo IptalHata
+                    If Mitatec.sonuc <> 0 AndAlso Mitatec.sonuc <> 2080 Then GoTo IptalHata
+                    Mitatec.sonuc = DeviceCommands.QueryPaymentTotals(CurrentInterface, ResolveTransactionHandle(CurrentInterface), 10000)
+                    If Mitatec.sonuc <> 0 AndAlso Mitatec.sonuc <> 2080 Then GoTo IptalHata
                     ' Each nonempty text is sent as its own line. These strings must not be
                     ' Nothing, because .Length is read.
                     If FaturaNumarasi.Length > 0 Then
@@ -119,16 +119,16 @@ Partial Public Class CashRegisterClient
                         okcmesaj(Aciklama)
                     End If
                     okcmesaj_persampos()
-                    AppContext.sonuc = DeviceCommands.QueryDiscountTotals(CurrentInterface, ResolveTransactionHandle(CurrentInterface), 100000)
-                    If AppContext.sonuc <> 0 AndAlso AppContext.sonuc <> 2080 Then GoTo IptalHata
+                    Mitatec.sonuc = DeviceCommands.QueryDiscountTotals(CurrentInterface, ResolveTransactionHandle(CurrentInterface), 100000)
+                    If Mitatec.sonuc <> 0 AndAlso Mitatec.sonuc <> 2080 Then GoTo IptalHata
                     Dim handle As ULong = ResolveTransactionHandle(CurrentInterface)
-                    AppContext.sonuc = DeviceCommands.QueryLastStatus(CurrentInterface, handle, 10000)
+                    Mitatec.sonuc = DeviceCommands.QueryLastStatus(CurrentInterface, handle, 10000)
 
                 End If
         End Select
 IptalHata:
 
-        Return _hatakodlari(AppContext.sonuc)
+        Return _hatakodlari(Mitatec.sonuc)
     End Function
 
     ''' <summary>
@@ -225,11 +225,11 @@ IptalHata:
         Dim uniqueId As Byte() = {255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255}
         Dim handle As ULong = 0
 
-        AppContext.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, handle, 0, uniqueId, uniqueId.Length, Nothing, 0, Nothing, 0, 10000)
+        Mitatec.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, handle, 0, uniqueId, uniqueId.Length, Nothing, 0, Nothing, 0, 10000)
         ' The value of handle after the call replaces the active handle that every later command
         ' uses.
         TransactionHandle = handle
-        Return AppContext.sonuc
+        Return Mitatec.sonuc
     End Function
 
 
@@ -276,7 +276,7 @@ IptalHata:
                 End If
 
             ElseIf islem = Messages.afj() Then
-                yazarkasabagla(AppContext.okcbaglanti_tip, AppContext.okcbaglanti_adres, AppContext.okcbaglanti_serino, AppContext.sepetsatis, AppContext.yoneticisifre)
+                yazarkasabagla(Mitatec.okcbaglanti_tip, Mitatec.okcbaglanti_adres, Mitatec.okcbaglanti_serino, Mitatec.sepetsatis, Mitatec.yoneticisifre)
 
             End If
         Catch ex As Exception
@@ -479,10 +479,10 @@ IptalHata:
         ResetTransactionState()
         ' The command is chosen on a freshly reset transaction, and the device result is then
         ' mapped through DispatchCommand. part must be numeric.
-        AppContext.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TKasaAvans, 10000)
-        AppContext.sonuc = DispatchCommand(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(part * 100), rec, 10000))
+        Mitatec.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TKasaAvans, 10000)
+        Mitatec.sonuc = DispatchCommand(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(part * 100), rec, 10000))
 
-        Return AppContext.sonuc
+        Return Mitatec.sonuc
 
     End Function
 
@@ -494,11 +494,11 @@ IptalHata:
 
         Dim rec = New ReceiptData
         ResetTransactionState()
-        AppContext.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TPayment, 10000)
+        Mitatec.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TPayment, 10000)
 
-        AppContext.sonuc = DispatchCommand(DeviceLink.ExecuteSaleStep(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(part * 100), rec, 10000))
+        Mitatec.sonuc = DispatchCommand(DeviceLink.ExecuteSaleStep(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(part * 100), rec, 10000))
 
-        Return AppContext.sonuc
+        Return Mitatec.sonuc
 
     End Function
 
@@ -593,13 +593,13 @@ IptalHata:
             MessageBox.Show(Messages.agn() & ex.Message, Messages.ago(), MessageBoxButtons.OK)
         End Try
         ResetTransactionState()
-        AppContext.sonuc = DispatchCommand(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), waybill, rec, 10000))
+        Mitatec.sonuc = DispatchCommand(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), waybill, rec, 10000))
         ' The second command is sent only when the waybill step reports Messages.jl().
-        If AppContext.sonuc <> Messages.jl() Then
-            Return AppContext.sonuc
+        If Mitatec.sonuc <> Messages.jl() Then
+            Return Mitatec.sonuc
         Else
-            AppContext.sonuc = DispatchCommand(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.T_E_IrsaliyeBilgi, 10000))
-            Return AppContext.sonuc
+            Mitatec.sonuc = DispatchCommand(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.T_E_IrsaliyeBilgi, 10000))
+            Return Mitatec.sonuc
         End If
     End Function
 
@@ -637,9 +637,9 @@ IptalHata:
         kurver(0).flag = 24
 
         recPmt = New ReceiptData
-        AppContext.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), kurver, 1, recPmt, 10000)
+        Mitatec.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), kurver, 1, recPmt, 10000)
 
-        Return AppContext.sonuc
+        Return Mitatec.sonuc
     End Function
 
     Public Overrides Function okcmesaj(ByVal text As String) As String
@@ -653,24 +653,24 @@ IptalHata:
         record(0).message = text
         record(0).flag = 24
         recPmt = New ReceiptData
-        AppContext.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), record, 1, recPmt, 10000)
+        Mitatec.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), record, 1, recPmt, 10000)
 
-        Return AppContext.sonuc
+        Return Mitatec.sonuc
     End Function
 
     Public Overrides Function getzno() As String
         Dim rec = New ReceiptData
-        AppContext.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), rec, 10000)
-        AppContext.zno = rec.ZNo
+        Mitatec.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), rec, 10000)
+        Mitatec.zno = rec.ZNo
 
-        Return AppContext.zno
+        Return Mitatec.zno
     End Function
 
     Public Overrides Function getfisno() As String
         Dim rec = New ReceiptData
-        AppContext.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), rec, 10000)
-        AppContext.fisno = rec.FNo
-        Return AppContext.fisno
+        Mitatec.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), rec, 10000)
+        Mitatec.fisno = rec.FNo
+        Return Mitatec.fisno
     End Function
 
     Public Overrides Function fiskopyasi(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String) As String
@@ -683,8 +683,8 @@ IptalHata:
     Public Overrides Function kasiyerlogin(ByVal index As String, ByVal text As String) As String
 
         ' Callers pass a 1-based index, which is converted here to 0-based. It must be numeric.
-        AppContext.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, CInt(index) - 1, text)
-        Return AppContext.sonuc
+        Mitatec.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, CInt(index) - 1, text)
+        Return Mitatec.sonuc
 
     End Function
 

@@ -44,26 +44,26 @@ Namespace DateCalculators
                         ' The client closed before the terminator: drop it and wait for the next one.
                         If bytesReceived = 0 Then handler.Close() : Exit Try
                         data += Encoding.UTF8.GetString(bytes, 0, bytesReceived)
-                        AppContext.logla(Localization.Messages.zt() & data)
+                        Mitatec.logla(Localization.Messages.zt() & data)
                         If data.IndexOf(Localization.Messages.zu()) > -1 Then
                             Exit Do
                         End If
                     Loop
-                    sonmesaj = AppContext.__KodCalistir(data)
-                    AppContext.logla(Localization.Messages.zv() & sonmesaj)
+                    sonmesaj = Mitatec.__KodCalistir(data)
+                    Mitatec.logla(Localization.Messages.zv() & sonmesaj)
                     Dim msg As Byte() = Encoding.UTF8.GetBytes(sonmesaj)
                     handler.Send(msg)
                     handler.Shutdown(SocketShutdown.Both)
                     handler.Close()
                     GC.Collect()
                 Catch ex As Exception
-                    AppContext.logla(Localization.Messages.zw() & ex.Message)
+                    Mitatec.logla(Localization.Messages.zw() & ex.Message)
                 End Try
             Loop
         End Function
 
         Private Sub MainForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-            AppContext.yazarkasa = New CashRegisterClient
+            Mitatec.yazarkasa = New CashRegisterClient
         End Sub
 
     End Class

@@ -26,8 +26,8 @@ Namespace DateCalculators
             MerchantInfo.MersisNo = MersisNo
             MerchantInfo.WebAddress = WebAddress
             MerchantInfo.TicariSicilNo = TicariSicilNo
-            AppContext.sonuc = _hatakodlari(CStr(DeviceLink.ExecuteCommand(CurrentInterface, AppContext.yoneticisifre, flags, flags2, MerchantInfo, 100000)))
-            Return AppContext.sonuc
+            Mitatec.sonuc = _hatakodlari(CStr(DeviceLink.ExecuteCommand(CurrentInterface, Mitatec.yoneticisifre, flags, flags2, MerchantInfo, 100000)))
+            Return Mitatec.sonuc
         End Function
 
         Public Overrides Function cekmeceac() As String

@@ -11,67 +11,67 @@ Partial Public Class MainForm
         ' Replace, so "1234.5" becomes "1234.50" under a culture with a point decimal. Text that
         ' is not numeric throws here,
         ' and nothing is sent or logged.
-        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.xw() + Replace(FormatNumber(DepartmentAmountBox.Text, 2, TriState.True, TriState.False, TriState.False), Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vq() & ExchangeService.anlikdoviz & Localization.Messages.vh())
-        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+        Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.xw() + Replace(FormatNumber(DepartmentAmountBox.Text, 2, TriState.True, TriState.False, TriState.False), Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vq() & Mitatec.anlikdoviz & Localization.Messages.vh())
+        Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
     Private Sub CalculateSellAmount(sender As Object, e As EventArgs) Handles Button42.Click
         ' This differs from CalculateBuyAmount only in the leading xx() command prefix. The amount
         ' formatting and the anlikdoviz suffix are the same.
-        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.xx() + Replace(FormatNumber(DepartmentAmountBox.Text, 2, TriState.True, TriState.False, TriState.False), Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vq() & ExchangeService.anlikdoviz & Localization.Messages.vh())
-        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+        Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.xx() + Replace(FormatNumber(DepartmentAmountBox.Text, 2, TriState.True, TriState.False, TriState.False), Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vq() & Mitatec.anlikdoviz & Localization.Messages.vh())
+        Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
     Private Sub RecalculateSellAmount(sender As Object, e As EventArgs) Handles Button43.Click
         ' This builds the same request as CalculateSellAmount, character for character.
-        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.xx() + Replace(FormatNumber(DepartmentAmountBox.Text, 2, TriState.True, TriState.False, TriState.False), Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vq() & ExchangeService.anlikdoviz & Localization.Messages.vh())
-        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+        Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.xx() + Replace(FormatNumber(DepartmentAmountBox.Text, 2, TriState.True, TriState.False, TriState.False), Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vq() & Mitatec.anlikdoviz & Localization.Messages.vh())
+        Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
     Private Sub CalculateThreePartTotal(sender As Object, e As EventArgs) Handles Button44.Click
         ' Each box has vf() replaced by vg() before vf() is used to join the three values. That
         ' way the inserted separators are the only vf() in the body, and the request always
         ' carries exactly three fields.
-        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.xy() + Replace(UsdBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vf() + Replace(EurBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vf() + Replace(GbpBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vh())
-        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+        Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.xy() + Replace(UsdBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vf() + Replace(EurBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vf() + Replace(GbpBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vh())
+        Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
     Private Sub CalculateFromTextBox(sender As Object, e As EventArgs) Handles Button47.Click
         ' PaymentAmountBox is sent as typed, with no FormatNumber or separator replacement.
-        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.xz() + PaymentAmountBox.Text + Localization.Messages.vh())
-        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+        Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.xz() + PaymentAmountBox.Text + Localization.Messages.vh())
+        Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
     'komut veri okuma
     Private Sub LoadRatesOnStartup(sender As Object, e As EventArgs) Handles ReportButton.Click
         LoadSettings()
-        ExchangeService.logla(Name + Localization.Messages.ya())
+        Mitatec.logla(Name + Localization.Messages.ya())
         BindComboBoxes(Localization.Messages.yb(), BankComboBox, BankPaymentComboBox)
-        ExchangeService.logla(Name + Localization.Messages.yc())
+        Mitatec.logla(Name + Localization.Messages.yc())
         BindComboBoxes(Localization.Messages.yd(), MealCardPaymentComboBox, Nothing)
         ' The receipt limit read here is the value SendSelectedValue later sends back.
-        ReceiptLimitTextBox.Text = ExchangeService.__KodCalistir(Localization.Messages.ye())
-        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yf())
+        ReceiptLimitTextBox.Text = Mitatec.__KodCalistir(Localization.Messages.ye())
+        Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.yf())
         Try
             ' This reply replaces the previous value of sonuc before it is read. Fields are read
             ' at fixed positions split on wp(): 0-3 are title lines, 4-5 are address lines, then
             ' tax no, mersis, registry no and extra info at 6-9.
-            ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yg())
+            Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.yg())
             ' If the reply has fewer than ten fields, indexing throws at the first missing one.
             ' Boxes set before that point keep the new text, the rest keep their old text, and the
             ' exception is logged.
-            TitleTextBox1.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(0)
-            TitleTextBox2.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(1)
-            TitleTextBox3.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(2)
-            TitleTextBox4.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(3)
-            TitleTextBox5.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(4)
-            TaxOfficeTextBox.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(5)
-            TaxNoTextBox.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(6)
-            MersisTextBox.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(7)
-            RegistryNoTextBox.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(8)
-            ReportTextBox.Text = ExchangeService.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(9)
+            TitleTextBox1.Text = Mitatec.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(0)
+            TitleTextBox2.Text = Mitatec.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(1)
+            TitleTextBox3.Text = Mitatec.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(2)
+            TitleTextBox4.Text = Mitatec.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(3)
+            TitleTextBox5.Text = Mitatec.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(4)
+            TaxOfficeTextBox.Text = Mitatec.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(5)
+            TaxNoTextBox.Text = Mitatec.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(6)
+            MersisTextBox.Text = Mitatec.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(7)
+            RegistryNoTextBox.Text = Mitatec.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(8)
+            ReportTextBox.Text = Mitatec.sonuc.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(9)
         Catch ex As Exception
-            ExchangeService.logla(Name + Localization.Messages.vd() + ex.Message)
+            Mitatec.logla(Name + Localization.Messages.vd() + ex.Message)
 
         End Try
 
@@ -80,35 +80,35 @@ Partial Public Class MainForm
     Private Sub BuildThreeFieldRequest(sender As Object, e As EventArgs) Handles ActionButton31.Click
         ' The three box values are joined with vf() unchanged. A value containing vf() would
         ' change the field count the device receives.
-        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yh() + TextBox8.Text + Localization.Messages.vf() + InputBox2.Text + Localization.Messages.vf() + TextBox6.Text + Localization.Messages.vh())
-        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+        Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.yh() + TextBox8.Text + Localization.Messages.vf() + InputBox2.Text + Localization.Messages.vf() + TextBox6.Text + Localization.Messages.vh())
+        Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
     Private Sub QueryItemInfo(sender As Object, e As EventArgs) Handles ActionButton51.Click
-        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yi())
-        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+        Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.yi())
+        Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
     Private Sub SendSimpleCommand(sender As Object, e As EventArgs) Handles ActionButton50.Click
-        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yj())
-        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+        Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.yj())
+        Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
     Private Sub RepeatThreeFieldRequest(sender As Object, e As EventArgs) Handles ActionButton49.Click
         ' This builds the same request as BuildThreeFieldRequest.
-        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yh() + TextBox8.Text + Localization.Messages.vf() + InputBox2.Text + Localization.Messages.vf() + TextBox6.Text + Localization.Messages.vh())
-        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+        Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.yh() + TextBox8.Text + Localization.Messages.vf() + InputBox2.Text + Localization.Messages.vf() + TextBox6.Text + Localization.Messages.vh())
+        Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
     Private Sub SendLinkedTextRequest(sender As Object, e As EventArgs) Handles Button52.Click
-        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yk() + PaymentAmountBox.Text + Localization.Messages.vh())
-        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+        Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.yk() + PaymentAmountBox.Text + Localization.Messages.vh())
+        Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
     Private Sub CheckCurrencyUpdates(sender As Object, e As EventArgs) Handles Button53.Click
         ' The counter loop runs only when the first reply equals jl(). Any other reply is shown
         ' and the method ends.
-        Dim doviz As String = ExchangeService.__KodCalistir(Localization.Messages.vc())
+        Dim doviz As String = Mitatec.__KodCalistir(Localization.Messages.vc())
         If doviz <> Localization.Messages.jl() Then
             MsgBox(doviz)
         Else
@@ -116,7 +116,7 @@ Partial Public Class MainForm
             ' jl(). Because x is joined with &, the index is sent without padding: 7 goes out as
             ' "7".
             For x As Integer = 1 To 60
-                doviz = ExchangeService.__KodCalistir(Localization.Messages.vs() & x & Localization.Messages.yl())
+                doviz = Mitatec.__KodCalistir(Localization.Messages.vs() & x & Localization.Messages.yl())
                 If doviz <> Localization.Messages.jl() Then
                     MsgBox(doviz)
                     Exit Sub
@@ -124,22 +124,22 @@ Partial Public Class MainForm
             Next
             ' These two commands are sent only when all 61 earlier replies equalled jl(). Their
             ' replies are not shown or logged.
-            doviz = ExchangeService.__KodCalistir(Localization.Messages.xc())
-            doviz = ExchangeService.__KodCalistir(Localization.Messages.ym())
+            doviz = Mitatec.__KodCalistir(Localization.Messages.xc())
+            doviz = Mitatec.__KodCalistir(Localization.Messages.ym())
         End If
     End Sub
 
     Private Sub SendTextBoxValue(sender As Object, e As EventArgs) Handles Button55.Click
         ' The box text is the whole request, with no prefix or terminator added.
-        ExchangeService.sonuc = ExchangeService.__KodCalistir(CodeTextBox.Text)
-        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+        Mitatec.sonuc = Mitatec.__KodCalistir(CodeTextBox.Text)
+        Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
     Private Sub ParseRatesResponse(sender As Object, e As EventArgs) Handles Button56.Click
-        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yn())
+        Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.yn())
         ' The reply must hold at least five wo() segments, each with at least four wp() fields, or
         ' indexing throws. Segments 0 and 1 are not read.
-        Dim kur As String() = ExchangeService.sonuc.Split(New String() {Localization.Messages.wo()}, StringSplitOptions.None)
+        Dim kur As String() = Mitatec.sonuc.Split(New String() {Localization.Messages.wo()}, StringSplitOptions.None)
         UsdBox.Text = kur(2).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(3)
         EurBox.Text = kur(3).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(3)
         GbpBox.Text = kur(4).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(3)
@@ -147,27 +147,27 @@ Partial Public Class MainForm
 
         ' This is logged only after all three boxes are set, so a parse failure above leaves no
         ' log entry.
-        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+        Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
     Private Sub QueryStatusInfo(sender As Object, e As EventArgs) Handles ActionButton58.Click
-        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yo())
-        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+        Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.yo())
+        Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
     Private Sub QueryVersionInfo(sender As Object, e As EventArgs) Handles ActionButton59.Click
-        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yp())
-        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+        Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.yp())
+        Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
     Private Sub QueryDeviceInfo(sender As Object, e As EventArgs) Handles Button45.Click
-        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yq())
-        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+        Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.yq())
+        Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
     Private Sub SendTextRequest(sender As Object, e As EventArgs) Handles Button46.Click
-        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.yr() + Replace(Message1Box.Text, Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vh())
-        ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
+        Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.yr() + Replace(Message1Box.Text, Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vh())
+        Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
     Private Sub ReloadSettings(sender As Object, e As EventArgs) Handles Button61.Click
@@ -175,15 +175,15 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub SendSelectedValue(sender As Object, e As EventArgs) Handles Button57.Click
-        ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.ys() + ReceiptLimitTextBox.Text + Localization.Messages.vh())
+        Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.ys() + ReceiptLimitTextBox.Text + Localization.Messages.vh())
         ' This logs the value that was sent, not the device reply.
-        ExchangeService.logla(Name + Localization.Messages.yt() + ReceiptLimitTextBox.Text)
+        Mitatec.logla(Name + Localization.Messages.yt() + ReceiptLimitTextBox.Text)
     End Sub
 
     Private Sub MainForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' Each load assigns a new CashRegisterClient to ExchangeService.yazarkasa, replacing
+        ' Each load assigns a new CashRegisterClient to Mitatec.yazarkasa, replacing
         ' whatever it held.
-        ExchangeService.yazarkasa = New CashRegisterClient
+        Mitatec.yazarkasa = New CashRegisterClient
     End Sub
 End Class
 
