@@ -10,25 +10,25 @@ Partial Public Class CashRegisterClient
     Public Overrides Function programlama_doviz(ByVal profileIndex As String) As String
         Dim str As String = Messages.xn()
 
-        Dim excgrec(4 - 1) As ExchangeProfile
+        Dim profiles(4 - 1) As ExchangeProfile
 
-        Mitatec.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, excgrec)
+        Mitatec.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, profiles)
         If Mitatec.sonuc = 0 Then
 
             ' kurs is replaced on every successful read. profileIndex is converted to an index
             ' into the four profiles and must be 0 to 3.
-            ReDim Mitatec.kurs(excgrec(profileIndex).ExchangeRecords.Length - 1)
+            ReDim Mitatec.kurs(profiles(profileIndex).ExchangeRecords.Length - 1)
 
-            Dim iag As Integer = 0
+            Dim i As Integer = 0
 
-            For iag = 0 To excgrec(profileIndex).ExchangeRecords.Length - 1
-                Mitatec.kurs(iag).kod = excgrec(profileIndex).ExchangeRecords(iag).code
-                Mitatec.kurs(iag).sembol = Trim(excgrec(profileIndex).ExchangeRecords(iag).prefix)
-                Mitatec.kurs(iag).isim = Trim(excgrec(profileIndex).ExchangeRecords(iag).sign)
+            For i = 0 To profiles(profileIndex).ExchangeRecords.Length - 1
+                Mitatec.kurs(i).kod = profiles(profileIndex).ExchangeRecords(i).code
+                Mitatec.kurs(i).sembol = Trim(profiles(profileIndex).ExchangeRecords(i).prefix)
+                Mitatec.kurs(i).isim = Trim(profiles(profileIndex).ExchangeRecords(i).sign)
                 ' Rates come as integers scaled by 10^numberOfCentDigit. For example, rate 345678
                 ' with 4 digits gives 34.5678.
-                Mitatec.kurs(iag).kur = excgrec(profileIndex).ExchangeRecords(iag).rate / (10 ^ excgrec(profileIndex).ExchangeRecords(iag).numberOfCentDigit)
-                Mitatec.kurs(iag).numberOfCentDigit = excgrec(profileIndex).ExchangeRecords(iag).numberOfCentDigit
+                Mitatec.kurs(i).kur = profiles(profileIndex).ExchangeRecords(i).rate / (10 ^ profiles(profileIndex).ExchangeRecords(i).numberOfCentDigit)
+                Mitatec.kurs(i).numberOfCentDigit = profiles(profileIndex).ExchangeRecords(i).numberOfCentDigit
             Next
 
             Try
@@ -36,8 +36,8 @@ Partial Public Class CashRegisterClient
                 ' The output is the result code, then one record per rate. Fields are separated by
                 ' Messages.wp(), and each record ends with Messages.wo().
                 str = Mitatec.sonuc & Messages.wo() & str
-                For iag = 0 To Mitatec.kurs.Length - 1
-                    str = str & Mitatec.kurs(iag).kod & Messages.wp() & Mitatec.kurs(iag).sembol & Messages.wp() & Mitatec.kurs(iag).isim & Messages.wp() & Mitatec.kurs(iag).kur & Messages.wp() & Mitatec.kurs(iag).numberOfCentDigit & Messages.wo()
+                For i = 0 To Mitatec.kurs.Length - 1
+                    str = str & Mitatec.kurs(i).kod & Messages.wp() & Mitatec.kurs(i).sembol & Messages.wp() & Mitatec.kurs(i).isim & Messages.wp() & Mitatec.kurs(i).kur & Messages.wp() & Mitatec.kurs(i).numberOfCentDigit & Messages.wo()
                 Next
 
                 Return str
@@ -83,8 +83,8 @@ Partial Public Class CashRegisterClient
             ResetTransactionState()
         Loop
 
-        Dim iag As Integer
-        For iag = 0 To rec.stPayment.Length - 1
+        Dim i As Integer
+        For i = 0 To rec.stPayment.Length - 1
 
         Next
         ' The amount due is the receipt total plus KatkiPayiAmount by default. A nonzero
@@ -247,12 +247,12 @@ IptalHata:
                 ResetTransactionState()
 
             ElseIf islem = Messages.afh() Or islem = Messages.agg() Or islem = Messages.agh() Then
-                Dim CurRes As ULong = 0
+                Dim openHandle As ULong = 0
                 If islem = Messages.afh() Then
                     Dim rec As New ReceiptData
 
-                    durum = DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CurRes, 7UL, 0UL, 10000)
-                    TransactionHandle = CurRes
+                    durum = DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), openHandle, 7UL, 0UL, 10000)
+                    TransactionHandle = openHandle
                     islemSonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), rec, 10000)
 
                     islem = Messages.jl()
@@ -450,11 +450,11 @@ IptalHata:
 
     Public Sub ParseHexToArray(ByVal str As String, ByVal buf() As Byte, ByRef length As Integer)
         Dim bytes((CInt(str.Length / 2 - 1))) As Byte
-        Dim set_borders As Integer
-        For set_borders = 0 To bytes.Length - 1
+        Dim i As Integer
+        For i = 0 To bytes.Length - 1
             Dim s As String
-            s = str.Substring(set_borders * 2, 2)
-            bytes(set_borders) = Convert.ToByte(s, 16)
+            s = str.Substring(i * 2, 2)
+            bytes(i) = Convert.ToByte(s, 16)
         Next
         length = bytes.Length
         Array.Copy(bytes, 0, buf, 0, bytes.Length)
@@ -625,19 +625,19 @@ IptalHata:
     End Function
 
     Public Overrides Function okcmesaj_persampos() As String
-        Dim kurver(1023) As ResponseMessage
-        For index As Integer = 0 To kurver.Length - 1
-            kurver(index) = New ResponseMessage
+        Dim record(1023) As ResponseMessage
+        For index As Integer = 0 To record.Length - 1
+            record(index) = New ResponseMessage
         Next
         Dim recPmt As ReceiptData
 
         ' The count argument is 1, so only the first entry is sent.
-        kurver(0).len = 16
-        kurver(0).message = Messages.agq()
-        kurver(0).flag = 24
+        record(0).len = 16
+        record(0).message = Messages.agq()
+        record(0).flag = 24
 
         recPmt = New ReceiptData
-        Mitatec.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), kurver, 1, recPmt, 10000)
+        Mitatec.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), record, 1, recPmt, 10000)
 
         Return Mitatec.sonuc
     End Function

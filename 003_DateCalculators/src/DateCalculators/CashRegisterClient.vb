@@ -85,7 +85,7 @@ Partial Public Class CashRegisterClient
         Dim iYazarKasaDurumu As New ReceiptData
         Dim iMaliOzetKaydi As New TransactionRequest
 
-        Dim handle2 As ULong = 0
+        Dim handle As ULong = 0
         ' Source 0 is the only difference from tip_efatura (1) and tip_earsiv (2). The
         ' buffer filling and the TInvoice call are the same.
         iMaliOzetKaydi.source = Convert.ToByte(0)
@@ -115,7 +115,7 @@ Partial Public Class CashRegisterClient
     Public Overrides Function tip_efatura(taxNumber As String, reserved1 As String, documentNumber As String, documentDate As String, reserved2 As String) As String
         Dim iYazarKasaDurumu As New ReceiptData
         Dim iMaliOzetKaydi As New TransactionRequest
-        Dim handleCreditCardRefund As ULong = 0
+        Dim handle As ULong = 0
         iMaliOzetKaydi.source = Convert.ToByte(1)
         iMaliOzetKaydi.no = New Byte(24) {}
         CopyAsciiToBuffer(documentNumber, iMaliOzetKaydi.no, iMaliOzetKaydi.no.Length)
@@ -135,7 +135,7 @@ Partial Public Class CashRegisterClient
     Public Overrides Function tip_earsiv(taxNumber As String, reserved1 As String, documentNumber As String, documentDate As String, reserved2 As String) As String
         Dim iYazarKasaDurumu As New ReceiptData
         Dim iMaliOzetKaydi As New TransactionRequest
-        Dim handle5 As ULong = 0
+        Dim handle As ULong = 0
         iMaliOzetKaydi.source = Convert.ToByte(2)
         iMaliOzetKaydi.no = New Byte(24) {}
         CopyAsciiToBuffer(documentNumber, iMaliOzetKaydi.no, iMaliOzetKaydi.no.Length)
@@ -276,14 +276,14 @@ Partial Public Class CashRegisterClient
     End Function
     Public Overrides Function evrak_belgeodemekontrol() As String
         Dim iYazarKasaDurumu2 As New ReceiptData
-        Dim payoutVPLAmount As ULong = 0
+        Dim openHandle As ULong = 0
         Dim openSales(0) As PaymentItem
         If ResolveTransactionHandle(CurrentInterface) = 0 Then
             ResetTransactionState()
         End If
 
 
-        sonuc = CStr(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), payoutVPLAmount, 7, 0, 10000))
+        sonuc = CStr(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), openHandle, 7, 0, 10000))
         sonuc = CStr(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), iYazarKasaDurumu2, 10000))
         Try
             ' A string is compared with the number 0, so sonuc is converted to a number. A
