@@ -121,8 +121,7 @@ Partial Public Class CashRegisterClient
                     okcmesaj_persampos()
                     Mitatec.sonuc = DeviceCommands.QueryDiscountTotals(CurrentInterface, ResolveTransactionHandle(CurrentInterface), 100000)
                     If Mitatec.sonuc <> 0 AndAlso Mitatec.sonuc <> 2080 Then GoTo IptalHata
-                    Dim handle As ULong = ResolveTransactionHandle(CurrentInterface)
-                    Mitatec.sonuc = DeviceCommands.QueryLastStatus(CurrentInterface, handle, 10000)
+                    Mitatec.sonuc = DeviceCommands.QueryLastStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), 10000)
 
                 End If
         End Select
@@ -396,9 +395,8 @@ IptalHata:
             Dim actLength As Integer = 0
             Dim cLength As UShort = 0
 
-            Dim _tempByteArray1 As Byte() = sepet_datas(i)
-            copy = _tempByteArray1
-            actLength = _tempByteArray1.Length
+            copy = sepet_datas(i)
+            actLength = copy.Length
 
             Dim sb As String = Messages.xn()
             ' Bytes 0-3 hold the number lowest byte first, so they are read from byte 3 down to
@@ -585,7 +583,7 @@ IptalHata:
             Dim parsed As DateTime = DateTime.ParseExact(transferDate, Messages.xl(), Nothing)
             ' Seconds are dropped. The subtraction ignores DateTimeKind, so the parsed time is
             ' counted as UTC: one day after the epoch gives 86400.
-            Dim transferTime As New DateTime(parsed.Year, parsed.Month, parsed.Day, Integer.Parse(CStr(parsed.Hour)), Integer.Parse(CStr(parsed.Minute)), 0)
+            Dim transferTime As New DateTime(parsed.Year, parsed.Month, parsed.Day, parsed.Hour, parsed.Minute, 0)
             Dim epoch As New DateTime(1970, 1, 1, 0, 0, 0, DateTimeKind.Utc)
             waybill.TransferDate = CUInt((transferTime - epoch).TotalSeconds)
         Catch ex As Exception

@@ -58,7 +58,7 @@ Namespace DateCalculators
             ' kg is a string converted to Boolean, so it must read as "True", "False" or a number.
             ' Other text throws InvalidCastException.
             If kg Then
-                item.count = CUInt(miktar * CDbl(1000))
+                item.count = CUInt(miktar * 1000)
                 item.countPrecition = 3
                 item.unitType = 2
             Else
@@ -191,8 +191,7 @@ Namespace DateCalculators
             ElseIf reportType = 24 Then
                 report.EKUNo = CUInt(ekuNo)
             ElseIf reportType = 4 Then
-                ' Val of an Integer goes through its text form, so this is simply startZNo > 0.
-                If Val(startZNo) > 0 Then
+                If startZNo > 0 Then
                     report.finish.ZNo = CUInt(endZNo)
                     report.start.ZNo = CUInt(startZNo)
                 Else
@@ -283,8 +282,7 @@ Namespace DateCalculators
             Dim odemeTutari As UInteger = 0
             odemeTutari = CUInt(CDbl(tutar) * 100)
             ' Codes outside the listed cases, e.g. "2", return Messages.afz().
-            Dim tip As String = odemeTipi
-            Select Case tip
+            Select Case odemeTipi
                 Case CStr(8UL)
                     Dim uygulamaSayisi As Byte = 24
                     Dim bulunan As Byte = 0
@@ -319,7 +317,7 @@ Namespace DateCalculators
                     For i As Integer = 0 To odemeler.Length - 1
                         odemeler(i) = New PaymentItem()
                     Next
-                    odemeler(0).typeOfPayment = CUInt(tip)
+                    odemeler(0).typeOfPayment = CUInt(odemeTipi)
                     odemeler(0).subtypeOfPayment = 0UI
                     odemeler(0).payAmount = odemeTutari
                     odemeler(0).payAmountCurrencyCode = CUShort(Val(dovizKodu))
@@ -459,7 +457,7 @@ Namespace DateCalculators
                 ' entries. A count of 0 gives an empty array.
                 ReDim Mitatec.deps(bolumAdedi - 1)
                 For i As Integer = 0 To bolumAdedi - 1
-                    Mitatec.deps(i).kdvid = CInt(bolumler(i).u8TaxIndex.ToString())
+                    Mitatec.deps(i).kdvid = bolumler(i).u8TaxIndex
                     ' CInt rounds half to even, so a rate of 850 is stored as 8, 950 as 10 and
                     ' 1850 as 18. evrak_satirsatiskdv matches its id argument against this rounded
                     ' whole number.

@@ -88,7 +88,7 @@ Partial Public Class CashRegisterClient
         Dim handle As ULong = 0
         ' Source 0 is the only difference from tip_efatura (1) and tip_earsiv (2). The
         ' buffer filling and the TInvoice call are the same.
-        iMaliOzetKaydi.source = Convert.ToByte(0)
+        iMaliOzetKaydi.source = 0
         ' New Byte(24) holds 25 bytes, and that length is passed to CopyAsciiToBuffer as its
         ' limit.
         iMaliOzetKaydi.no = New Byte(24) {}
@@ -116,7 +116,7 @@ Partial Public Class CashRegisterClient
         Dim iYazarKasaDurumu As New ReceiptData
         Dim iMaliOzetKaydi As New TransactionRequest
         Dim handle As ULong = 0
-        iMaliOzetKaydi.source = Convert.ToByte(1)
+        iMaliOzetKaydi.source = 1
         iMaliOzetKaydi.no = New Byte(24) {}
         CopyAsciiToBuffer(documentNumber, iMaliOzetKaydi.no, iMaliOzetKaydi.no.Length)
         iMaliOzetKaydi.tck_no = New Byte(11) {}
@@ -136,7 +136,7 @@ Partial Public Class CashRegisterClient
         Dim iYazarKasaDurumu As New ReceiptData
         Dim iMaliOzetKaydi As New TransactionRequest
         Dim handle As ULong = 0
-        iMaliOzetKaydi.source = Convert.ToByte(2)
+        iMaliOzetKaydi.source = 2
         iMaliOzetKaydi.no = New Byte(24) {}
         CopyAsciiToBuffer(documentNumber, iMaliOzetKaydi.no, iMaliOzetKaydi.no.Length)
         iMaliOzetKaydi.tck_no = New Byte(11) {}
@@ -354,7 +354,7 @@ Partial Public Class CashRegisterClient
         If CDbl(isWeighed) = 1 Then
             ' Weighed items carry three decimals: a quantity of "1.25" gives a count of 1250 with
             ' precision 3.
-            iDeptSale.count = CUInt(quantity * CDbl(1000))
+            iDeptSale.count = CUInt(quantity * 1000)
             iDeptSale.countPrecition = 3
             iDeptSale.unitType = 2
         Else
@@ -375,7 +375,7 @@ Partial Public Class CashRegisterClient
             Dim bufferpaket As Byte() = New Byte(1023) {}
             Dim bufferpaketsize As Integer = 0
             bufferpaketsize = DeviceLink.ExecuteCommand(bufferpaket, bufferpaket.Length, iDeptSale)
-            sonuc = (CStr(AppendBasketFrame(Messages.afl(), bufferpaket, bufferpaketsize)))
+            sonuc = CStr(AppendBasketFrame(Messages.afl(), bufferpaket, bufferpaketsize))
         Else
             Dim retryCount As Integer = 0
 

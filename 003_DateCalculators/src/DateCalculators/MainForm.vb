@@ -7,7 +7,7 @@ Namespace DateCalculators
         Inherits Form
 
         Dim data As String = Nothing
-        Dim bytes() As Byte = New [Byte](1023) {}
+        Dim bytes() As Byte = New Byte(1023) {}
         Dim localEndPoint As New IPEndPoint(IPAddress.Any, 11000)
 
         Dim listener As New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
@@ -28,8 +28,8 @@ Namespace DateCalculators
             listener.Bind(localEndPoint)
             listener.Listen(100000)
 
-            Dim fer As New Threading.Thread(Sub() ListenForRequests())
-            fer.Start()
+            Dim listenerThread As New Threading.Thread(Sub() ListenForRequests())
+            listenerThread.Start()
         End Sub
 
         Function ListenForRequests()

@@ -16,7 +16,7 @@ Friend Class TurkishCodec
     ''' </summary>
     Public Shared Function EncodeTurkish(ByVal text As String) As Byte()
         ' Length is text.Length + 1, leaving the last slot for the terminator.
-        Dim result(text.Length() + 1 - 1) As Byte
+        Dim result(text.Length) As Byte
         Dim position As Integer = 0
         For Each ch As Char In text
             Select Case ch
@@ -55,7 +55,7 @@ Friend Class TurkishCodec
                     ' throws OverflowException otherwise.
                     result(position) = Convert.ToByte(ch)
             End Select
-            Threading.Interlocked.Increment(position)
+            position += 1
         Next
         result(position) = &H0
         Return result
@@ -109,7 +109,7 @@ Friend Class TurkishCodec
             Else
                 ' Unlisted bytes become the character with the same numeric code, so &H41 gives
                 ' "A".
-                result += ChrW(Convert.ToInt32(data(position)))
+                result += ChrW(data(position))
             End If
         Next
         Return result
