@@ -675,7 +675,7 @@ IptalHata:
 
         ' Each pair repeats the same argument, so every range given to SendReportRequest covers a
         ' single value.
-        Return SendReportRequest(23, CInt(value2), CInt(value2), CInt(value1), CInt(value1), CDate(Messages.afw()), CDate(Messages.afw()), CInt(value3))
+        Return SendReportRequest(ExtDeviceFunction.GMP_EXT_DEVICE_FUNC_EKU_RAPOR_FISTEN_FISE, CInt(value2), CInt(value2), CInt(value1), CInt(value1), CDate(Messages.afw()), CDate(Messages.afw()), CInt(value3))
     End Function
 
     Public Overrides Function kasiyerlogin(ByVal index As String, ByVal text As String) As String

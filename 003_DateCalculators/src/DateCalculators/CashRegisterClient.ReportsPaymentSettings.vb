@@ -60,9 +60,9 @@ Namespace DateCalculators
             If kg Then
                 item.count = CUInt(miktar * 1000)
                 item.countPrecition = 3
-                item.unitType = 2
+                item.unitType = ItemUnit.ITEM_KILOGRAM
             Else
-                item.unitType = 0
+                item.unitType = ItemUnit.ITEM_NONE
                 item.countPrecition = 0
             End If
             item.name = isim
@@ -166,7 +166,7 @@ Namespace DateCalculators
         Public Function SendReportRequest(ByVal reportType As Integer, ByVal startFNo As Integer, ByVal endFNo As Integer, ByVal startZNo As Integer, ByVal endZNo As Integer, ByVal startDate As DateTime, ByVal endDate As DateTime, ByVal ekuNo As Integer) As Object
             Dim report As New EkuReport()
             report.Password.supervisor = Mitatec.yoneticisifre
-            If reportType = 22 Or reportType = 16 Then
+            If reportType = ExtDeviceFunction.GMP_EXT_DEVICE_FUNC_EKU_RAPOR_IKI_TARIH_ARASI Or reportType = 16 Then
                 report.start.date.year = CUShort(startDate.Year)
                 report.start.date.month = CByte(startDate.Month)
                 report.start.date.day = CByte(startDate.Day)
@@ -179,18 +179,18 @@ Namespace DateCalculators
                 report.finish.time.hour = CByte(endDate.Hour)
                 report.finish.time.minute = CByte(endDate.Minute)
                 report.finish.time.second = CByte(endDate.Second)
-            ElseIf reportType = 21 Then
+            ElseIf reportType = ExtDeviceFunction.GMP_EXT_DEVICE_FUNC_EKU_RAPOR_IKI_Z_ARASI Then
                 report.finish.ZNo = CUInt(endZNo)
                 report.start.ZNo = CUInt(startZNo)
-            ElseIf reportType = 23 Then
+            ElseIf reportType = ExtDeviceFunction.GMP_EXT_DEVICE_FUNC_EKU_RAPOR_FISTEN_FISE Then
                 report.finish.ZNo = CUInt(endZNo)
                 report.start.ZNo = CUInt(startZNo)
                 report.finish.FNo = CUInt(endFNo)
                 report.start.FNo = CUInt(startFNo)
                 report.EKUNo = CUInt(ekuNo)
-            ElseIf reportType = 24 Then
+            ElseIf reportType = ExtDeviceFunction.GMP_EXT_DEVICE_FUNC_EKU_RAPOR_Z_KOPYA Then
                 report.EKUNo = CUInt(ekuNo)
-            ElseIf reportType = 4 Then
+            ElseIf reportType = ExtDeviceFunction.GMP_EXT_DEVICE_FUNC_BIT_MALI_RAPOR Then
                 If startZNo > 0 Then
                     report.finish.ZNo = CUInt(endZNo)
                     report.start.ZNo = CUInt(startZNo)
@@ -219,11 +219,11 @@ Namespace DateCalculators
         Public Overrides Function rapor_x() As String
             ' The dates are ignored for type 3, but CDate still runs, so Messages.afw() must parse
             ' as a date or this throws.
-            Return CStr(SendReportRequest(3, 0, 0, 0, 0, CDate(Messages.afw()), CDate(Messages.afw()), 1))
+            Return CStr(SendReportRequest(ExtDeviceFunction.GMP_EXT_DEVICE_FUNC_BIT_X_RAPOR, 0, 0, 0, 0, CDate(Messages.afw()), CDate(Messages.afw()), 1))
         End Function
 
         Public Overrides Function rapor_z() As String
-            Return CStr(SendReportRequest(2, 0, 0, 0, 0, CDate(Messages.afw()), CDate(Messages.afw()), 1))
+            Return CStr(SendReportRequest(ExtDeviceFunction.GMP_EXT_DEVICE_FUNC_BIT_Z_RAPOR, 0, 0, 0, 0, CDate(Messages.afw()), CDate(Messages.afw()), 1))
         End Function
 
         Public Overrides Function rapor_gunsonu(ByVal bankaId As String) As String
@@ -237,21 +237,21 @@ Namespace DateCalculators
         Public Overrides Function rapor_ekubelgeokumazno(ByVal ilkZ As String, ByVal sonZ As String, ByVal ilkFis As String, ByVal sonFis As String, ByVal ekuNo As String) As String
             ' Type 21 reads only the Z range, so ilkFis, sonFis and ekuNo have no effect on the
             ' request.
-            Return CStr(SendReportRequest(21, 0, 0, CInt(ilkZ), CInt(sonZ), CDate(Messages.afw()), CDate(Messages.afw()), CInt(ekuNo)))
+            Return CStr(SendReportRequest(ExtDeviceFunction.GMP_EXT_DEVICE_FUNC_EKU_RAPOR_IKI_Z_ARASI, 0, 0, CInt(ilkZ), CInt(sonZ), CDate(Messages.afw()), CDate(Messages.afw()), CInt(ekuNo)))
         End Function
 
         Public Overrides Function rapor_malibellekraporutarih(ByVal baslangic As String, ByVal bitis As String) As String
-            Return CStr(SendReportRequest(4, 0, 0, 0, 0, CDate(baslangic), CDate(bitis), 1))
+            Return CStr(SendReportRequest(ExtDeviceFunction.GMP_EXT_DEVICE_FUNC_BIT_MALI_RAPOR, 0, 0, 0, 0, CDate(baslangic), CDate(bitis), 1))
         End Function
 
         Public Overrides Function rapor_malibellekraporuz(ByVal ilkZ As String, ByVal sonZ As String) As String
             ' With ilkZ of 0 this falls through to a date-range report using the Messages.afw()
             ' dates.
-            Return CStr(SendReportRequest(4, 0, 0, CInt(ilkZ), CInt(sonZ), CDate(Messages.afw()), CDate(Messages.afw()), 1))
+            Return CStr(SendReportRequest(ExtDeviceFunction.GMP_EXT_DEVICE_FUNC_BIT_MALI_RAPOR, 0, 0, CInt(ilkZ), CInt(sonZ), CDate(Messages.afw()), CDate(Messages.afw()), 1))
         End Function
 
         Public Overrides Function rapor_ekudetay() As String
-            Return CStr(SendReportRequest(25, 0, 0, 0, 0, CDate(Messages.afw()), CDate(Messages.afw()), 1))
+            Return CStr(SendReportRequest(ExtDeviceFunction.GMP_EXT_DEVICE_FUNC_EKU_RAPOR_DETAIL, 0, 0, 0, 0, CDate(Messages.afw()), CDate(Messages.afw()), 1))
         End Function
 
         ''' <summary>
@@ -305,9 +305,8 @@ Namespace DateCalculators
                         odemeler(0).typeOfPayment = 8UL
                         odemeler(0).subtypeOfPayment = 0UI
                         odemeler(0).payAmount = odemeTutari
-                        ' 949 is the ISO 4217 numeric code of the Turkish lira. This case always
-                        ' pays in it, regardless of dovizKodu.
-                        odemeler(0).payAmountCurrencyCode = 949
+                        ' This case always pays in Turkish lira, regardless of dovizKodu.
+                        odemeler(0).payAmountCurrencyCode = CurrencyCode.CURRENCY_TL
                         odemeler(0).bankBkmId = CUShort(bankaId)
                         odemeler(0).numberOfinstallments = 0
                         Return RunPaymentLoop(odemeler, 1, bilgi1, bilgi2, bilgi3)
@@ -333,7 +332,7 @@ Namespace DateCalculators
                         odemeler(i) = New PaymentItem()
                     Next
                     ' A currency code of 0 defaults to 949. An empty dovizKodu throws in CDbl.
-                    If CDbl(dovizKodu) = 0 Then dovizKodu = CStr(949UI)
+                    If CDbl(dovizKodu) = 0 Then dovizKodu = CStr(CurrencyCode.CURRENCY_TL)
                     ' taksit is compared as text. "0" and "1" give subtype 1, and "2" or "12" give
                     ' 2. Text that sorts below "1", such as "05", matches no case and leaves the
                     ' subtype at its default.

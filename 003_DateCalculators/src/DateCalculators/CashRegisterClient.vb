@@ -356,10 +356,10 @@ Partial Public Class CashRegisterClient
             ' precision 3.
             iDeptSale.count = CUInt(quantity * 1000)
             iDeptSale.countPrecition = 3
-            iDeptSale.unitType = 2
+            iDeptSale.unitType = ItemUnit.ITEM_KILOGRAM
         Else
 
-            iDeptSale.unitType = 0
+            iDeptSale.unitType = ItemUnit.ITEM_NONE
             ' CUInt rounds to even, so "2.5" becomes 2 pieces.
             iDeptSale.count = CUInt(quantity)
             iDeptSale.countPrecition = 0
@@ -422,7 +422,7 @@ Partial Public Class CashRegisterClient
         multiCurrencyArray(1).ProfileName = Messages.afo()
         multiCurrencyArray(1).NumberOfCurrency = 3
         ' 840, 978 and 826 are the ISO 4217 numeric codes for USD, EUR and GBP.
-        multiCurrencyArray(1).ExchangeRecords(0).code = 840
+        multiCurrencyArray(1).ExchangeRecords(0).code = CurrencyCode.CURRENCY_DOLAR
         ' Rates carry four decimals, matching numberOfCentDigit: "32.5" becomes 325000.
         multiCurrencyArray(1).ExchangeRecords(0).rate = CULng(usdRate * 10000)
         ' 44 and 46 are the ASCII codes for ',' and '.', used as the cent and thousand separators.
@@ -432,7 +432,7 @@ Partial Public Class CashRegisterClient
         multiCurrencyArray(1).ExchangeRecords(0).prefix = Messages.afp()
         multiCurrencyArray(1).ExchangeRecords(0).sign = Messages.afq()
         multiCurrencyArray(1).ExchangeRecords(0).tousandSeperator = 46
-        multiCurrencyArray(1).ExchangeRecords(1).code = 978
+        multiCurrencyArray(1).ExchangeRecords(1).code = CurrencyCode.CURRENCY_EU
         multiCurrencyArray(1).ExchangeRecords(1).rate = CULng(eurRate * 10000)
         multiCurrencyArray(1).ExchangeRecords(1).centSeperator = 44
         multiCurrencyArray(1).ExchangeRecords(1).locationOfSign = 82
@@ -440,7 +440,7 @@ Partial Public Class CashRegisterClient
         multiCurrencyArray(1).ExchangeRecords(1).prefix = Messages.zj()
         multiCurrencyArray(1).ExchangeRecords(1).sign = Messages.afr()
         multiCurrencyArray(1).ExchangeRecords(1).tousandSeperator = 46
-        multiCurrencyArray(1).ExchangeRecords(2).code = 826
+        multiCurrencyArray(1).ExchangeRecords(2).code = CurrencyCode.CURRENCY_GPR
         multiCurrencyArray(1).ExchangeRecords(2).rate = CULng(gbpRate * 10000)
         multiCurrencyArray(1).ExchangeRecords(2).centSeperator = 44
         multiCurrencyArray(1).ExchangeRecords(2).locationOfSign = 82
