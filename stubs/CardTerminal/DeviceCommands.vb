@@ -1,6 +1,6 @@
-' STAND-IN for the card-terminal device SDK (DeviceCommands), which is not to be had: transactions,
-' ticket types, the closing steps, parameters and the TLV helpers of the in-memory device in
-' DeviceLink.vb. Written from the calls in 003_DateCalculators/src/DateCalculators.
+' STAND-IN for the card-terminal device SDK (DeviceCommands), which is not to be had.
+' Transactions, ticket types, the closing steps, parameters and the TLV helpers of the in-memory
+' device in DeviceLink.vb.
 Namespace DateCalculators
     Public Module DeviceCommands
         Private NextHandle As ULong = 1000

@@ -1,12 +1,11 @@
-' STAND-IN for the card-terminal device SDK (DeviceLink), which is not to be had. Written from the
-' calls in 003_DateCalculators/src/DateCalculators, not from the maker: an in-memory device that
-' connects at once and keeps one receipt (lines, discounts, payments, totals), the header, the VAT,
-' department, currency-profile and application tables, the receipt limit and the Z and receipt
-' numbers, and answers from them. Result code 0 = OK. Parameters whose type is a project type are
-' Object and used late-bound (this library cannot reference App).
+' STAND-IN for the card-terminal device SDK (DeviceLink), which is not to be had.
+' An in-memory device that connects at once and keeps one receipt (lines, discounts, payments,
+' totals), the header, the VAT, department, currency-profile and application tables, the receipt
+' limit and the Z and receipt numbers, and answers from them. Result code 0 = OK. Parameters
+' whose type is a project type are Object and used late-bound (this library cannot reference App).
 Namespace DateCalculators
     ''' <summary>
-    ''' Ticket types set on an open transaction (the stand-in's own numbering).
+    ''' Ticket types set on an open transaction (this library's own numbering).
     ''' </summary>
     Public Enum CommandCodes
         TProcessSale
@@ -21,7 +20,7 @@ Namespace DateCalculators
     End Enum
 
     ''' <summary>
-    ''' The device's state and the commands that carry data (stand-in).
+    ''' The device's state and the commands that carry data.
     ''' </summary>
     Public Module DeviceLink
         Friend Const ERR_NO_TRANSACTION As UInteger = 1001, ERR_NOT_PAID As UInteger = 1002, ERR_NOT_FOUND As UInteger = 1003, ERR_RECEIPT_OPEN As UInteger = 1004
