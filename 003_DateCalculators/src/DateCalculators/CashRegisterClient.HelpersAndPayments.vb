@@ -484,7 +484,7 @@ IptalHata:
 
     End Function
 
-    Public Overrides Function tip_tahsilat(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String, ByVal value6 As String) As String
+    Public Overrides Function tip_tahsilat(ByVal isim As String, ByVal vdtcno As String, ByVal tutar As String, ByVal seri As String, ByVal sirano As String, ByVal tarih As String) As String
         Return Messages.agp()
     End Function
     Public Overrides Function tip_kasacikis(ByVal part As String) As String
@@ -504,61 +504,61 @@ IptalHata:
     ''' Each of these wrappers calls the eight-argument odeme with its own single-bit
     ''' value as the first argument.
     ''' </summary>
-    Public Overrides Function odeme_nakit(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return odeme(CStr(1UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_nakit(ByVal tutar As String, ByVal doviz As String, ByVal mesaj1 As String, ByVal mesaj2 As String, ByVal mesaj3 As String) As String
+        Return odeme(CStr(1UL), CStr(0), CStr(0), tutar, doviz, mesaj1, mesaj2, mesaj3)
     End Function
 
     ''' <summary>
     ''' This overload and the six-argument one also pass a caller value as the third argument, which
     ''' moves the remaining values one position along.
     ''' </summary>
-    Public Overrides Function odeme_kredi(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String, ByVal value6 As String, ByVal value7 As String) As String
-        Return odeme(CStr(4UL), value2, value3, value1, value4, value5, value6, value7)
+    Public Overrides Function odeme_kredi(ByVal tutar As String, ByVal taksit As String, ByVal bankaid As String, ByVal doviz As String, ByVal mesaj1 As String, ByVal mesaj2 As String, ByVal mesaj3 As String) As String
+        Return odeme(CStr(4UL), taksit, bankaid, tutar, doviz, mesaj1, mesaj2, mesaj3)
     End Function
 
-    Public Overrides Function odeme_puan(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return odeme(CStr(512UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_puan(ByVal tutar As String, ByVal doviz As String, ByVal mesaj1 As String, ByVal mesaj2 As String, ByVal mesaj3 As String) As String
+        Return odeme(CStr(512UL), CStr(0), CStr(0), tutar, doviz, mesaj1, mesaj2, mesaj3)
     End Function
 
-    Public Overrides Function odeme_yemekceki(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String, ByVal value6 As String) As String
-        Return odeme(CStr(8UL), CStr(0), value2, value1, value3, value4, value5, value6)
+    Public Overrides Function odeme_yemekceki(ByVal tutar As String, ByVal firmaid As String, ByVal doviz As String, ByVal mesaj1 As String, ByVal mesaj2 As String, ByVal mesaj3 As String) As String
+        Return odeme(CStr(8UL), CStr(0), firmaid, tutar, doviz, mesaj1, mesaj2, mesaj3)
     End Function
 
-    Public Overrides Function odeme_mobil(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return odeme(CStr(16UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_mobil(ByVal tutar As String, ByVal doviz As String, ByVal mesaj1 As String, ByVal mesaj2 As String, ByVal mesaj3 As String) As String
+        Return odeme(CStr(16UL), CStr(0), CStr(0), tutar, doviz, mesaj1, mesaj2, mesaj3)
     End Function
 
-    Public Overrides Function odeme_giderpusulasi(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return odeme(CStr(1024UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_giderpusulasi(ByVal tutar As String, ByVal doviz As String, ByVal mesaj1 As String, ByVal mesaj2 As String, ByVal mesaj3 As String) As String
+        Return odeme(CStr(1024UL), CStr(0), CStr(0), tutar, doviz, mesaj1, mesaj2, mesaj3)
     End Function
 
-    Public Overrides Function odeme_ikram(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return odeme(CStr(64UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_ikram(ByVal tutar As String, ByVal doviz As String, ByVal mesaj1 As String, ByVal mesaj2 As String, ByVal mesaj3 As String) As String
+        Return odeme(CStr(64UL), CStr(0), CStr(0), tutar, doviz, mesaj1, mesaj2, mesaj3)
     End Function
 
-    Public Overrides Function odeme_odemesiz(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return odeme(CStr(128UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_odemesiz(ByVal tutar As String, ByVal doviz As String, ByVal mesaj1 As String, ByVal mesaj2 As String, ByVal mesaj3 As String) As String
+        Return odeme(CStr(128UL), CStr(0), CStr(0), tutar, doviz, mesaj1, mesaj2, mesaj3)
     End Function
 
-    Public Overrides Function odeme_kapora(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return odeme(CStr(256UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_kapora(ByVal tutar As String, ByVal doviz As String, ByVal mesaj1 As String, ByVal mesaj2 As String, ByVal mesaj3 As String) As String
+        Return odeme(CStr(256UL), CStr(0), CStr(0), tutar, doviz, mesaj1, mesaj2, mesaj3)
     End Function
 
-    Public Overrides Function odeme_bankatransferi(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return odeme(CStr(2048UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_bankatransferi(ByVal tutar As String, ByVal doviz As String, ByVal mesaj1 As String, ByVal mesaj2 As String, ByVal mesaj3 As String) As String
+        Return odeme(CStr(2048UL), CStr(0), CStr(0), tutar, doviz, mesaj1, mesaj2, mesaj3)
     End Function
 
-    Public Overrides Function odeme_carihesap(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return odeme(CStr(8192UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_carihesap(ByVal tutar As String, ByVal doviz As String, ByVal mesaj1 As String, ByVal mesaj2 As String, ByVal mesaj3 As String) As String
+        Return odeme(CStr(8192UL), CStr(0), CStr(0), tutar, doviz, mesaj1, mesaj2, mesaj3)
     End Function
 
-    Public Overrides Function odeme_hediyeceki(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return odeme(CStr(32UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_hediyeceki(ByVal tutar As String, ByVal doviz As String, ByVal mesaj1 As String, ByVal mesaj2 As String, ByVal mesaj3 As String) As String
+        Return odeme(CStr(32UL), CStr(0), CStr(0), tutar, doviz, mesaj1, mesaj2, mesaj3)
     End Function
 
-    Public Overrides Function odeme_iptal(ByVal functionNo As String) As String
+    Public Overrides Function odeme_iptal(ByVal id As String) As String
         Dim rec As New ReceiptData
-        Return CStr(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CUShort(functionNo), rec, 10000))
+        Return CStr(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CUShort(id), rec, 10000))
     End Function
 
     ''' <summary>
@@ -601,11 +601,11 @@ IptalHata:
         End If
     End Function
 
-    Public Overrides Function tip_kurumfaturatahsilat(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String, ByVal value6 As String) As String
+    Public Overrides Function tip_kurumfaturatahsilat(ByVal aboneno As String, ByVal faturano As String, ByVal tarih As String, ByVal tutar As String, ByVal firmaunvan As String, ByVal komisyon As String) As String
         Return Messages.agp()
     End Function
 
-    Public Overrides Function yazarkasakapat(ByVal value1 As String) As String
+    Public Overrides Function yazarkasakapat(ByVal serino As String) As String
         Return Messages.jl()
     End Function
 
@@ -671,17 +671,17 @@ IptalHata:
         Return Mitatec.fisno
     End Function
 
-    Public Overrides Function fiskopyasi(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String) As String
+    Public Overrides Function fiskopyasi(ByVal zno As String, ByVal fisno As String, ByVal ekuno As String) As String
 
         ' Each pair repeats the same argument, so every range given to SendReportRequest covers a
         ' single value.
-        Return SendReportRequest(ExtDeviceFunction.GMP_EXT_DEVICE_FUNC_EKU_RAPOR_FISTEN_FISE, CInt(value2), CInt(value2), CInt(value1), CInt(value1), CDate(Messages.afw()), CDate(Messages.afw()), CInt(value3))
+        Return SendReportRequest(ExtDeviceFunction.GMP_EXT_DEVICE_FUNC_EKU_RAPOR_FISTEN_FISE, CInt(fisno), CInt(fisno), CInt(zno), CInt(zno), CDate(Messages.afw()), CDate(Messages.afw()), CInt(ekuno))
     End Function
 
-    Public Overrides Function kasiyerlogin(ByVal index As String, ByVal text As String) As String
+    Public Overrides Function kasiyerlogin(ByVal index As String, ByVal sifre As String) As String
 
         ' Callers pass a 1-based index, which is converted here to 0-based. It must be numeric.
-        Mitatec.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, CInt(index) - 1, text)
+        Mitatec.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, CInt(index) - 1, sifre)
         Return Mitatec.sonuc
 
     End Function

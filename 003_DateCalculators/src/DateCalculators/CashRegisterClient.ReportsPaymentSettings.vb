@@ -102,7 +102,7 @@ Namespace DateCalculators
             Return DispatchCommand(Mitatec.sonuc)
         End Function
 
-        Public Overrides Function indirim_satir_yuzde(ByVal sayac As String, ByVal tr As String) As String
+        Public Overrides Function indirim_satir_yuzde(ByVal oran As String, ByVal satirno As String) As String
             Dim pbuf As ReceiptData = New ReceiptData()
             Dim buf = New Byte(23) {}
             Dim i = 0
@@ -115,12 +115,12 @@ Namespace DateCalculators
             If ResolveTransactionHandle(CurrentInterface) = 0 Then
                 ResetTransactionState()
             End If
-            ' sayac must be a whole number from 0 to 255 (CByte) and tr from 0 to 65535 (CUShort).
+            ' oran must be a whole number from 0 to 255 (CByte) and satirno from 0 to 65535 (CUShort).
             ' Otherwise the conversion throws before anything is sent.
-            Return DispatchCommand(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CByte(sayac), Messages.xn(), pbuf, CUShort(tr), 0, 10000))
+            Return DispatchCommand(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CByte(oran), Messages.xn(), pbuf, CUShort(satirno), 0, 10000))
         End Function
 
-        Public Overrides Function indirim_satir_tutar(ByVal fiyat As String, ByVal tr As String) As String
+        Public Overrides Function indirim_satir_tutar(ByVal fiyat As String, ByVal satirno As String) As String
             Dim pbuf As ReceiptData = New ReceiptData()
             Dim buf = New Byte(23) {}
             Dim i = 0
@@ -128,7 +128,7 @@ Namespace DateCalculators
                 buf(i) = &HFF
                 i += 1
             End While
-            Return DispatchCommand(DeviceLink.ExecuteSaleStep(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(CDbl(fiyat) * 100), Messages.xn(), pbuf, CUShort(tr), 10000))
+            Return DispatchCommand(DeviceLink.ExecuteSaleStep(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(CDbl(fiyat) * 100), Messages.xn(), pbuf, CUShort(satirno), 10000))
         End Function
 
         Public Overrides Function indirim_tutar(ByVal fiyat As String) As String

@@ -221,7 +221,7 @@ Partial Public Class CashRegisterClient
         End If
 
     End Function
-    Public Overrides Function evrak_satiriptal(value As String) As String
+    Public Overrides Function evrak_satiriptal(satir As String) As String
         Dim iYazarKasaDurumu2 As New ReceiptData
 
         Dim chBuildVP24ReferenceNumber As Byte() = New Byte(23) {}
@@ -234,7 +234,7 @@ Partial Public Class CashRegisterClient
         End If
 
         ' CUShort throws OverflowException outside 0 to 65535.
-        Return DispatchCommand(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CUShort(value), 1, 0, iYazarKasaDurumu2, 10000))
+        Return DispatchCommand(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CUShort(satir), 1, 0, iYazarKasaDurumu2, 10000))
 
 
     End Function
