@@ -136,8 +136,8 @@ IptalHata:
     ''' sends them.
     ''' </summary>
     Private Function AppendBasketFrame(ByVal PNr As String, ByVal prc() As Byte, ByVal length As Integer) As Object
-        Dim bf As Byte()
-        ReDim bf(length + 6 - 1)
+        Dim frame As Byte()
+        ReDim frame(length + 6 - 1)
         '--------------------------------------------------------------------
         'Parameter number 
         Dim parameterNumber(3) As Byte
@@ -145,7 +145,7 @@ IptalHata:
 
         ' ReadResponseBlocks passes blocks with this parameter number on to the device.
         ParseHexReversed(16747145.ToString(Messages.abs()), parameterNumber, startP)
-        Buffer.BlockCopy(parameterNumber, 0, bf, 0, 4)
+        Buffer.BlockCopy(parameterNumber, 0, frame, 0, 4)
 
 
         '--------------------------------------------------------------------
@@ -164,13 +164,13 @@ IptalHata:
 
         ' Only two bytes hold the length, so length must fit in 16 bits; a longer hex text would
         ' not fit in lenSize.
-        Buffer.BlockCopy(lenSize, 0, bf, 4, 2)
+        Buffer.BlockCopy(lenSize, 0, frame, 4, 2)
 
         '--------------------------------------------------------------------
         'Value
-        Buffer.BlockCopy(prc, 0, bf, 6, length)
+        Buffer.BlockCopy(prc, 0, frame, 6, length)
 
-        sepet_datas.Add(bf)
+        sepet_datas.Add(frame)
         Return Messages.jl()
     End Function
 
@@ -308,14 +308,14 @@ IptalHata:
     ''' stored id. Stored ids must be at least 24 bytes long.
     ''' </summary>
     Private Function GetUniqueIdBytes(ByVal aFlag As UInteger) As Byte()
-        Dim ot(23) As Byte
+        Dim uniqueId(23) As Byte
 
         If TransactionUniqueIdList.ContainsKey(aFlag) Then
-            Array.Copy(TransactionUniqueIdList(aFlag), ot, 24)
+            Array.Copy(TransactionUniqueIdList(aFlag), uniqueId, 24)
 
         End If
 
-        Return ot
+        Return uniqueId
     End Function
 
     ''' <summary>

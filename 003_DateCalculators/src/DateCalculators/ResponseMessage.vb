@@ -48,8 +48,8 @@ Friend Class VasPaymentTable
         ' 3.
         ReDim List(MAX_VAS_PAYMENT_COUNT - 1)
         ' Every slot is filled here, so List(i) is not Nothing after construction.
-        For yx As Integer = 0 To MAX_VAS_PAYMENT_COUNT - 1
-            List(yx) = New VasPaymentEntry()
+        For i As Integer = 0 To MAX_VAS_PAYMENT_COUNT - 1
+            List(i) = New VasPaymentEntry()
         Next
     End Sub
 
