@@ -1,7 +1,7 @@
 ''' <summary>
 ''' CashRegisterClient driven as the program drives it: Mitatec.__KodCalistir with the OKC command
 ''' names, on the card-terminal stand-in. Localization.Messages returns each member's name, so
-''' DispatchCommand (which compares device codes with those names) answers a cast error where a
+''' HandleDeviceResult (which compares device codes with those names) answers a cast error where a
 ''' device code reaches it as a number: that is what the code does with the stand-in names.
 ''' </summary>
 <Collection("Mitatec")>
@@ -48,7 +48,7 @@ Public Class DateCalculatorsTests
     <Fact>
     Public Sub Job_TheDispatcherMeetsTheStandInNames()
         Kasa()
-        ' The device answers 0 as a number; DispatchCommand compares it with the name "afi".
+        ' The device answers 0 as a number; HandleDeviceResult compares it with the name "afi".
         Assert.Contains("afi", Calistir("tip_fis()"))
     End Sub
 
@@ -105,19 +105,19 @@ Public Class DateCalculatorsTests
     End Sub
 
     <Fact>
-    Public Sub Dispatch_AfhTakesTheHandleOfTheDevicesOpenTransaction()
+    Public Sub HandleDeviceResult_AfhTakesTheHandleOfTheDevicesOpenTransaction()
         Kasa()
         Calistir("tip_fis()")
         ' A second driver (each form's Load installs one) meets the receipt the first one opened.
         Dim ikinci As New CashRegisterClient
-        ikinci.DispatchCommand(Localization.Messages.afh())
+        ikinci.HandleDeviceResult(Localization.Messages.afh())
         Assert.Equal(DeviceLink.Handle, ikinci.TransactionHandle)
     End Sub
 
     <Fact>
-    Public Sub Dispatch_AgiStartsATransactionAndKeepsItsHandle()
+    Public Sub HandleDeviceResult_AgiStartsATransactionAndKeepsItsHandle()
         Dim k = Kasa()
-        Assert.Equal(Localization.Messages.agi(), k.DispatchCommand(Localization.Messages.agi()))
+        Assert.Equal(Localization.Messages.agi(), k.HandleDeviceResult(Localization.Messages.agi()))
         Assert.NotEqual(0UL, DeviceLink.Handle)
         Assert.Equal(DeviceLink.Handle, k.TransactionHandle)
     End Sub

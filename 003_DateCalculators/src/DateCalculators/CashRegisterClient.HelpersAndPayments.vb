@@ -132,7 +132,7 @@ IptalHata:
 
     ''' <summary>
     ''' Builds one frame: a 4-byte parameter number, a 2-byte value length, then the value, with
-    ''' both numbers stored lowest byte first. Frames wait in sepet_datas until ReadResponseBlocks
+    ''' both numbers stored lowest byte first. Frames wait in sepet_datas until SendBasket
     ''' sends them.
     ''' </summary>
     Private Function AppendBasketFrame(ByVal PNr As String, ByVal prc() As Byte, ByVal length As Integer) As Object
@@ -143,7 +143,7 @@ IptalHata:
         Dim parameterNumber(3) As Byte
         Dim startP As Integer = 0
 
-        ' ReadResponseBlocks passes blocks with this parameter number on to the device.
+        ' SendBasket passes blocks with this parameter number on to the device.
         ParseHexReversed(16747145.ToString(Messages.abs()), parameterNumber, startP)
         Buffer.BlockCopy(parameterNumber, 0, frame, 0, 4)
 
@@ -174,7 +174,7 @@ IptalHata:
         Return Messages.jl()
     End Function
 
-    Private Function ReadResponseBlocks(ByVal name As String) As Object
+    Private Function SendBasket(ByVal name As String) As Object
         Dim paramNr As UInteger = 0
         Dim buf(16 * 1024 - 1) As Byte
         Dim paraLength As UShort = 0
@@ -236,7 +236,7 @@ IptalHata:
     ''' A code that matches no branch goes straight to _hatakodlari. An exception is returned as its
     ''' message text instead of a status.
     ''' </summary>
-    Public Function DispatchCommand(ByVal islem As Object) As Object
+    Public Function HandleDeviceResult(ByVal islem As Object) As Object
         Dim islemSonuc As Object
         Dim durum As Object
 
@@ -476,9 +476,9 @@ IptalHata:
         Dim rec = New ReceiptData
         ResetTransactionState()
         ' The command is chosen on a freshly reset transaction, and the device result is then
-        ' mapped through DispatchCommand. part must be numeric.
+        ' mapped through HandleDeviceResult. part must be numeric.
         Mitatec.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TKasaAvans, 10000)
-        Mitatec.sonuc = DispatchCommand(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(part * 100), rec, 10000))
+        Mitatec.sonuc = HandleDeviceResult(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(part * 100), rec, 10000))
 
         Return Mitatec.sonuc
 
@@ -494,7 +494,7 @@ IptalHata:
         ResetTransactionState()
         Mitatec.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TPayment, 10000)
 
-        Mitatec.sonuc = DispatchCommand(DeviceLink.ExecuteSaleStep(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(part * 100), rec, 10000))
+        Mitatec.sonuc = HandleDeviceResult(DeviceLink.ExecuteSaleStep(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(part * 100), rec, 10000))
 
         Return Mitatec.sonuc
 
@@ -591,12 +591,12 @@ IptalHata:
             MessageBox.Show(Messages.agn() & ex.Message, Messages.ago(), MessageBoxButtons.OK)
         End Try
         ResetTransactionState()
-        Mitatec.sonuc = DispatchCommand(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), waybill, rec, 10000))
+        Mitatec.sonuc = HandleDeviceResult(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), waybill, rec, 10000))
         ' The second command is sent only when the waybill step reports Messages.jl().
         If Mitatec.sonuc <> Messages.jl() Then
             Return Mitatec.sonuc
         Else
-            Mitatec.sonuc = DispatchCommand(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.T_E_IrsaliyeBilgi, 10000))
+            Mitatec.sonuc = HandleDeviceResult(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.T_E_IrsaliyeBilgi, 10000))
             Return Mitatec.sonuc
         End If
     End Function

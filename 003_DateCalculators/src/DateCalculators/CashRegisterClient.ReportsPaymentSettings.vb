@@ -99,7 +99,7 @@ Namespace DateCalculators
                 End While
             End If
 
-            Return DispatchCommand(Mitatec.sonuc)
+            Return HandleDeviceResult(Mitatec.sonuc)
         End Function
 
         Public Overrides Function indirim_satir_yuzde(ByVal oran As String, ByVal satirno As String) As String
@@ -117,7 +117,7 @@ Namespace DateCalculators
             End If
             ' oran must be a whole number from 0 to 255 (CByte) and satirno from 0 to 65535 (CUShort).
             ' Otherwise the conversion throws before anything is sent.
-            Return DispatchCommand(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CByte(oran), Messages.xn(), pbuf, CUShort(satirno), 0, 10000))
+            Return HandleDeviceResult(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CByte(oran), Messages.xn(), pbuf, CUShort(satirno), 0, 10000))
         End Function
 
         Public Overrides Function indirim_satir_tutar(ByVal fiyat As String, ByVal satirno As String) As String
@@ -128,7 +128,7 @@ Namespace DateCalculators
                 buf(i) = &HFF
                 i += 1
             End While
-            Return DispatchCommand(DeviceLink.ExecuteSaleStep(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(CDbl(fiyat) * 100), Messages.xn(), pbuf, CUShort(satirno), 10000))
+            Return HandleDeviceResult(DeviceLink.ExecuteSaleStep(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(CDbl(fiyat) * 100), Messages.xn(), pbuf, CUShort(satirno), 10000))
         End Function
 
         Public Overrides Function indirim_tutar(ByVal fiyat As String) As String
@@ -140,7 +140,7 @@ Namespace DateCalculators
                 i += 1
             End While
             ' Unlike the neighbouring calls, the raw device result is returned without
-            ' DispatchCommand.
+            ' HandleDeviceResult.
             Return DeviceLink.ExecuteSaleStep(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(CDbl(fiyat) * 100), Messages.xn(), pbuf, CUShort(65535), 10000)
         End Function
 
@@ -154,7 +154,7 @@ Namespace DateCalculators
             End While
             ' fiyat is passed through CByte here, not scaled by 100, so it must be a whole number
             ' from 0 to 255.
-            Return DispatchCommand(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CByte(fiyat), Messages.xn(), pbuf, CUShort(65535), 0, 10000))
+            Return HandleDeviceResult(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CByte(fiyat), Messages.xn(), pbuf, CUShort(65535), 0, 10000))
         End Function
 
         ''' <summary>
@@ -213,7 +213,7 @@ Namespace DateCalculators
             DeviceCommands.QueryLastStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), 10000)
             ' Reports get a 120000 ms timeout, against 10000 ms for other commands.
             Mitatec.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, reportType, report, 120000)
-            Return DispatchCommand(Mitatec.sonuc)
+            Return HandleDeviceResult(Mitatec.sonuc)
         End Function
 
         Public Overrides Function rapor_x() As String

@@ -77,7 +77,7 @@ Partial Public Class CashRegisterClient
         If sonuc = Messages.aff() Then
             Return Messages.afg()
         Else
-            Return CStr(DispatchCommand(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TProcessSale, 10000)))
+            Return CStr(HandleDeviceResult(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TProcessSale, 10000)))
         End If
 
     End Function
@@ -108,7 +108,7 @@ Partial Public Class CashRegisterClient
         Array.Reverse(iMaliOzetKaydi.date)
         ResetTransactionState()
         sonuc = CStr(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), iMaliOzetKaydi, iYazarKasaDurumu, 10000))
-        sonuc = CStr(DispatchCommand(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TInvoice, 10000)))
+        sonuc = CStr(HandleDeviceResult(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TInvoice, 10000)))
         Return sonuc
 
     End Function
@@ -129,7 +129,7 @@ Partial Public Class CashRegisterClient
         Array.Reverse(iMaliOzetKaydi.date)
         ResetTransactionState()
         sonuc = CStr(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), iMaliOzetKaydi, iYazarKasaDurumu, 10000))
-        sonuc = CStr(DispatchCommand(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TInvoice, 10000)))
+        sonuc = CStr(HandleDeviceResult(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TInvoice, 10000)))
         Return sonuc
     End Function
     Public Overrides Function tip_earsiv(taxNumber As String, reserved1 As String, documentNumber As String, documentDate As String, reserved2 As String) As String
@@ -149,7 +149,7 @@ Partial Public Class CashRegisterClient
         Array.Reverse(iMaliOzetKaydi.date)
         ResetTransactionState()
         sonuc = CStr(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), iMaliOzetKaydi, iYazarKasaDurumu, 10000))
-        sonuc = CStr(DispatchCommand(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TInvoice, 10000)))
+        sonuc = CStr(HandleDeviceResult(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TInvoice, 10000)))
         Return sonuc
     End Function
     Public Overrides Function tip_avansmakbuzu(customerName As String, taxNumber As String, amount As String) As String
@@ -162,21 +162,21 @@ Partial Public Class CashRegisterClient
         sonuc = CStr(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TAvans, 10000))
         ' The amount is in hundredths: "12.5" gives 1250, and CInt throws OverflowException beyond
         ' the Int32 range. Mid passes at most the first 11 characters of taxNumber.
-        sonuc = CStr(DispatchCommand(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(amount * 100), iYazarKasaDurumu, customerName, taxNumber, Mid(taxNumber, 1, 11), 10000)))
+        sonuc = CStr(HandleDeviceResult(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(amount * 100), iYazarKasaDurumu, customerName, taxNumber, Mid(taxNumber, 1, 11), 10000)))
 
         Return sonuc
     End Function
     Public Overrides Function tip_yemekfisi() As String
 
         ResetTransactionState()
-        sonuc = CStr(DispatchCommand(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.MealCardCode, 10000)))
+        sonuc = CStr(HandleDeviceResult(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.MealCardCode, 10000)))
 
         Return sonuc
     End Function
     Public Overrides Function tip_giderpusulasi() As String
 
         ResetTransactionState()
-        sonuc = CStr(DispatchCommand(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TRefund, 10000)))
+        sonuc = CStr(HandleDeviceResult(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TRefund, 10000)))
 
         Return sonuc
 
@@ -196,7 +196,7 @@ Partial Public Class CashRegisterClient
         sonuc = CStr(DeviceCommands.QueryLastStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), 10000))
 
 
-        Return DispatchCommand(sonuc)
+        Return HandleDeviceResult(sonuc)
 
     End Function
     Public Overrides Function evrak_aratoplam() As String
@@ -209,7 +209,7 @@ Partial Public Class CashRegisterClient
         If ResolveTransactionHandle(CurrentInterface) = 0 Then
             ResetTransactionState()
         End If
-        sonuc = CStr(DispatchCommand(DeviceLink.ExecuteReport(CurrentInterface, ResolveTransactionHandle(CurrentInterface), s_info, 10000)))
+        sonuc = CStr(HandleDeviceResult(DeviceLink.ExecuteReport(CurrentInterface, ResolveTransactionHandle(CurrentInterface), s_info, 10000)))
         If sonuc = Messages.jl() Then
 
             ' This is the remaining balance in main units: an amount of 1550 and a payment of 1000
@@ -234,7 +234,7 @@ Partial Public Class CashRegisterClient
         End If
 
         ' CUShort throws OverflowException outside 0 to 65535.
-        Return DispatchCommand(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CUShort(satir), 1, 0, iYazarKasaDurumu2, 10000))
+        Return HandleDeviceResult(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CUShort(satir), 1, 0, iYazarKasaDurumu2, 10000))
 
 
     End Function
@@ -249,7 +249,7 @@ Partial Public Class CashRegisterClient
         ' There is no retry cap. afh/afi resets and afj re-registrations repeat the step until
         ' QueryLastStatus returns some other result.
         Do While True
-            sonuc = CStr(DispatchCommand(DeviceLink.ExecuteSaleStep(CurrentInterface, ResolveTransactionHandle(CurrentInterface), iYazarKasaDurumu, 10000)))
+            sonuc = CStr(HandleDeviceResult(DeviceLink.ExecuteSaleStep(CurrentInterface, ResolveTransactionHandle(CurrentInterface), iYazarKasaDurumu, 10000)))
             If sonuc = Messages.afh() Or sonuc = Messages.afi() Then
                 ResetTransactionState()
 
@@ -257,7 +257,7 @@ Partial Public Class CashRegisterClient
                 Call yazarkasabagla(okcbaglanti_tip, okcbaglanti_adres, okcbaglanti_serino, sepetsatis, yoneticisifre)
 
             Else
-                sonuc = CStr(DispatchCommand(DeviceCommands.QueryLastStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), 10000)))
+                sonuc = CStr(HandleDeviceResult(DeviceCommands.QueryLastStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), 10000)))
                 If sonuc = Messages.afh() Or sonuc = Messages.afi() Then
                     ResetTransactionState()
                 ElseIf sonuc = Messages.afj() Then
@@ -271,7 +271,7 @@ Partial Public Class CashRegisterClient
 
         Loop
 
-        Return DispatchCommand(sonuc)
+        Return HandleDeviceResult(sonuc)
 
     End Function
     Public Overrides Function evrak_belgeodemekontrol() As String
@@ -312,7 +312,7 @@ Partial Public Class CashRegisterClient
         End Try
 
 
-        Return DispatchCommand(sonuc)
+        Return HandleDeviceResult(sonuc)
 
     End Function
     Public Overrides Function evrak_belgekapat() As String
@@ -333,7 +333,7 @@ Partial Public Class CashRegisterClient
 
         Loop
 
-        Return DispatchCommand(sonuc)
+        Return HandleDeviceResult(sonuc)
     End Function
     Public Overrides Function evrak_satirsatis(itemName As String, barcode As String, quantity As String, department As String, price As String, isWeighed As String, reserved1 As String, reserved2 As String, currencyCode As String) As String
 
@@ -409,7 +409,7 @@ Partial Public Class CashRegisterClient
         End If
 
 
-        Return DispatchCommand(sonuc)
+        Return HandleDeviceResult(sonuc)
     End Function
 
     Public Overrides Function programlama_dovizyaz(reserved As String, usdRate As String, eurRate As String, gbpRate As String) As String
@@ -461,14 +461,14 @@ Partial Public Class CashRegisterClient
         ' is dispatched again.
         If CBool(sepetsatis) Then
             Try
-                sonuc = CStr(ReadResponseBlocks(Messages.afu()))
+                sonuc = CStr(SendBasket(Messages.afu()))
 
             Catch ex As Exception
                 Return ex.Message
             End Try
         End If
 
-        Return DispatchCommand(sonuc)
+        Return HandleDeviceResult(sonuc)
 
     End Function
 End Class
