@@ -447,7 +447,7 @@ IptalHata:
     End Function
 
     Public Sub ParseHexToArray(ByVal str As String, ByVal buf() As Byte, ByRef length As Integer)
-        Dim bytes((CInt(str.Length / 2 - 1))) As Byte
+        Dim bytes(CInt(str.Length / 2 - 1)) As Byte
         Dim i As Integer
         For i = 0 To bytes.Length - 1
             Dim s As String

@@ -200,7 +200,7 @@ Partial Public Class CashRegisterClient
 
     End Function
     Public Overrides Function evrak_aratoplam() As String
-        Dim buff = New Byte((1025) - 1) {}
+        Dim buff = New Byte(1024) {}
         Dim buffszise As Integer = 0
         Dim s_info As New ReceiptData
 
