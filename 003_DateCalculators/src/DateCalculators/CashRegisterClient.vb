@@ -77,7 +77,7 @@ Partial Public Class CashRegisterClient
         If sonuc = Messages.aff() Then
             Return Messages.afg()
         Else
-            Return CStr(DispatchCommand(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TProcessSale, 10000)))
+            Return CStr(HandleDeviceResult(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TProcessSale, 10000)))
         End If
 
     End Function
@@ -85,10 +85,10 @@ Partial Public Class CashRegisterClient
         Dim iYazarKasaDurumu As New ReceiptData
         Dim iMaliOzetKaydi As New TransactionRequest
 
-        Dim handle2 As ULong = 0
+        Dim handle As ULong = 0
         ' Source 0 is the only difference from tip_efatura (1) and tip_earsiv (2). The
         ' buffer filling and the TInvoice call are the same.
-        iMaliOzetKaydi.source = Convert.ToByte(0)
+        iMaliOzetKaydi.source = 0
         ' New Byte(24) holds 25 bytes, and that length is passed to CopyAsciiToBuffer as its
         ' limit.
         iMaliOzetKaydi.no = New Byte(24) {}
@@ -108,15 +108,15 @@ Partial Public Class CashRegisterClient
         Array.Reverse(iMaliOzetKaydi.date)
         ResetTransactionState()
         sonuc = CStr(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), iMaliOzetKaydi, iYazarKasaDurumu, 10000))
-        sonuc = CStr(DispatchCommand(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TInvoice, 10000)))
+        sonuc = CStr(HandleDeviceResult(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TInvoice, 10000)))
         Return sonuc
 
     End Function
     Public Overrides Function tip_efatura(taxNumber As String, reserved1 As String, documentNumber As String, documentDate As String, reserved2 As String) As String
         Dim iYazarKasaDurumu As New ReceiptData
         Dim iMaliOzetKaydi As New TransactionRequest
-        Dim handleCreditCardRefund As ULong = 0
-        iMaliOzetKaydi.source = Convert.ToByte(1)
+        Dim handle As ULong = 0
+        iMaliOzetKaydi.source = 1
         iMaliOzetKaydi.no = New Byte(24) {}
         CopyAsciiToBuffer(documentNumber, iMaliOzetKaydi.no, iMaliOzetKaydi.no.Length)
         iMaliOzetKaydi.tck_no = New Byte(11) {}
@@ -129,14 +129,14 @@ Partial Public Class CashRegisterClient
         Array.Reverse(iMaliOzetKaydi.date)
         ResetTransactionState()
         sonuc = CStr(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), iMaliOzetKaydi, iYazarKasaDurumu, 10000))
-        sonuc = CStr(DispatchCommand(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TInvoice, 10000)))
+        sonuc = CStr(HandleDeviceResult(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TInvoice, 10000)))
         Return sonuc
     End Function
     Public Overrides Function tip_earsiv(taxNumber As String, reserved1 As String, documentNumber As String, documentDate As String, reserved2 As String) As String
         Dim iYazarKasaDurumu As New ReceiptData
         Dim iMaliOzetKaydi As New TransactionRequest
-        Dim handle5 As ULong = 0
-        iMaliOzetKaydi.source = Convert.ToByte(2)
+        Dim handle As ULong = 0
+        iMaliOzetKaydi.source = 2
         iMaliOzetKaydi.no = New Byte(24) {}
         CopyAsciiToBuffer(documentNumber, iMaliOzetKaydi.no, iMaliOzetKaydi.no.Length)
         iMaliOzetKaydi.tck_no = New Byte(11) {}
@@ -149,7 +149,7 @@ Partial Public Class CashRegisterClient
         Array.Reverse(iMaliOzetKaydi.date)
         ResetTransactionState()
         sonuc = CStr(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), iMaliOzetKaydi, iYazarKasaDurumu, 10000))
-        sonuc = CStr(DispatchCommand(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TInvoice, 10000)))
+        sonuc = CStr(HandleDeviceResult(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TInvoice, 10000)))
         Return sonuc
     End Function
     Public Overrides Function tip_avansmakbuzu(customerName As String, taxNumber As String, amount As String) As String
@@ -162,21 +162,21 @@ Partial Public Class CashRegisterClient
         sonuc = CStr(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TAvans, 10000))
         ' The amount is in hundredths: "12.5" gives 1250, and CInt throws OverflowException beyond
         ' the Int32 range. Mid passes at most the first 11 characters of taxNumber.
-        sonuc = CStr(DispatchCommand(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(amount * 100), iYazarKasaDurumu, customerName, taxNumber, Mid(taxNumber, 1, 11), 10000)))
+        sonuc = CStr(HandleDeviceResult(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(amount * 100), iYazarKasaDurumu, customerName, taxNumber, Mid(taxNumber, 1, 11), 10000)))
 
         Return sonuc
     End Function
     Public Overrides Function tip_yemekfisi() As String
 
         ResetTransactionState()
-        sonuc = CStr(DispatchCommand(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.MealCardCode, 10000)))
+        sonuc = CStr(HandleDeviceResult(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.MealCardCode, 10000)))
 
         Return sonuc
     End Function
     Public Overrides Function tip_giderpusulasi() As String
 
         ResetTransactionState()
-        sonuc = CStr(DispatchCommand(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TRefund, 10000)))
+        sonuc = CStr(HandleDeviceResult(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TRefund, 10000)))
 
         Return sonuc
 
@@ -196,11 +196,11 @@ Partial Public Class CashRegisterClient
         sonuc = CStr(DeviceCommands.QueryLastStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), 10000))
 
 
-        Return DispatchCommand(sonuc)
+        Return HandleDeviceResult(sonuc)
 
     End Function
     Public Overrides Function evrak_aratoplam() As String
-        Dim buff = New Byte((1025) - 1) {}
+        Dim buff = New Byte(1024) {}
         Dim buffszise As Integer = 0
         Dim s_info As New ReceiptData
 
@@ -209,7 +209,7 @@ Partial Public Class CashRegisterClient
         If ResolveTransactionHandle(CurrentInterface) = 0 Then
             ResetTransactionState()
         End If
-        sonuc = CStr(DispatchCommand(DeviceLink.ExecuteReport(CurrentInterface, ResolveTransactionHandle(CurrentInterface), s_info, 10000)))
+        sonuc = CStr(HandleDeviceResult(DeviceLink.ExecuteReport(CurrentInterface, ResolveTransactionHandle(CurrentInterface), s_info, 10000)))
         If sonuc = Messages.jl() Then
 
             ' This is the remaining balance in main units: an amount of 1550 and a payment of 1000
@@ -221,7 +221,7 @@ Partial Public Class CashRegisterClient
         End If
 
     End Function
-    Public Overrides Function evrak_satiriptal(value As String) As String
+    Public Overrides Function evrak_satiriptal(satir As String) As String
         Dim iYazarKasaDurumu2 As New ReceiptData
 
         Dim chBuildVP24ReferenceNumber As Byte() = New Byte(23) {}
@@ -234,7 +234,7 @@ Partial Public Class CashRegisterClient
         End If
 
         ' CUShort throws OverflowException outside 0 to 65535.
-        Return DispatchCommand(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CUShort(value), 1, 0, iYazarKasaDurumu2, 10000))
+        Return HandleDeviceResult(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CUShort(satir), 1, 0, iYazarKasaDurumu2, 10000))
 
 
     End Function
@@ -249,7 +249,7 @@ Partial Public Class CashRegisterClient
         ' There is no retry cap. afh/afi resets and afj re-registrations repeat the step until
         ' QueryLastStatus returns some other result.
         Do While True
-            sonuc = CStr(DispatchCommand(DeviceLink.ExecuteSaleStep(CurrentInterface, ResolveTransactionHandle(CurrentInterface), iYazarKasaDurumu, 10000)))
+            sonuc = CStr(HandleDeviceResult(DeviceLink.ExecuteSaleStep(CurrentInterface, ResolveTransactionHandle(CurrentInterface), iYazarKasaDurumu, 10000)))
             If sonuc = Messages.afh() Or sonuc = Messages.afi() Then
                 ResetTransactionState()
 
@@ -257,7 +257,7 @@ Partial Public Class CashRegisterClient
                 Call yazarkasabagla(okcbaglanti_tip, okcbaglanti_adres, okcbaglanti_serino, sepetsatis, yoneticisifre)
 
             Else
-                sonuc = CStr(DispatchCommand(DeviceCommands.QueryLastStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), 10000)))
+                sonuc = CStr(HandleDeviceResult(DeviceCommands.QueryLastStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), 10000)))
                 If sonuc = Messages.afh() Or sonuc = Messages.afi() Then
                     ResetTransactionState()
                 ElseIf sonuc = Messages.afj() Then
@@ -271,19 +271,19 @@ Partial Public Class CashRegisterClient
 
         Loop
 
-        Return DispatchCommand(sonuc)
+        Return HandleDeviceResult(sonuc)
 
     End Function
     Public Overrides Function evrak_belgeodemekontrol() As String
         Dim iYazarKasaDurumu2 As New ReceiptData
-        Dim payoutVPLAmount As ULong = 0
+        Dim openHandle As ULong = 0
         Dim openSales(0) As PaymentItem
         If ResolveTransactionHandle(CurrentInterface) = 0 Then
             ResetTransactionState()
         End If
 
 
-        sonuc = CStr(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), payoutVPLAmount, 7, 0, 10000))
+        sonuc = CStr(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), openHandle, 7, 0, 10000))
         sonuc = CStr(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), iYazarKasaDurumu2, 10000))
         Try
             ' A string is compared with the number 0, so sonuc is converted to a number. A
@@ -312,7 +312,7 @@ Partial Public Class CashRegisterClient
         End Try
 
 
-        Return DispatchCommand(sonuc)
+        Return HandleDeviceResult(sonuc)
 
     End Function
     Public Overrides Function evrak_belgekapat() As String
@@ -333,7 +333,7 @@ Partial Public Class CashRegisterClient
 
         Loop
 
-        Return DispatchCommand(sonuc)
+        Return HandleDeviceResult(sonuc)
     End Function
     Public Overrides Function evrak_satirsatis(itemName As String, barcode As String, quantity As String, department As String, price As String, isWeighed As String, reserved1 As String, reserved2 As String, currencyCode As String) As String
 
@@ -354,12 +354,12 @@ Partial Public Class CashRegisterClient
         If CDbl(isWeighed) = 1 Then
             ' Weighed items carry three decimals: a quantity of "1.25" gives a count of 1250 with
             ' precision 3.
-            iDeptSale.count = CUInt(quantity * CDbl(1000))
+            iDeptSale.count = CUInt(quantity * 1000)
             iDeptSale.countPrecition = 3
-            iDeptSale.unitType = 2
+            iDeptSale.unitType = ItemUnit.ITEM_KILOGRAM
         Else
 
-            iDeptSale.unitType = 0
+            iDeptSale.unitType = ItemUnit.ITEM_NONE
             ' CUInt rounds to even, so "2.5" becomes 2 pieces.
             iDeptSale.count = CUInt(quantity)
             iDeptSale.countPrecition = 0
@@ -375,7 +375,7 @@ Partial Public Class CashRegisterClient
             Dim bufferpaket As Byte() = New Byte(1023) {}
             Dim bufferpaketsize As Integer = 0
             bufferpaketsize = DeviceLink.ExecuteCommand(bufferpaket, bufferpaket.Length, iDeptSale)
-            sonuc = (CStr(AppendBasketFrame(Messages.afl(), bufferpaket, bufferpaketsize)))
+            sonuc = CStr(AppendBasketFrame(Messages.afl(), bufferpaket, bufferpaketsize))
         Else
             Dim retryCount As Integer = 0
 
@@ -409,7 +409,7 @@ Partial Public Class CashRegisterClient
         End If
 
 
-        Return DispatchCommand(sonuc)
+        Return HandleDeviceResult(sonuc)
     End Function
 
     Public Overrides Function programlama_dovizyaz(reserved As String, usdRate As String, eurRate As String, gbpRate As String) As String
@@ -422,7 +422,7 @@ Partial Public Class CashRegisterClient
         multiCurrencyArray(1).ProfileName = Messages.afo()
         multiCurrencyArray(1).NumberOfCurrency = 3
         ' 840, 978 and 826 are the ISO 4217 numeric codes for USD, EUR and GBP.
-        multiCurrencyArray(1).ExchangeRecords(0).code = 840
+        multiCurrencyArray(1).ExchangeRecords(0).code = CurrencyCode.CURRENCY_DOLAR
         ' Rates carry four decimals, matching numberOfCentDigit: "32.5" becomes 325000.
         multiCurrencyArray(1).ExchangeRecords(0).rate = CULng(usdRate * 10000)
         ' 44 and 46 are the ASCII codes for ',' and '.', used as the cent and thousand separators.
@@ -432,7 +432,7 @@ Partial Public Class CashRegisterClient
         multiCurrencyArray(1).ExchangeRecords(0).prefix = Messages.afp()
         multiCurrencyArray(1).ExchangeRecords(0).sign = Messages.afq()
         multiCurrencyArray(1).ExchangeRecords(0).tousandSeperator = 46
-        multiCurrencyArray(1).ExchangeRecords(1).code = 978
+        multiCurrencyArray(1).ExchangeRecords(1).code = CurrencyCode.CURRENCY_EU
         multiCurrencyArray(1).ExchangeRecords(1).rate = CULng(eurRate * 10000)
         multiCurrencyArray(1).ExchangeRecords(1).centSeperator = 44
         multiCurrencyArray(1).ExchangeRecords(1).locationOfSign = 82
@@ -440,7 +440,7 @@ Partial Public Class CashRegisterClient
         multiCurrencyArray(1).ExchangeRecords(1).prefix = Messages.zj()
         multiCurrencyArray(1).ExchangeRecords(1).sign = Messages.afr()
         multiCurrencyArray(1).ExchangeRecords(1).tousandSeperator = 46
-        multiCurrencyArray(1).ExchangeRecords(2).code = 826
+        multiCurrencyArray(1).ExchangeRecords(2).code = CurrencyCode.CURRENCY_GPR
         multiCurrencyArray(1).ExchangeRecords(2).rate = CULng(gbpRate * 10000)
         multiCurrencyArray(1).ExchangeRecords(2).centSeperator = 44
         multiCurrencyArray(1).ExchangeRecords(2).locationOfSign = 82
@@ -461,14 +461,14 @@ Partial Public Class CashRegisterClient
         ' is dispatched again.
         If CBool(sepetsatis) Then
             Try
-                sonuc = CStr(ReadResponseBlocks(Messages.afu()))
+                sonuc = CStr(SendBasket(Messages.afu()))
 
             Catch ex As Exception
                 Return ex.Message
             End Try
         End If
 
-        Return DispatchCommand(sonuc)
+        Return HandleDeviceResult(sonuc)
 
     End Function
 End Class

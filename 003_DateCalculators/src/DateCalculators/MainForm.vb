@@ -7,7 +7,7 @@ Namespace DateCalculators
         Inherits Form
 
         Dim data As String = Nothing
-        Dim bytes() As Byte = New [Byte](1023) {}
+        Dim bytes() As Byte = New Byte(1023) {}
         Dim localEndPoint As New IPEndPoint(IPAddress.Any, 11000)
 
         Dim listener As New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
@@ -28,8 +28,8 @@ Namespace DateCalculators
             listener.Bind(localEndPoint)
             listener.Listen(100000)
 
-            Dim fer As New Threading.Thread(Sub() ListenForRequests())
-            fer.Start()
+            Dim listenerThread As New Threading.Thread(Sub() ListenForRequests())
+            listenerThread.Start()
         End Sub
 
         Function ListenForRequests()
@@ -44,26 +44,26 @@ Namespace DateCalculators
                         ' The client closed before the terminator: drop it and wait for the next one.
                         If bytesReceived = 0 Then handler.Close() : Exit Try
                         data += Encoding.UTF8.GetString(bytes, 0, bytesReceived)
-                        AppContext.logla(Localization.Messages.zt() & data)
+                        Mitatec.logla(Localization.Messages.zt() & data)
                         If data.IndexOf(Localization.Messages.zu()) > -1 Then
                             Exit Do
                         End If
                     Loop
-                    sonmesaj = AppContext.__KodCalistir(data)
-                    AppContext.logla(Localization.Messages.zv() & sonmesaj)
+                    sonmesaj = Mitatec.__KodCalistir(data)
+                    Mitatec.logla(Localization.Messages.zv() & sonmesaj)
                     Dim msg As Byte() = Encoding.UTF8.GetBytes(sonmesaj)
                     handler.Send(msg)
                     handler.Shutdown(SocketShutdown.Both)
                     handler.Close()
                     GC.Collect()
                 Catch ex As Exception
-                    AppContext.logla(Localization.Messages.zw() & ex.Message)
+                    Mitatec.logla(Localization.Messages.zw() & ex.Message)
                 End Try
             Loop
         End Function
 
         Private Sub MainForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-            AppContext.yazarkasa = New CashRegisterClient
+            Mitatec.yazarkasa = New CashRegisterClient
         End Sub
 
     End Class

@@ -10,34 +10,34 @@ Partial Public Class CashRegisterClient
     Public Overrides Function programlama_doviz(ByVal profileIndex As String) As String
         Dim str As String = Messages.xn()
 
-        Dim excgrec(4 - 1) As ExchangeProfile
+        Dim profiles(4 - 1) As ExchangeProfile
 
-        AppContext.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, excgrec)
-        If AppContext.sonuc = 0 Then
+        Mitatec.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, profiles)
+        If Mitatec.sonuc = 0 Then
 
             ' kurs is replaced on every successful read. profileIndex is converted to an index
             ' into the four profiles and must be 0 to 3.
-            ReDim AppContext.kurs(excgrec(profileIndex).ExchangeRecords.Length - 1)
+            ReDim Mitatec.kurs(profiles(profileIndex).ExchangeRecords.Length - 1)
 
-            Dim iag As Integer = 0
+            Dim i As Integer = 0
 
-            For iag = 0 To excgrec(profileIndex).ExchangeRecords.Length - 1
-                AppContext.kurs(iag).kod = excgrec(profileIndex).ExchangeRecords(iag).code
-                AppContext.kurs(iag).sembol = Trim(excgrec(profileIndex).ExchangeRecords(iag).prefix)
-                AppContext.kurs(iag).isim = Trim(excgrec(profileIndex).ExchangeRecords(iag).sign)
+            For i = 0 To profiles(profileIndex).ExchangeRecords.Length - 1
+                Mitatec.kurs(i).kod = profiles(profileIndex).ExchangeRecords(i).code
+                Mitatec.kurs(i).sembol = Trim(profiles(profileIndex).ExchangeRecords(i).prefix)
+                Mitatec.kurs(i).isim = Trim(profiles(profileIndex).ExchangeRecords(i).sign)
                 ' Rates come as integers scaled by 10^numberOfCentDigit. For example, rate 345678
                 ' with 4 digits gives 34.5678.
-                AppContext.kurs(iag).kur = excgrec(profileIndex).ExchangeRecords(iag).rate / (10 ^ excgrec(profileIndex).ExchangeRecords(iag).numberOfCentDigit)
-                AppContext.kurs(iag).numberOfCentDigit = excgrec(profileIndex).ExchangeRecords(iag).numberOfCentDigit
+                Mitatec.kurs(i).kur = profiles(profileIndex).ExchangeRecords(i).rate / (10 ^ profiles(profileIndex).ExchangeRecords(i).numberOfCentDigit)
+                Mitatec.kurs(i).numberOfCentDigit = profiles(profileIndex).ExchangeRecords(i).numberOfCentDigit
             Next
 
             Try
 
                 ' The output is the result code, then one record per rate. Fields are separated by
                 ' Messages.wp(), and each record ends with Messages.wo().
-                str = AppContext.sonuc & Messages.wo() & str
-                For iag = 0 To AppContext.kurs.Length - 1
-                    str = str & AppContext.kurs(iag).kod & Messages.wp() & AppContext.kurs(iag).sembol & Messages.wp() & AppContext.kurs(iag).isim & Messages.wp() & AppContext.kurs(iag).kur & Messages.wp() & AppContext.kurs(iag).numberOfCentDigit & Messages.wo()
+                str = Mitatec.sonuc & Messages.wo() & str
+                For i = 0 To Mitatec.kurs.Length - 1
+                    str = str & Mitatec.kurs(i).kod & Messages.wp() & Mitatec.kurs(i).sembol & Messages.wp() & Mitatec.kurs(i).isim & Messages.wp() & Mitatec.kurs(i).kur & Messages.wp() & Mitatec.kurs(i).numberOfCentDigit & Messages.wo()
                 Next
 
                 Return str
@@ -47,7 +47,7 @@ Partial Public Class CashRegisterClient
 
         Else
 
-            Return _hatakodlari(AppContext.sonuc)
+            Return _hatakodlari(Mitatec.sonuc)
 
         End If
 
@@ -75,23 +75,23 @@ Partial Public Class CashRegisterClient
 
             ' Only items(0) is sent, with a 120-second wait, so items must hold at least one
             ' element.
-            AppContext.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ActiveTransactionHandle, items(0), rec, 120000)
+            Mitatec.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ActiveTransactionHandle, items(0), rec, 120000)
 
             ' A result equal to Messages.afh() opens a fresh transaction through
             ' ResetTransactionState and retries. Any other result ends the loop.
-            If AppContext.sonuc <> Messages.afh() Then Exit Do
+            If Mitatec.sonuc <> Messages.afh() Then Exit Do
             ResetTransactionState()
         Loop
 
-        Dim iag As Integer
-        For iag = 0 To rec.stPayment.Length - 1
+        Dim i As Integer
+        For i = 0 To rec.stPayment.Length - 1
 
         Next
         ' The amount due is the receipt total plus KatkiPayiAmount by default. A nonzero
         ' KasaAvansAmount replaces it first, then a nonzero invoiceAmount. The UInteger sum throws
         ' OverflowException if it goes past the type's range.
         Dim faturatutarim As UInteger = rec.TotalReceiptAmount + rec.KatkiPayiAmount
-        Select Case AppContext.sonuc
+        Select Case Mitatec.sonuc
             Case 0
                 If rec.KasaAvansAmount <> 0 Then
                     faturatutarim = rec.KasaAvansAmount
@@ -101,12 +101,12 @@ Partial Public Class CashRegisterClient
                 ' The closing steps run only when the payments cover the amount due. Otherwise the
                 ' payment result is reported as it is.
                 If rec.TotalReceiptPayment >= faturatutarim Then
-                    AppContext.sonuc = DeviceCommands.QueryItemTotals(CurrentInterface, ResolveTransactionHandle(CurrentInterface), 10000)
+                    Mitatec.sonuc = DeviceCommands.QueryItemTotals(CurrentInterface, ResolveTransactionHandle(CurrentInterface), 10000)
                     ' 2080 is accepted here the same as 0. Any other code skips the remaining
                     ' steps and is reported.
-                    If AppContext.sonuc <> 0 AndAlso AppContext.sonuc <> 2080 Then GoTo IptalHata
-                    AppContext.sonuc = DeviceCommands.QueryPaymentTotals(CurrentInterface, ResolveTransactionHandle(CurrentInterface), 10000)
-                    If AppContext.sonuc <> 0 AndAlso AppContext.sonuc <> 2080 Then GoTo IptalHata
+                    If Mitatec.sonuc <> 0 AndAlso Mitatec.sonuc <> 2080 Then GoTo IptalHata
+                    Mitatec.sonuc = DeviceCommands.QueryPaymentTotals(CurrentInterface, ResolveTransactionHandle(CurrentInterface), 10000)
+                    If Mitatec.sonuc <> 0 AndAlso Mitatec.sonuc <> 2080 Then GoTo IptalHata
                     ' Each nonempty text is sent as its own line. These strings must not be
                     ' Nothing, because .Length is read.
                     If FaturaNumarasi.Length > 0 Then
@@ -119,34 +119,33 @@ Partial Public Class CashRegisterClient
                         okcmesaj(Aciklama)
                     End If
                     okcmesaj_persampos()
-                    AppContext.sonuc = DeviceCommands.QueryDiscountTotals(CurrentInterface, ResolveTransactionHandle(CurrentInterface), 100000)
-                    If AppContext.sonuc <> 0 AndAlso AppContext.sonuc <> 2080 Then GoTo IptalHata
-                    Dim handle As ULong = ResolveTransactionHandle(CurrentInterface)
-                    AppContext.sonuc = DeviceCommands.QueryLastStatus(CurrentInterface, handle, 10000)
+                    Mitatec.sonuc = DeviceCommands.QueryDiscountTotals(CurrentInterface, ResolveTransactionHandle(CurrentInterface), 100000)
+                    If Mitatec.sonuc <> 0 AndAlso Mitatec.sonuc <> 2080 Then GoTo IptalHata
+                    Mitatec.sonuc = DeviceCommands.QueryLastStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), 10000)
 
                 End If
         End Select
 IptalHata:
 
-        Return _hatakodlari(AppContext.sonuc)
+        Return _hatakodlari(Mitatec.sonuc)
     End Function
 
     ''' <summary>
     ''' Builds one frame: a 4-byte parameter number, a 2-byte value length, then the value, with
-    ''' both numbers stored lowest byte first. Frames wait in sepet_datas until ReadResponseBlocks
+    ''' both numbers stored lowest byte first. Frames wait in sepet_datas until SendBasket
     ''' sends them.
     ''' </summary>
     Private Function AppendBasketFrame(ByVal PNr As String, ByVal prc() As Byte, ByVal length As Integer) As Object
-        Dim bf As Byte()
-        ReDim bf(length + 6 - 1)
+        Dim frame As Byte()
+        ReDim frame(length + 6 - 1)
         '--------------------------------------------------------------------
         'Parameter number 
         Dim parameterNumber(3) As Byte
         Dim startP As Integer = 0
 
-        ' ReadResponseBlocks passes blocks with this parameter number on to the device.
+        ' SendBasket passes blocks with this parameter number on to the device.
         ParseHexReversed(16747145.ToString(Messages.abs()), parameterNumber, startP)
-        Buffer.BlockCopy(parameterNumber, 0, bf, 0, 4)
+        Buffer.BlockCopy(parameterNumber, 0, frame, 0, 4)
 
 
         '--------------------------------------------------------------------
@@ -165,17 +164,17 @@ IptalHata:
 
         ' Only two bytes hold the length, so length must fit in 16 bits; a longer hex text would
         ' not fit in lenSize.
-        Buffer.BlockCopy(lenSize, 0, bf, 4, 2)
+        Buffer.BlockCopy(lenSize, 0, frame, 4, 2)
 
         '--------------------------------------------------------------------
         'Value
-        Buffer.BlockCopy(prc, 0, bf, 6, length)
+        Buffer.BlockCopy(prc, 0, frame, 6, length)
 
-        sepet_datas.Add(bf)
+        sepet_datas.Add(frame)
         Return Messages.jl()
     End Function
 
-    Private Function ReadResponseBlocks(ByVal name As String) As Object
+    Private Function SendBasket(ByVal name As String) As Object
         Dim paramNr As UInteger = 0
         Dim buf(16 * 1024 - 1) As Byte
         Dim paraLength As UShort = 0
@@ -225,11 +224,11 @@ IptalHata:
         Dim uniqueId As Byte() = {255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255}
         Dim handle As ULong = 0
 
-        AppContext.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, handle, 0, uniqueId, uniqueId.Length, Nothing, 0, Nothing, 0, 10000)
+        Mitatec.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, handle, 0, uniqueId, uniqueId.Length, Nothing, 0, Nothing, 0, 10000)
         ' The value of handle after the call replaces the active handle that every later command
         ' uses.
         TransactionHandle = handle
-        Return AppContext.sonuc
+        Return Mitatec.sonuc
     End Function
 
 
@@ -237,7 +236,7 @@ IptalHata:
     ''' A code that matches no branch goes straight to _hatakodlari. An exception is returned as its
     ''' message text instead of a status.
     ''' </summary>
-    Public Function DispatchCommand(ByVal islem As Object) As Object
+    Public Function HandleDeviceResult(ByVal islem As Object) As Object
         Dim islemSonuc As Object
         Dim durum As Object
 
@@ -247,12 +246,12 @@ IptalHata:
                 ResetTransactionState()
 
             ElseIf islem = Messages.afh() Or islem = Messages.agg() Or islem = Messages.agh() Then
-                Dim CurRes As ULong = 0
+                Dim openHandle As ULong = 0
                 If islem = Messages.afh() Then
                     Dim rec As New ReceiptData
 
-                    durum = DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CurRes, 7UL, 0UL, 10000)
-                    TransactionHandle = CurRes
+                    durum = DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), openHandle, 7UL, 0UL, 10000)
+                    TransactionHandle = openHandle
                     islemSonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), rec, 10000)
 
                     islem = Messages.jl()
@@ -276,7 +275,7 @@ IptalHata:
                 End If
 
             ElseIf islem = Messages.afj() Then
-                yazarkasabagla(AppContext.okcbaglanti_tip, AppContext.okcbaglanti_adres, AppContext.okcbaglanti_serino, AppContext.sepetsatis, AppContext.yoneticisifre)
+                yazarkasabagla(Mitatec.okcbaglanti_tip, Mitatec.okcbaglanti_adres, Mitatec.okcbaglanti_serino, Mitatec.sepetsatis, Mitatec.yoneticisifre)
 
             End If
         Catch ex As Exception
@@ -309,14 +308,14 @@ IptalHata:
     ''' stored id. Stored ids must be at least 24 bytes long.
     ''' </summary>
     Private Function GetUniqueIdBytes(ByVal aFlag As UInteger) As Byte()
-        Dim ot(23) As Byte
+        Dim uniqueId(23) As Byte
 
         If TransactionUniqueIdList.ContainsKey(aFlag) Then
-            Array.Copy(TransactionUniqueIdList(aFlag), ot, 24)
+            Array.Copy(TransactionUniqueIdList(aFlag), uniqueId, 24)
 
         End If
 
-        Return ot
+        Return uniqueId
     End Function
 
     ''' <summary>
@@ -396,9 +395,8 @@ IptalHata:
             Dim actLength As Integer = 0
             Dim cLength As UShort = 0
 
-            Dim _tempByteArray1 As Byte() = sepet_datas(i)
-            copy = _tempByteArray1
-            actLength = _tempByteArray1.Length
+            copy = sepet_datas(i)
+            actLength = copy.Length
 
             Dim sb As String = Messages.xn()
             ' Bytes 0-3 hold the number lowest byte first, so they are read from byte 3 down to
@@ -449,12 +447,12 @@ IptalHata:
     End Function
 
     Public Sub ParseHexToArray(ByVal str As String, ByVal buf() As Byte, ByRef length As Integer)
-        Dim bytes((CInt(str.Length / 2 - 1))) As Byte
-        Dim set_borders As Integer
-        For set_borders = 0 To bytes.Length - 1
+        Dim bytes(CInt(str.Length / 2 - 1)) As Byte
+        Dim i As Integer
+        For i = 0 To bytes.Length - 1
             Dim s As String
-            s = str.Substring(set_borders * 2, 2)
-            bytes(set_borders) = Convert.ToByte(s, 16)
+            s = str.Substring(i * 2, 2)
+            bytes(i) = Convert.ToByte(s, 16)
         Next
         length = bytes.Length
         Array.Copy(bytes, 0, buf, 0, bytes.Length)
@@ -478,15 +476,15 @@ IptalHata:
         Dim rec = New ReceiptData
         ResetTransactionState()
         ' The command is chosen on a freshly reset transaction, and the device result is then
-        ' mapped through DispatchCommand. part must be numeric.
-        AppContext.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TKasaAvans, 10000)
-        AppContext.sonuc = DispatchCommand(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(part * 100), rec, 10000))
+        ' mapped through HandleDeviceResult. part must be numeric.
+        Mitatec.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TKasaAvans, 10000)
+        Mitatec.sonuc = HandleDeviceResult(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(part * 100), rec, 10000))
 
-        Return AppContext.sonuc
+        Return Mitatec.sonuc
 
     End Function
 
-    Public Overrides Function tip_tahsilat(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String, ByVal value6 As String) As String
+    Public Overrides Function tip_tahsilat(ByVal isim As String, ByVal vdtcno As String, ByVal tutar As String, ByVal seri As String, ByVal sirano As String, ByVal tarih As String) As String
         Return Messages.agp()
     End Function
     Public Overrides Function tip_kasacikis(ByVal part As String) As String
@@ -494,11 +492,11 @@ IptalHata:
 
         Dim rec = New ReceiptData
         ResetTransactionState()
-        AppContext.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TPayment, 10000)
+        Mitatec.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.TPayment, 10000)
 
-        AppContext.sonuc = DispatchCommand(DeviceLink.ExecuteSaleStep(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(part * 100), rec, 10000))
+        Mitatec.sonuc = HandleDeviceResult(DeviceLink.ExecuteSaleStep(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(part * 100), rec, 10000))
 
-        Return AppContext.sonuc
+        Return Mitatec.sonuc
 
     End Function
 
@@ -506,61 +504,61 @@ IptalHata:
     ''' Each of these wrappers calls the eight-argument odeme with its own single-bit
     ''' value as the first argument.
     ''' </summary>
-    Public Overrides Function odeme_nakit(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return odeme(CStr(1UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_nakit(ByVal tutar As String, ByVal doviz As String, ByVal mesaj1 As String, ByVal mesaj2 As String, ByVal mesaj3 As String) As String
+        Return odeme(CStr(1UL), CStr(0), CStr(0), tutar, doviz, mesaj1, mesaj2, mesaj3)
     End Function
 
     ''' <summary>
     ''' This overload and the six-argument one also pass a caller value as the third argument, which
     ''' moves the remaining values one position along.
     ''' </summary>
-    Public Overrides Function odeme_kredi(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String, ByVal value6 As String, ByVal value7 As String) As String
-        Return odeme(CStr(4UL), value2, value3, value1, value4, value5, value6, value7)
+    Public Overrides Function odeme_kredi(ByVal tutar As String, ByVal taksit As String, ByVal bankaid As String, ByVal doviz As String, ByVal mesaj1 As String, ByVal mesaj2 As String, ByVal mesaj3 As String) As String
+        Return odeme(CStr(4UL), taksit, bankaid, tutar, doviz, mesaj1, mesaj2, mesaj3)
     End Function
 
-    Public Overrides Function odeme_puan(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return odeme(CStr(512UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_puan(ByVal tutar As String, ByVal doviz As String, ByVal mesaj1 As String, ByVal mesaj2 As String, ByVal mesaj3 As String) As String
+        Return odeme(CStr(512UL), CStr(0), CStr(0), tutar, doviz, mesaj1, mesaj2, mesaj3)
     End Function
 
-    Public Overrides Function odeme_yemekceki(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String, ByVal value6 As String) As String
-        Return odeme(CStr(8UL), CStr(0), value2, value1, value3, value4, value5, value6)
+    Public Overrides Function odeme_yemekceki(ByVal tutar As String, ByVal firmaid As String, ByVal doviz As String, ByVal mesaj1 As String, ByVal mesaj2 As String, ByVal mesaj3 As String) As String
+        Return odeme(CStr(8UL), CStr(0), firmaid, tutar, doviz, mesaj1, mesaj2, mesaj3)
     End Function
 
-    Public Overrides Function odeme_mobil(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return odeme(CStr(16UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_mobil(ByVal tutar As String, ByVal doviz As String, ByVal mesaj1 As String, ByVal mesaj2 As String, ByVal mesaj3 As String) As String
+        Return odeme(CStr(16UL), CStr(0), CStr(0), tutar, doviz, mesaj1, mesaj2, mesaj3)
     End Function
 
-    Public Overrides Function odeme_giderpusulasi(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return odeme(CStr(1024UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_giderpusulasi(ByVal tutar As String, ByVal doviz As String, ByVal mesaj1 As String, ByVal mesaj2 As String, ByVal mesaj3 As String) As String
+        Return odeme(CStr(1024UL), CStr(0), CStr(0), tutar, doviz, mesaj1, mesaj2, mesaj3)
     End Function
 
-    Public Overrides Function odeme_ikram(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return odeme(CStr(64UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_ikram(ByVal tutar As String, ByVal doviz As String, ByVal mesaj1 As String, ByVal mesaj2 As String, ByVal mesaj3 As String) As String
+        Return odeme(CStr(64UL), CStr(0), CStr(0), tutar, doviz, mesaj1, mesaj2, mesaj3)
     End Function
 
-    Public Overrides Function odeme_odemesiz(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return odeme(CStr(128UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_odemesiz(ByVal tutar As String, ByVal doviz As String, ByVal mesaj1 As String, ByVal mesaj2 As String, ByVal mesaj3 As String) As String
+        Return odeme(CStr(128UL), CStr(0), CStr(0), tutar, doviz, mesaj1, mesaj2, mesaj3)
     End Function
 
-    Public Overrides Function odeme_kapora(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return odeme(CStr(256UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_kapora(ByVal tutar As String, ByVal doviz As String, ByVal mesaj1 As String, ByVal mesaj2 As String, ByVal mesaj3 As String) As String
+        Return odeme(CStr(256UL), CStr(0), CStr(0), tutar, doviz, mesaj1, mesaj2, mesaj3)
     End Function
 
-    Public Overrides Function odeme_bankatransferi(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return odeme(CStr(2048UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_bankatransferi(ByVal tutar As String, ByVal doviz As String, ByVal mesaj1 As String, ByVal mesaj2 As String, ByVal mesaj3 As String) As String
+        Return odeme(CStr(2048UL), CStr(0), CStr(0), tutar, doviz, mesaj1, mesaj2, mesaj3)
     End Function
 
-    Public Overrides Function odeme_carihesap(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return odeme(CStr(8192UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_carihesap(ByVal tutar As String, ByVal doviz As String, ByVal mesaj1 As String, ByVal mesaj2 As String, ByVal mesaj3 As String) As String
+        Return odeme(CStr(8192UL), CStr(0), CStr(0), tutar, doviz, mesaj1, mesaj2, mesaj3)
     End Function
 
-    Public Overrides Function odeme_hediyeceki(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String) As String
-        Return odeme(CStr(32UL), CStr(0), CStr(0), value1, value2, value3, value4, value5)
+    Public Overrides Function odeme_hediyeceki(ByVal tutar As String, ByVal doviz As String, ByVal mesaj1 As String, ByVal mesaj2 As String, ByVal mesaj3 As String) As String
+        Return odeme(CStr(32UL), CStr(0), CStr(0), tutar, doviz, mesaj1, mesaj2, mesaj3)
     End Function
 
-    Public Overrides Function odeme_iptal(ByVal functionNo As String) As String
+    Public Overrides Function odeme_iptal(ByVal id As String) As String
         Dim rec As New ReceiptData
-        Return CStr(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CUShort(functionNo), rec, 10000))
+        Return CStr(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CUShort(id), rec, 10000))
     End Function
 
     ''' <summary>
@@ -585,7 +583,7 @@ IptalHata:
             Dim parsed As DateTime = DateTime.ParseExact(transferDate, Messages.xl(), Nothing)
             ' Seconds are dropped. The subtraction ignores DateTimeKind, so the parsed time is
             ' counted as UTC: one day after the epoch gives 86400.
-            Dim transferTime As New DateTime(parsed.Year, parsed.Month, parsed.Day, Integer.Parse(CStr(parsed.Hour)), Integer.Parse(CStr(parsed.Minute)), 0)
+            Dim transferTime As New DateTime(parsed.Year, parsed.Month, parsed.Day, parsed.Hour, parsed.Minute, 0)
             Dim epoch As New DateTime(1970, 1, 1, 0, 0, 0, DateTimeKind.Utc)
             waybill.TransferDate = CUInt((transferTime - epoch).TotalSeconds)
         Catch ex As Exception
@@ -593,21 +591,21 @@ IptalHata:
             MessageBox.Show(Messages.agn() & ex.Message, Messages.ago(), MessageBoxButtons.OK)
         End Try
         ResetTransactionState()
-        AppContext.sonuc = DispatchCommand(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), waybill, rec, 10000))
+        Mitatec.sonuc = HandleDeviceResult(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), waybill, rec, 10000))
         ' The second command is sent only when the waybill step reports Messages.jl().
-        If AppContext.sonuc <> Messages.jl() Then
-            Return AppContext.sonuc
+        If Mitatec.sonuc <> Messages.jl() Then
+            Return Mitatec.sonuc
         Else
-            AppContext.sonuc = DispatchCommand(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.T_E_IrsaliyeBilgi, 10000))
-            Return AppContext.sonuc
+            Mitatec.sonuc = HandleDeviceResult(DeviceCommands.QueryDeviceStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CommandCodes.T_E_IrsaliyeBilgi, 10000))
+            Return Mitatec.sonuc
         End If
     End Function
 
-    Public Overrides Function tip_kurumfaturatahsilat(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String, ByVal value4 As String, ByVal value5 As String, ByVal value6 As String) As String
+    Public Overrides Function tip_kurumfaturatahsilat(ByVal aboneno As String, ByVal faturano As String, ByVal tarih As String, ByVal tutar As String, ByVal firmaunvan As String, ByVal komisyon As String) As String
         Return Messages.agp()
     End Function
 
-    Public Overrides Function yazarkasakapat(ByVal value1 As String) As String
+    Public Overrides Function yazarkasakapat(ByVal serino As String) As String
         Return Messages.jl()
     End Function
 
@@ -625,21 +623,21 @@ IptalHata:
     End Function
 
     Public Overrides Function okcmesaj_persampos() As String
-        Dim kurver(1023) As ResponseMessage
-        For index As Integer = 0 To kurver.Length - 1
-            kurver(index) = New ResponseMessage
+        Dim record(1023) As ResponseMessage
+        For index As Integer = 0 To record.Length - 1
+            record(index) = New ResponseMessage
         Next
         Dim recPmt As ReceiptData
 
         ' The count argument is 1, so only the first entry is sent.
-        kurver(0).len = 16
-        kurver(0).message = Messages.agq()
-        kurver(0).flag = 24
+        record(0).len = 16
+        record(0).message = Messages.agq()
+        record(0).flag = 24
 
         recPmt = New ReceiptData
-        AppContext.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), kurver, 1, recPmt, 10000)
+        Mitatec.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), record, 1, recPmt, 10000)
 
-        Return AppContext.sonuc
+        Return Mitatec.sonuc
     End Function
 
     Public Overrides Function okcmesaj(ByVal text As String) As String
@@ -653,38 +651,38 @@ IptalHata:
         record(0).message = text
         record(0).flag = 24
         recPmt = New ReceiptData
-        AppContext.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), record, 1, recPmt, 10000)
+        Mitatec.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), record, 1, recPmt, 10000)
 
-        Return AppContext.sonuc
+        Return Mitatec.sonuc
     End Function
 
     Public Overrides Function getzno() As String
         Dim rec = New ReceiptData
-        AppContext.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), rec, 10000)
-        AppContext.zno = rec.ZNo
+        Mitatec.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), rec, 10000)
+        Mitatec.zno = rec.ZNo
 
-        Return AppContext.zno
+        Return Mitatec.zno
     End Function
 
     Public Overrides Function getfisno() As String
         Dim rec = New ReceiptData
-        AppContext.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), rec, 10000)
-        AppContext.fisno = rec.FNo
-        Return AppContext.fisno
+        Mitatec.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), rec, 10000)
+        Mitatec.fisno = rec.FNo
+        Return Mitatec.fisno
     End Function
 
-    Public Overrides Function fiskopyasi(ByVal value1 As String, ByVal value2 As String, ByVal value3 As String) As String
+    Public Overrides Function fiskopyasi(ByVal zno As String, ByVal fisno As String, ByVal ekuno As String) As String
 
         ' Each pair repeats the same argument, so every range given to SendReportRequest covers a
         ' single value.
-        Return SendReportRequest(23, CInt(value2), CInt(value2), CInt(value1), CInt(value1), CDate(Messages.afw()), CDate(Messages.afw()), CInt(value3))
+        Return SendReportRequest(ExtDeviceFunction.GMP_EXT_DEVICE_FUNC_EKU_RAPOR_FISTEN_FISE, CInt(fisno), CInt(fisno), CInt(zno), CInt(zno), CDate(Messages.afw()), CDate(Messages.afw()), CInt(ekuno))
     End Function
 
-    Public Overrides Function kasiyerlogin(ByVal index As String, ByVal text As String) As String
+    Public Overrides Function kasiyerlogin(ByVal index As String, ByVal sifre As String) As String
 
         ' Callers pass a 1-based index, which is converted here to 0-based. It must be numeric.
-        AppContext.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, CInt(index) - 1, text)
-        Return AppContext.sonuc
+        Mitatec.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, CInt(index) - 1, sifre)
+        Return Mitatec.sonuc
 
     End Function
 

@@ -16,29 +16,29 @@ Namespace DateCalculators
             ' Departments are tried in index order, so when two share a rate the lower index
             ' always wins. id must equal the whole-number rate that programlama_departmanlistesi stores, e.g.
             ' "18".
-            If ExchangeService.deps.Length > 0 AndAlso id = ExchangeService.deps(0).kdvorani Then
+            If Mitatec.deps.Length > 0 AndAlso id = Mitatec.deps(0).kdvorani Then
                 deptNo = 0
-            ElseIf ExchangeService.deps.Length > 1 AndAlso id = ExchangeService.deps(1).kdvorani Then
+            ElseIf Mitatec.deps.Length > 1 AndAlso id = Mitatec.deps(1).kdvorani Then
                 deptNo = 1
-            ElseIf ExchangeService.deps.Length > 2 AndAlso id = ExchangeService.deps(2).kdvorani Then
+            ElseIf Mitatec.deps.Length > 2 AndAlso id = Mitatec.deps(2).kdvorani Then
                 deptNo = 2
-            ElseIf ExchangeService.deps.Length > 3 AndAlso id = ExchangeService.deps(3).kdvorani Then
+            ElseIf Mitatec.deps.Length > 3 AndAlso id = Mitatec.deps(3).kdvorani Then
                 deptNo = 3
-            ElseIf ExchangeService.deps.Length > 4 AndAlso id = ExchangeService.deps(4).kdvorani Then
+            ElseIf Mitatec.deps.Length > 4 AndAlso id = Mitatec.deps(4).kdvorani Then
                 deptNo = 4
-            ElseIf ExchangeService.deps.Length > 5 AndAlso id = ExchangeService.deps(5).kdvorani Then
+            ElseIf Mitatec.deps.Length > 5 AndAlso id = Mitatec.deps(5).kdvorani Then
                 deptNo = 5
-            ElseIf ExchangeService.deps.Length > 6 AndAlso id = ExchangeService.deps(6).kdvorani Then
+            ElseIf Mitatec.deps.Length > 6 AndAlso id = Mitatec.deps(6).kdvorani Then
                 deptNo = 6
-            ElseIf ExchangeService.deps.Length > 7 AndAlso id = ExchangeService.deps(7).kdvorani Then
+            ElseIf Mitatec.deps.Length > 7 AndAlso id = Mitatec.deps(7).kdvorani Then
                 deptNo = 7
-            ElseIf ExchangeService.deps.Length > 8 AndAlso id = ExchangeService.deps(8).kdvorani Then
+            ElseIf Mitatec.deps.Length > 8 AndAlso id = Mitatec.deps(8).kdvorani Then
                 deptNo = 8
-            ElseIf ExchangeService.deps.Length > 9 AndAlso id = ExchangeService.deps(9).kdvorani Then
+            ElseIf Mitatec.deps.Length > 9 AndAlso id = Mitatec.deps(9).kdvorani Then
                 deptNo = 9
-            ElseIf ExchangeService.deps.Length > 10 AndAlso id = ExchangeService.deps(10).kdvorani Then
+            ElseIf Mitatec.deps.Length > 10 AndAlso id = Mitatec.deps(10).kdvorani Then
                 deptNo = 10
-            ElseIf ExchangeService.deps.Length > 11 AndAlso id = ExchangeService.deps(11).kdvorani Then
+            ElseIf Mitatec.deps.Length > 11 AndAlso id = Mitatec.deps(11).kdvorani Then
                 deptNo = 11
             Else
                 Return Messages.afv()
@@ -58,11 +58,11 @@ Namespace DateCalculators
             ' kg is a string converted to Boolean, so it must read as "True", "False" or a number.
             ' Other text throws InvalidCastException.
             If kg Then
-                item.count = CUInt(miktar * CDbl(1000))
+                item.count = CUInt(miktar * 1000)
                 item.countPrecition = 3
-                item.unitType = 2
+                item.unitType = ItemUnit.ITEM_KILOGRAM
             Else
-                item.unitType = 0
+                item.unitType = ItemUnit.ITEM_NONE
                 item.countPrecition = 0
             End If
             item.name = isim
@@ -70,39 +70,39 @@ Namespace DateCalculators
 
             ' In basket mode the item is only encoded into a 1024-byte buffer and appended to the
             ' basket frame. plusatis is the encoded length, and nothing is retried.
-            If ExchangeService.sepetsatis Then
+            If Mitatec.sepetsatis Then
                 Dim b As Byte()
                 b = New Byte(1023) {}
                 Dim plusatis As Integer = 0
                 plusatis = DeviceLink.ExecuteCommand(b, b.Length, item)
-                ExchangeService.sonuc = AppendBasketFrame(Messages.afl(), b, plusatis)
+                Mitatec.sonuc = AppendBasketFrame(Messages.afl(), b, plusatis)
             Else
                 Dim PluSatışStokBulunamadı As Integer = 0
                 ' Repeats the sale until the device answers with something other than afh, afi,
                 ' afj or afm. afh and afi reset the transaction state, and afj reruns a
                 ' yazarkasabagla before retrying. Neither path has an attempt limit.
                 While (1)
-                    ExchangeService.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), item, ExtraIn, 10000)
-                    If ExchangeService.sonuc = Messages.afh() Or ExchangeService.sonuc = Messages.afi() Then
+                    Mitatec.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), item, ExtraIn, 10000)
+                    If Mitatec.sonuc = Messages.afh() Or Mitatec.sonuc = Messages.afi() Then
                         ResetTransactionState()
-                    ElseIf (ExchangeService.sonuc = Messages.afm() And PluSatışStokBulunamadı < 3) Then
+                    ElseIf (Mitatec.sonuc = Messages.afm() And PluSatışStokBulunamadı < 3) Then
                         PluSatışStokBulunamadı += 1
-                    ElseIf (ExchangeService.sonuc = Messages.afm() And PluSatışStokBulunamadı >= 3) Then
+                    ElseIf (Mitatec.sonuc = Messages.afm() And PluSatışStokBulunamadı >= 3) Then
                         evrak_belgeiptal()
-                        ExchangeService.sonuc = Messages.afn()
+                        Mitatec.sonuc = Messages.afn()
                         Exit While
-                    ElseIf ExchangeService.sonuc = Messages.afj() Then
-                        yazarkasabagla(ExchangeService.okcbaglanti_tip, ExchangeService.okcbaglanti_adres, ExchangeService.okcbaglanti_serino, ExchangeService.sepetsatis, ExchangeService.yoneticisifre)
+                    ElseIf Mitatec.sonuc = Messages.afj() Then
+                        yazarkasabagla(Mitatec.okcbaglanti_tip, Mitatec.okcbaglanti_adres, Mitatec.okcbaglanti_serino, Mitatec.sepetsatis, Mitatec.yoneticisifre)
                     Else
                         Exit While
                     End If
                 End While
             End If
 
-            Return DispatchCommand(ExchangeService.sonuc)
+            Return HandleDeviceResult(Mitatec.sonuc)
         End Function
 
-        Public Overrides Function indirim_satir_yuzde(ByVal sayac As String, ByVal tr As String) As String
+        Public Overrides Function indirim_satir_yuzde(ByVal oran As String, ByVal satirno As String) As String
             Dim pbuf As ReceiptData = New ReceiptData()
             Dim buf = New Byte(23) {}
             Dim i = 0
@@ -115,12 +115,12 @@ Namespace DateCalculators
             If ResolveTransactionHandle(CurrentInterface) = 0 Then
                 ResetTransactionState()
             End If
-            ' sayac must be a whole number from 0 to 255 (CByte) and tr from 0 to 65535 (CUShort).
+            ' oran must be a whole number from 0 to 255 (CByte) and satirno from 0 to 65535 (CUShort).
             ' Otherwise the conversion throws before anything is sent.
-            Return DispatchCommand(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CByte(sayac), Messages.xn(), pbuf, CUShort(tr), 0, 10000))
+            Return HandleDeviceResult(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CByte(oran), Messages.xn(), pbuf, CUShort(satirno), 0, 10000))
         End Function
 
-        Public Overrides Function indirim_satir_tutar(ByVal fiyat As String, ByVal tr As String) As String
+        Public Overrides Function indirim_satir_tutar(ByVal fiyat As String, ByVal satirno As String) As String
             Dim pbuf As ReceiptData = New ReceiptData()
             Dim buf = New Byte(23) {}
             Dim i = 0
@@ -128,7 +128,7 @@ Namespace DateCalculators
                 buf(i) = &HFF
                 i += 1
             End While
-            Return DispatchCommand(DeviceLink.ExecuteSaleStep(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(CDbl(fiyat) * 100), Messages.xn(), pbuf, CUShort(tr), 10000))
+            Return HandleDeviceResult(DeviceLink.ExecuteSaleStep(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(CDbl(fiyat) * 100), Messages.xn(), pbuf, CUShort(satirno), 10000))
         End Function
 
         Public Overrides Function indirim_tutar(ByVal fiyat As String) As String
@@ -140,7 +140,7 @@ Namespace DateCalculators
                 i += 1
             End While
             ' Unlike the neighbouring calls, the raw device result is returned without
-            ' DispatchCommand.
+            ' HandleDeviceResult.
             Return DeviceLink.ExecuteSaleStep(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CInt(CDbl(fiyat) * 100), Messages.xn(), pbuf, CUShort(65535), 10000)
         End Function
 
@@ -154,7 +154,7 @@ Namespace DateCalculators
             End While
             ' fiyat is passed through CByte here, not scaled by 100, so it must be a whole number
             ' from 0 to 255.
-            Return DispatchCommand(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CByte(fiyat), Messages.xn(), pbuf, CUShort(65535), 0, 10000))
+            Return HandleDeviceResult(DeviceLink.ExecuteCommand(CurrentInterface, ResolveTransactionHandle(CurrentInterface), CByte(fiyat), Messages.xn(), pbuf, CUShort(65535), 0, 10000))
         End Function
 
         ''' <summary>
@@ -165,8 +165,8 @@ Namespace DateCalculators
         ''' </summary>
         Public Function SendReportRequest(ByVal reportType As Integer, ByVal startFNo As Integer, ByVal endFNo As Integer, ByVal startZNo As Integer, ByVal endZNo As Integer, ByVal startDate As DateTime, ByVal endDate As DateTime, ByVal ekuNo As Integer) As Object
             Dim report As New EkuReport()
-            report.Password.supervisor = ExchangeService.yoneticisifre
-            If reportType = 22 Or reportType = 16 Then
+            report.Password.supervisor = Mitatec.yoneticisifre
+            If reportType = ExtDeviceFunction.GMP_EXT_DEVICE_FUNC_EKU_RAPOR_IKI_TARIH_ARASI Or reportType = 16 Then
                 report.start.date.year = CUShort(startDate.Year)
                 report.start.date.month = CByte(startDate.Month)
                 report.start.date.day = CByte(startDate.Day)
@@ -179,20 +179,19 @@ Namespace DateCalculators
                 report.finish.time.hour = CByte(endDate.Hour)
                 report.finish.time.minute = CByte(endDate.Minute)
                 report.finish.time.second = CByte(endDate.Second)
-            ElseIf reportType = 21 Then
+            ElseIf reportType = ExtDeviceFunction.GMP_EXT_DEVICE_FUNC_EKU_RAPOR_IKI_Z_ARASI Then
                 report.finish.ZNo = CUInt(endZNo)
                 report.start.ZNo = CUInt(startZNo)
-            ElseIf reportType = 23 Then
+            ElseIf reportType = ExtDeviceFunction.GMP_EXT_DEVICE_FUNC_EKU_RAPOR_FISTEN_FISE Then
                 report.finish.ZNo = CUInt(endZNo)
                 report.start.ZNo = CUInt(startZNo)
                 report.finish.FNo = CUInt(endFNo)
                 report.start.FNo = CUInt(startFNo)
                 report.EKUNo = CUInt(ekuNo)
-            ElseIf reportType = 24 Then
+            ElseIf reportType = ExtDeviceFunction.GMP_EXT_DEVICE_FUNC_EKU_RAPOR_Z_KOPYA Then
                 report.EKUNo = CUInt(ekuNo)
-            ElseIf reportType = 4 Then
-                ' Val of an Integer goes through its text form, so this is simply startZNo > 0.
-                If Val(startZNo) > 0 Then
+            ElseIf reportType = ExtDeviceFunction.GMP_EXT_DEVICE_FUNC_BIT_MALI_RAPOR Then
+                If startZNo > 0 Then
                     report.finish.ZNo = CUInt(endZNo)
                     report.start.ZNo = CUInt(startZNo)
                 Else
@@ -213,18 +212,18 @@ Namespace DateCalculators
             ' The status query result is not checked, and the report runs either way.
             DeviceCommands.QueryLastStatus(CurrentInterface, ResolveTransactionHandle(CurrentInterface), 10000)
             ' Reports get a 120000 ms timeout, against 10000 ms for other commands.
-            ExchangeService.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, reportType, report, 120000)
-            Return DispatchCommand(ExchangeService.sonuc)
+            Mitatec.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, reportType, report, 120000)
+            Return HandleDeviceResult(Mitatec.sonuc)
         End Function
 
         Public Overrides Function rapor_x() As String
             ' The dates are ignored for type 3, but CDate still runs, so Messages.afw() must parse
             ' as a date or this throws.
-            Return CStr(SendReportRequest(3, 0, 0, 0, 0, CDate(Messages.afw()), CDate(Messages.afw()), 1))
+            Return CStr(SendReportRequest(ExtDeviceFunction.GMP_EXT_DEVICE_FUNC_BIT_X_RAPOR, 0, 0, 0, 0, CDate(Messages.afw()), CDate(Messages.afw()), 1))
         End Function
 
         Public Overrides Function rapor_z() As String
-            Return CStr(SendReportRequest(2, 0, 0, 0, 0, CDate(Messages.afw()), CDate(Messages.afw()), 1))
+            Return CStr(SendReportRequest(ExtDeviceFunction.GMP_EXT_DEVICE_FUNC_BIT_Z_RAPOR, 0, 0, 0, 0, CDate(Messages.afw()), CDate(Messages.afw()), 1))
         End Function
 
         Public Overrides Function rapor_gunsonu(ByVal bankaId As String) As String
@@ -238,21 +237,21 @@ Namespace DateCalculators
         Public Overrides Function rapor_ekubelgeokumazno(ByVal ilkZ As String, ByVal sonZ As String, ByVal ilkFis As String, ByVal sonFis As String, ByVal ekuNo As String) As String
             ' Type 21 reads only the Z range, so ilkFis, sonFis and ekuNo have no effect on the
             ' request.
-            Return CStr(SendReportRequest(21, 0, 0, CInt(ilkZ), CInt(sonZ), CDate(Messages.afw()), CDate(Messages.afw()), CInt(ekuNo)))
+            Return CStr(SendReportRequest(ExtDeviceFunction.GMP_EXT_DEVICE_FUNC_EKU_RAPOR_IKI_Z_ARASI, 0, 0, CInt(ilkZ), CInt(sonZ), CDate(Messages.afw()), CDate(Messages.afw()), CInt(ekuNo)))
         End Function
 
         Public Overrides Function rapor_malibellekraporutarih(ByVal baslangic As String, ByVal bitis As String) As String
-            Return CStr(SendReportRequest(4, 0, 0, 0, 0, CDate(baslangic), CDate(bitis), 1))
+            Return CStr(SendReportRequest(ExtDeviceFunction.GMP_EXT_DEVICE_FUNC_BIT_MALI_RAPOR, 0, 0, 0, 0, CDate(baslangic), CDate(bitis), 1))
         End Function
 
         Public Overrides Function rapor_malibellekraporuz(ByVal ilkZ As String, ByVal sonZ As String) As String
             ' With ilkZ of 0 this falls through to a date-range report using the Messages.afw()
             ' dates.
-            Return CStr(SendReportRequest(4, 0, 0, CInt(ilkZ), CInt(sonZ), CDate(Messages.afw()), CDate(Messages.afw()), 1))
+            Return CStr(SendReportRequest(ExtDeviceFunction.GMP_EXT_DEVICE_FUNC_BIT_MALI_RAPOR, 0, 0, CInt(ilkZ), CInt(sonZ), CDate(Messages.afw()), CDate(Messages.afw()), 1))
         End Function
 
         Public Overrides Function rapor_ekudetay() As String
-            Return CStr(SendReportRequest(25, 0, 0, 0, 0, CDate(Messages.afw()), CDate(Messages.afw()), 1))
+            Return CStr(SendReportRequest(ExtDeviceFunction.GMP_EXT_DEVICE_FUNC_EKU_RAPOR_DETAIL, 0, 0, 0, 0, CDate(Messages.afw()), CDate(Messages.afw()), 1))
         End Function
 
         ''' <summary>
@@ -283,8 +282,7 @@ Namespace DateCalculators
             Dim odemeTutari As UInteger = 0
             odemeTutari = CUInt(CDbl(tutar) * 100)
             ' Codes outside the listed cases, e.g. "2", return Messages.afz().
-            Dim tip As String = odemeTipi
-            Select Case tip
+            Select Case odemeTipi
                 Case CStr(8UL)
                     Dim uygulamaSayisi As Byte = 24
                     Dim bulunan As Byte = 0
@@ -307,9 +305,8 @@ Namespace DateCalculators
                         odemeler(0).typeOfPayment = 8UL
                         odemeler(0).subtypeOfPayment = 0UI
                         odemeler(0).payAmount = odemeTutari
-                        ' 949 is the ISO 4217 numeric code of the Turkish lira. This case always
-                        ' pays in it, regardless of dovizKodu.
-                        odemeler(0).payAmountCurrencyCode = 949
+                        ' This case always pays in Turkish lira, regardless of dovizKodu.
+                        odemeler(0).payAmountCurrencyCode = CurrencyCode.CURRENCY_TL
                         odemeler(0).bankBkmId = CUShort(bankaId)
                         odemeler(0).numberOfinstallments = 0
                         Return RunPaymentLoop(odemeler, 1, bilgi1, bilgi2, bilgi3)
@@ -319,7 +316,7 @@ Namespace DateCalculators
                     For i As Integer = 0 To odemeler.Length - 1
                         odemeler(i) = New PaymentItem()
                     Next
-                    odemeler(0).typeOfPayment = CUInt(tip)
+                    odemeler(0).typeOfPayment = CUInt(odemeTipi)
                     odemeler(0).subtypeOfPayment = 0UI
                     odemeler(0).payAmount = odemeTutari
                     odemeler(0).payAmountCurrencyCode = CUShort(Val(dovizKodu))
@@ -329,13 +326,13 @@ Namespace DateCalculators
                     Dim bulunan As Byte = 0
                     Dim uygulamalar As ApplicationInfo() = New ApplicationInfo(23) {}
                     ' The query result is stored but not checked before the payment is built.
-                    ExchangeService.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, uygulamaSayisi, bulunan, uygulamalar, CByte(24))
+                    Mitatec.sonuc = DeviceLink.ExecuteCommand(CurrentInterface, uygulamaSayisi, bulunan, uygulamalar, CByte(24))
                     Dim odemeler As PaymentItem() = New PaymentItem(0) {}
                     For i As Integer = 0 To odemeler.Length - 1
                         odemeler(i) = New PaymentItem()
                     Next
                     ' A currency code of 0 defaults to 949. An empty dovizKodu throws in CDbl.
-                    If CDbl(dovizKodu) = 0 Then dovizKodu = CStr(949UI)
+                    If CDbl(dovizKodu) = 0 Then dovizKodu = CStr(CurrencyCode.CURRENCY_TL)
                     ' taksit is compared as text. "0" and "1" give subtype 1, and "2" or "12" give
                     ' 2. Text that sorts below "1", such as "05", matches no case and leaves the
                     ' subtype at its default.
@@ -383,8 +380,8 @@ Namespace DateCalculators
             ParseHexToBuffer(deger.PadLeft(12, "0"c), veri, 6)
             Dim uzunluk As Short = 6
             ' Writes to the same parameter id that programlama_fislimit reads.
-            ExchangeService.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, 14675284UI, veri, CUShort(uzunluk))
-            Return _hatakodlari(ExchangeService.sonuc)
+            Mitatec.sonuc = DeviceCommands.QueryDeviceStatus(CurrentInterface, 14675284UI, veri, CUShort(uzunluk))
+            Return _hatakodlari(Mitatec.sonuc)
         End Function
 
         Public Overrides Function programlama_bankalistesi() As String
@@ -393,18 +390,18 @@ Namespace DateCalculators
             Dim uygulamalar As ApplicationInfo() = New ApplicationInfo(23) {}
             Dim sonuc As UInteger = DeviceLink.ExecuteCommand(CurrentInterface, uygulamaSayisi, bulunan, uygulamalar, CByte(24))
             If sonuc <> 0 Then
-                ExchangeService.sonuc = Messages.aga()
+                Mitatec.sonuc = Messages.aga()
             ElseIf bulunan = 0 Then
-                ExchangeService.sonuc = Messages.agb()
+                Mitatec.sonuc = Messages.agb()
             Else
                 ' On success sonuc is 0, so the list always starts with "0", followed by one
                 ' id-and-name entry per application found.
-                ExchangeService.sonuc = CStr(sonuc)
+                Mitatec.sonuc = CStr(sonuc)
                 For i As Integer = 0 To bulunan - 1
-                    ExchangeService.sonuc = ExchangeService.sonuc & Messages.wo() & uygulamalar(i).u16AppId.ToString() & Messages.wp() & Replace(Encoding.GetEncoding(Messages.agc()).GetString(uygulamalar(i).name), Messages.agd(), Messages.xn())
+                    Mitatec.sonuc = Mitatec.sonuc & Messages.wo() & uygulamalar(i).u16AppId.ToString() & Messages.wp() & Replace(Encoding.GetEncoding(Messages.agc()).GetString(uygulamalar(i).name), Messages.agd(), Messages.xn())
                 Next
             End If
-            Return ExchangeService.sonuc
+            Return Mitatec.sonuc
         End Function
 
         Public Overrides Function programlama_yemekcekilistesi() As String
@@ -416,19 +413,19 @@ Namespace DateCalculators
                 uygulamalar(i) = New ApplicationInfo()
             Next
             sonuc = DeviceLink.ExecuteCommand(CurrentInterface, uygulamaSayisi, bulunan, uygulamalar, CUShort(8))
-            ' On failure nothing is assigned, so the previous ExchangeService.sonuc is returned.
+            ' On failure nothing is assigned, so the previous Mitatec.sonuc is returned.
             ' With no applications a message box is shown, and the previous value is returned as
             ' well.
             If sonuc <> 0 Then
             ElseIf bulunan = 0 Then
                 MessageBox.Show(Messages.afx(), Messages.km(), MessageBoxButtons.OK)
             Else
-                ExchangeService.sonuc = CStr(sonuc)
+                Mitatec.sonuc = CStr(sonuc)
                 For i As Integer = 0 To bulunan - 1
-                    ExchangeService.sonuc = ExchangeService.sonuc & Messages.wo() & uygulamalar(i).u16AppId.ToString() & Messages.wp() & Replace(Encoding.GetEncoding(Messages.agc()).GetString(uygulamalar(i).name), Messages.agd(), Messages.xn())
+                    Mitatec.sonuc = Mitatec.sonuc & Messages.wo() & uygulamalar(i).u16AppId.ToString() & Messages.wp() & Replace(Encoding.GetEncoding(Messages.agc()).GetString(uygulamalar(i).name), Messages.agd(), Messages.xn())
                 Next
             End If
-            Return ExchangeService.sonuc
+            Return Mitatec.sonuc
         End Function
 
         Public Overrides Function programlama_kdvlistesi() As String
@@ -457,17 +454,17 @@ Namespace DateCalculators
             Try
                 ' deps is resized to exactly the number of departments read, replacing earlier
                 ' entries. A count of 0 gives an empty array.
-                ReDim ExchangeService.deps(bolumAdedi - 1)
+                ReDim Mitatec.deps(bolumAdedi - 1)
                 For i As Integer = 0 To bolumAdedi - 1
-                    ExchangeService.deps(i).kdvid = CInt(bolumler(i).u8TaxIndex.ToString())
+                    Mitatec.deps(i).kdvid = bolumler(i).u8TaxIndex
                     ' CInt rounds half to even, so a rate of 850 is stored as 8, 950 as 10 and
                     ' 1850 as 18. evrak_satirsatiskdv matches its id argument against this rounded
                     ' whole number.
-                    ExchangeService.deps(i).kdvorani = CInt(oranlar(bolumler(i).u8TaxIndex).taxRate / 100)
-                    ExchangeService.deps(i).isim = bolumler(i).szDeptName.ToString()
-                    ExchangeService.deps(i).limit = bolumler(i).u64Limit
-                    ExchangeService.deps(i).yemek = bolumler(i).bLuchVoucher <> 0
-                    liste = liste & CStr(ExchangeService.deps(i).kdvid) & Messages.wp() & CStr(ExchangeService.deps(i).kdvorani) & Messages.wp() & ExchangeService.deps(i).isim & Messages.wp() & CStr(ExchangeService.deps(i).limit) & Messages.wp() & CStr(ExchangeService.deps(i).yemek) & Messages.wo()
+                    Mitatec.deps(i).kdvorani = CInt(oranlar(bolumler(i).u8TaxIndex).taxRate / 100)
+                    Mitatec.deps(i).isim = bolumler(i).szDeptName.ToString()
+                    Mitatec.deps(i).limit = bolumler(i).u64Limit
+                    Mitatec.deps(i).yemek = bolumler(i).bLuchVoucher <> 0
+                    liste = liste & CStr(Mitatec.deps(i).kdvid) & Messages.wp() & CStr(Mitatec.deps(i).kdvorani) & Messages.wp() & Mitatec.deps(i).isim & Messages.wp() & CStr(Mitatec.deps(i).limit) & Messages.wp() & CStr(Mitatec.deps(i).yemek) & Messages.wo()
                 Next
                 sonuc = liste
             Catch ex As Exception
@@ -500,17 +497,17 @@ Namespace DateCalculators
             ' jl ends the loop as success. age runs rapor_z (report type 2) and writes
             ' again, with no attempt limit. Any other answer ends the loop.
             While True
-                ExchangeService.sonuc = _hatakodlari(CStr(DeviceLink.ExecuteCommand(CurrentInterface, bolumler, CByte(12), ExchangeService.yoneticisifre)))
-                If ExchangeService.sonuc = Messages.jl() Then
+                Mitatec.sonuc = _hatakodlari(CStr(DeviceLink.ExecuteCommand(CurrentInterface, bolumler, CByte(12), Mitatec.yoneticisifre)))
+                If Mitatec.sonuc = Messages.jl() Then
                     Exit While
-                ElseIf ExchangeService.sonuc = Messages.age() Then
+                ElseIf Mitatec.sonuc = Messages.age() Then
                     rapor_z()
                 Else
-                    _hatakodlari(ExchangeService.sonuc)
+                    _hatakodlari(Mitatec.sonuc)
                     Exit While
                 End If
             End While
-            Return ExchangeService.sonuc
+            Return Mitatec.sonuc
         End Function
     End Class
 End Namespace
