@@ -7,25 +7,25 @@ Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub SendNumericReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
+    Private Sub PrintFiscalReportByDate(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
         ' Concatenating DateTimePicker.Value uses the current culture's default date and time
         ' format, including the time part.
         sonuc = __KodCalistir(Localization.Messages.wy() & DateTimePicker1.Value & Localization.Messages.vf() & DateTimePicker2.Value & Localization.Messages.vh())
         logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
 
-    Private Sub SendTextReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
+    Private Sub PrintFiscalReportByZNo(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
         sonuc = __KodCalistir(Localization.Messages.wz() & InputBox2.Text & Localization.Messages.vf() & InputBox1.Text & Localization.Messages.vh())
         logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
 
-    Private Sub SendStartupReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+    Private Sub DisconnectRegister(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         logla(Me.Name + Localization.Messages.xa())
         sonuc = __KodCalistir(Localization.Messages.xb())
         logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
 
-    Private Sub SendSimpleReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton8.Click
+    Private Sub PrintBasket(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton8.Click
         sonuc = __KodCalistir(Localization.Messages.xc())
         logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
@@ -79,12 +79,12 @@ Partial Public Class MainForm
         entries = Nothing
     End Sub
 
-    Private Sub SendSummaryReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
+    Private Sub LogoutCashier(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
         sonuc = __KodCalistir(Localization.Messages.xd())
         logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
 
-    Private Sub ResetTotal(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
+    Private Sub StartMealReceipt(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
         sonuc = __KodCalistir(Localization.Messages.xe())
         ' Assigning the integer 0 to Text converts it to "0".
         PaymentAmountBox.Text = 0
@@ -92,7 +92,7 @@ Partial Public Class MainForm
         logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
 
-    Private Sub PromptAndSendValue(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton36.Click
+    Private Sub VoidLine(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton36.Click
         ' InputBox returns an empty string when cancelled; then nothing is sent.
         Dim deger As String = InputBox(Localization.Messages.xg(), Localization.Messages.xh(), 0)
         If deger = "" Then Exit Sub
@@ -100,7 +100,7 @@ Partial Public Class MainForm
         logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
 
-    Private Sub SendStatusReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton26.Click
+    Private Sub CloseDocument(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton26.Click
         sonuc = __KodCalistir(Localization.Messages.xi())
         logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
@@ -110,7 +110,7 @@ Partial Public Class MainForm
     ''' Application.DoEvents lets the status text set above be painted before __KodCalistir runs. It also
     ''' processes queued clicks, so another handler on this form can start before this one finishes.
     ''' </summary>
-    Private Sub SendDatedSaleRecord(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button21.Click
+    Private Sub StartInvoiceCollection(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button21.Click
 
         Label13.Text = Localization.Messages.ki()
 
@@ -123,7 +123,7 @@ Partial Public Class MainForm
     End Sub
 
 
-    Private Sub SendDatedOrderRecord(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
+    Private Sub StartWaybill(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
 
         ' The total is cleared before __KodCalistir runs, so it reads zero even if the order record gets an
         ' error reply.
@@ -146,7 +146,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub SendFormSnapshot(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button38.Click
+    Private Sub WriteReceiptHeader(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button38.Click
 
         sonuc = __KodCalistir(Localization.Messages.xm() & TitleTextBox1.Text & Localization.Messages.vf() & TitleTextBox2.Text & Localization.Messages.vf() & TitleTextBox3.Text & Localization.Messages.vf() & TitleTextBox4.Text & Localization.Messages.vf() & TitleTextBox5.Text & Localization.Messages.vf() & TaxOfficeTextBox.Text & Localization.Messages.vf() & TaxNoTextBox.Text & Localization.Messages.vf() & MersisTextBox.Text & Localization.Messages.vf() & RegistryNoTextBox.Text & Localization.Messages.vf() & ReportTextBox.Text & Localization.Messages.vh())
 
@@ -154,7 +154,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub SaveDependencies(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButton.Click
+    Private Sub SaveDepartments(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButton.Click
         Try
             deps(0).kdvid = Dep1ComboBox.SelectedIndex
             deps(0).isim = Dep1TextBox.Text
@@ -409,7 +409,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub SendFormattedAmount(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button39.Click
+    Private Sub SellAtVatRate0(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button39.Click
 
         ' FormatNumber throws InvalidCastException on non-numeric text. It rounds to two decimals
         ' without grouping digits; for example, 1234.5 becomes "1234.50" under en-US.
@@ -420,7 +420,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub SendFormattedCurrency(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button40.Click
+    Private Sub SellAtVatRate1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button40.Click
 
         sonuc = __KodCalistir(Localization.Messages.xv() & Replace(FormatNumber(DepartmentAmountBox.Text, 2, TriState.True, TriState.False, TriState.False), Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vq() & anlikdoviz & Localization.Messages.vh())
         logla(Me.Name + Localization.Messages.vd() + sonuc)

@@ -17,7 +17,7 @@ Partial Public Class MainForm
     ''' Every handler builds one command string, passes it to __KodCalistir, keeps the result in sonuc, and
     ''' hands Name plus that result to logla.
     ''' </summary>
-    Private Sub SendBasicQuote(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub StartReceipt(sender As Object, e As EventArgs) Handles Button2.Click
         ' DoEvents lets the cleared amount repaint before __KodCalistir runs. It also lets other queued
         ' events, such as a second click, run at this point.
         PaymentAmountBox.Text = 0
@@ -25,7 +25,7 @@ Partial Public Class MainForm
         sonuc = __KodCalistir(Localization.Messages.vc())
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub SendConvertedQuote(sender As Object, e As EventArgs) Handles ActionButton4.Click
+    Private Sub PayCash(sender As Object, e As EventArgs) Handles ActionButton4.Click
         ' vf() also joins the fields, so any vf() inside the amount or a message box is replaced
         ' with vg(). If it were left in, it would split the value into extra fields.
         sonuc = __KodCalistir(Localization.Messages.ve() &
@@ -37,12 +37,12 @@ Partial Public Class MainForm
 
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub SendStatusQuote(sender As Object, e As EventArgs) Handles ActionButton6.Click
+    Private Sub CancelDocument(sender As Object, e As EventArgs) Handles ActionButton6.Click
         sonuc = __KodCalistir(Localization.Messages.vi())
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
 
-    Private Sub SendDatedQuoteA(sender As Object, e As EventArgs) Handles Button12.Click
+    Private Sub StartInvoice(sender As Object, e As EventArgs) Handles Button12.Click
         PaymentAmountBox.Text = 0
         Application.DoEvents()
         ' Now.Date drops the time, so the date field is always today's date formatted by vk(). The
@@ -51,14 +51,14 @@ Partial Public Class MainForm
                    anlikdoviz & Localization.Messages.vh())
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub SendDatedQuoteB(sender As Object, e As EventArgs) Handles Button14.Click
+    Private Sub StartEInvoice(sender As Object, e As EventArgs) Handles Button14.Click
         PaymentAmountBox.Text = 0
         Application.DoEvents()
         sonuc = __KodCalistir(Localization.Messages.vl() & IdNumberTextBox.Text & Localization.Messages.vf() & SerialNumberTextBox.Text & Localization.Messages.vf() & QueueNumberTextBox.Text & Localization.Messages.vf() & Now.Date.ToString(Localization.Messages.vk()) & Localization.Messages.vf() &
                    anlikdoviz & Localization.Messages.vh())
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub SendDatedQuoteC(sender As Object, e As EventArgs) Handles Button15.Click
+    Private Sub StartEArchiveInvoice(sender As Object, e As EventArgs) Handles Button15.Click
         PaymentAmountBox.Text = 0
         Application.DoEvents()
         sonuc = __KodCalistir(Localization.Messages.vm() & IdNumberTextBox.Text & Localization.Messages.vf() & SerialNumberTextBox.Text & Localization.Messages.vf() & QueueNumberTextBox.Text & Localization.Messages.vf() & Now.Date.ToString(Localization.Messages.vk()) & Localization.Messages.vf() &
@@ -66,7 +66,7 @@ Partial Public Class MainForm
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
 
-    Private Sub FetchRateIntoBox(sender As Object, e As EventArgs) Handles ActionButton9.Click
+    Private Sub ShowSubtotal(sender As Object, e As EventArgs) Handles ActionButton9.Click
         sonuc = __KodCalistir(Localization.Messages.vn())
         ' The reply is written to the amount box either way. Only a reply different from jl() is
         ' passed to logla.
@@ -76,7 +76,7 @@ Partial Public Class MainForm
         PaymentAmountBox.Text = sonuc
     End Sub
 
-    Private Sub SendSelectedCurrencyQuote(sender As Object, e As EventArgs) Handles ActionButton10.Click
+    Private Sub PayByCreditCard(sender As Object, e As EventArgs) Handles ActionButton10.Click
         ' With nothing selected, SelectedValue is Nothing, which & turns into an empty field.
         sonuc = __KodCalistir(Localization.Messages.vp() & Replace(PaymentAmountBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vq() & BankPaymentComboBox.SelectedValue & Localization.Messages.vf() & anlikdoviz & Localization.Messages.vf() &
                        Replace(Message1Box.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vf() &
@@ -84,7 +84,7 @@ Partial Public Class MainForm
                        Replace(Message3Box.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vh())
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub SendSelectedRateQuote(sender As Object, e As EventArgs) Handles ActionButton37.Click
+    Private Sub PayByMealCard(sender As Object, e As EventArgs) Handles ActionButton37.Click
         sonuc = __KodCalistir(Localization.Messages.vr() & Replace(PaymentAmountBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vf() & MealCardPaymentComboBox.SelectedValue & Localization.Messages.vf() & anlikdoviz & Localization.Messages.vf() &
                        Replace(Message1Box.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vf() &
                        Replace(Message2Box.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vf() &
@@ -92,7 +92,7 @@ Partial Public Class MainForm
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
 
-    Private Sub OKCSaleUsingAndEft(sender As Object, e As EventArgs) Handles ActionButton3.Click
+    Private Sub SellDepartment1(sender As Object, e As EventArgs) Handles ActionButton3.Click
         ' FormatNumber rounds to two decimals in the current culture and throws
         ' InvalidCastException on an empty or non-numeric box. Digits are not grouped, so 1234.567
         ' becomes "1234.57" before the vf() replacement.
@@ -100,12 +100,12 @@ Partial Public Class MainForm
                    Localization.Messages.vf() & anlikdoviz & Localization.Messages.vh())
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub SendDiscountQuoteAlt(sender As Object, e As EventArgs) Handles ActionButton20.Click
+    Private Sub SellDepartment2(sender As Object, e As EventArgs) Handles ActionButton20.Click
         sonuc = __KodCalistir(Localization.Messages.vt() & Replace(FormatNumber(DepartmentAmountBox.Text, 2, TriState.True, TriState.False, TriState.False), Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vq() & indirim.tip & Localization.Messages.vf() & indirim.tutar &
                    Localization.Messages.vf() & anlikdoviz & Localization.Messages.vh())
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub AuthenticateManager(sender As Object, e As EventArgs) Handles Button54.Click
+    Private Sub ConnectRegister(sender As Object, e As EventArgs) Handles Button54.Click
         logla(Name & Localization.Messages.vu())
         Application.DoEvents()
         yoneticisifre = ContentTextBox.Text
@@ -119,35 +119,35 @@ Partial Public Class MainForm
             logla(Name & Localization.Messages.vw())
         End If
     End Sub
-    Private Sub OKCSaleUsingAndLoyalty(sender As Object, e As EventArgs) Handles ActionButton30.Click
+    Private Sub SellDepartment5(sender As Object, e As EventArgs) Handles ActionButton30.Click
         ' vy() follows the amount here, where the other discount commands use vq().
         sonuc = __KodCalistir(Localization.Messages.vx() & Replace(FormatNumber(DepartmentAmountBox.Text, 2, TriState.True, TriState.False, TriState.False), Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vy() & indirim.tip & Localization.Messages.vf() & indirim.tutar &
                    Localization.Messages.vf() & anlikdoviz & Localization.Messages.vh())
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub SendDiscountAmountQuote(sender As Object, e As EventArgs) Handles ActionButton28.Click
+    Private Sub SellDepartment3(sender As Object, e As EventArgs) Handles ActionButton28.Click
         sonuc = __KodCalistir(Localization.Messages.vz() & Replace(FormatNumber(DepartmentAmountBox.Text, 2, TriState.True, TriState.False, TriState.False), Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vq() & indirim.tip & Localization.Messages.vf() & indirim.tutar &
                    Localization.Messages.vf() & anlikdoviz & Localization.Messages.vh())
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub SendDiscountTotalQuote(sender As Object, e As EventArgs) Handles ActionButton29.Click
+    Private Sub SellDepartment4(sender As Object, e As EventArgs) Handles ActionButton29.Click
         sonuc = __KodCalistir(Localization.Messages.wa() & Replace(FormatNumber(DepartmentAmountBox.Text, 2, TriState.True, TriState.False, TriState.False), Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vq() & indirim.tip & Localization.Messages.vf() & indirim.tutar &
                    Localization.Messages.vf() & anlikdoviz & Localization.Messages.vh())
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
 
-    Private Sub SendTextQuote(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub LoginCashier(sender As Object, e As EventArgs) Handles Button1.Click
         Application.DoEvents()
         sonuc = __KodCalistir(Localization.Messages.wb() & CashierCodeComboBox.Text & Localization.Messages.vf() & CashierPasswordTextBox.Text & Localization.Messages.vh())
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub SendPingQuote(sender As Object, e As EventArgs) Handles Button13.Click
+    Private Sub StartExpenseVoucher(sender As Object, e As EventArgs) Handles Button13.Click
         Application.DoEvents()
         sonuc = __KodCalistir(Localization.Messages.wc())
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
 
-    Private Sub SendAmountDependentQuote(sender As Object, e As EventArgs) Handles Button68.Click
+    Private Sub StartAdvanceReceipt(sender As Object, e As EventArgs) Handles Button68.Click
         ' The amount is read in the current culture. An empty box, plain text or a zero amount
         ' stops the handler here before anything is sent.
         If Not IsNumeric(PaymentAmountBox.Text) OrElse CDbl(PaymentAmountBox.Text) = 0 Then
@@ -160,24 +160,24 @@ Partial Public Class MainForm
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
 
-    Private Sub SendTrimmedQuote(sender As Object, e As EventArgs) Handles ActionButton32.Click
+    Private Sub DiscountLinePercent(sender As Object, e As EventArgs) Handles ActionButton32.Click
         sonuc = __KodCalistir(Localization.Messages.wf() & DiscountAmountBox.Text & Localization.Messages.wg())
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub OKCCustomerSelectionMessage(sender As Object, e As EventArgs) Handles ActionButton33.Click
+    Private Sub DiscountLineAmount(sender As Object, e As EventArgs) Handles ActionButton33.Click
         sonuc = __KodCalistir(Localization.Messages.wh() & Replace(DiscountAmountBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.wg())
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub OKCClearDisplay(sender As Object, e As EventArgs) Handles ActionButton35.Click
+    Private Sub DiscountReceiptPercent(sender As Object, e As EventArgs) Handles ActionButton35.Click
         sonuc = __KodCalistir(Localization.Messages.wi() & DiscountAmountBox2.Text & Localization.Messages.vh())
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
 
-    Private Sub SendReplacedPrefixQuote(sender As Object, e As EventArgs) Handles ActionButton34.Click
+    Private Sub DiscountReceiptAmount(sender As Object, e As EventArgs) Handles ActionButton34.Click
         sonuc = __KodCalistir(Localization.Messages.wj() & Replace(DiscountAmountBox2.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vh())
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub SendEmptyQuote(sender As Object, e As EventArgs) Handles ActionButton18.Click
+    Private Sub PrintXReport(sender As Object, e As EventArgs) Handles ActionButton18.Click
         sonuc = __KodCalistir(Localization.Messages.wk())
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
@@ -228,27 +228,27 @@ Partial Public Class MainForm
         cmbox.ValueMember = Localization.Messages.wn()
     End Sub
 
-    Private Sub SendComboQuote(sender As Object, e As EventArgs) Handles ActionButton7.Click
+    Private Sub PayByPaymentType(sender As Object, e As EventArgs) Handles ActionButton7.Click
         ' PaymentComboBox sends its display text, not SelectedValue as the bank and meal card
         ' combos do.
         sonuc = __KodCalistir(Localization.Messages.wq() & PaymentComboBox.Text & Localization.Messages.wr() & Replace(PaymentAmountBox.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vf() & anlikdoviz & Localization.Messages.vf() & Replace(Message1Box.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vf() & Replace(Message2Box.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vf() & Replace(Message3Box.Text, Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vh())
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub OKCSetAutoRefreshHistory(sender As Object, e As EventArgs) Handles Button24.Click
+    Private Sub PrintEkuDetailReport(sender As Object, e As EventArgs) Handles Button24.Click
         sonuc = __KodCalistir(Localization.Messages.ws())
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
-    Private Sub SendQuoteWt(sender As Object, e As EventArgs) Handles ActionButton16.Click
+    Private Sub PrintZReport(sender As Object, e As EventArgs) Handles ActionButton16.Click
         sonuc = __KodCalistir(Localization.Messages.wt())
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
 
-    Private Sub SendBankSelectionQuote(sender As Object, e As EventArgs) Handles Button19.Click
+    Private Sub BankEndOfDay(sender As Object, e As EventArgs) Handles Button19.Click
         sonuc = __KodCalistir(Localization.Messages.wu() & BankComboBox.SelectedValue & Localization.Messages.vh())
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
 
-    Private Sub SendTwoValueQuote(sender As Object, e As EventArgs) Handles ContentButton.Click
+    Private Sub PrintEkuReportByDate(sender As Object, e As EventArgs) Handles ContentButton.Click
         ' The picker dates are not formatted with vk(). & converts them with the current culture's
         ' date and time pattern, so this text changes with regional settings and omits the time at
         ' midnight.
@@ -256,7 +256,7 @@ Partial Public Class MainForm
         logla(Name & Localization.Messages.vd() & sonuc)
     End Sub
 
-    Private Sub SendFinalQuote(sender As Object, e As EventArgs) Handles Button60.Click
+    Private Sub PrintEkuReportByZNo(sender As Object, e As EventArgs) Handles Button60.Click
         ' InputBox2 is sent before InputBox1, and wx() rather than vf() comes before TextBox6.
         sonuc = __KodCalistir(Localization.Messages.ww() & InputBox2.Text & Localization.Messages.vf() & InputBox1.Text & Localization.Messages.wx() & TextBox6.Text & Localization.Messages.vh())
         logla(Name & Localization.Messages.vd() & sonuc)

@@ -6,7 +6,7 @@ Namespace App.Currency
 Partial Public Class MainForm
     Inherits Form
 
-    Private Sub CalculateBuyAmount(sender As Object, e As EventArgs) Handles Button41.Click
+    Private Sub SellAtVatRate10(sender As Object, e As EventArgs) Handles Button41.Click
         ' The amount goes through FormatNumber with 2 decimals and no digit grouping before the
         ' Replace, so "1234.5" becomes "1234.50" under a culture with a point decimal. Text that
         ' is not numeric throws here,
@@ -16,7 +16,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub CalculateSellAmount(sender As Object, e As EventArgs) Handles Button42.Click
-        ' This differs from CalculateBuyAmount only in the leading xx() command prefix. The amount
+        ' This differs from SellAtVatRate10 only in the leading xx() command prefix. The amount
         ' formatting and the anlikdoviz suffix are the same.
         ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.xx() + Replace(FormatNumber(DepartmentAmountBox.Text, 2, TriState.True, TriState.False, TriState.False), Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vq() & ExchangeService.anlikdoviz & Localization.Messages.vh())
         ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
@@ -28,7 +28,7 @@ Partial Public Class MainForm
         ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
     End Sub
 
-    Private Sub CalculateThreePartTotal(sender As Object, e As EventArgs) Handles Button44.Click
+    Private Sub WriteExchangeRates(sender As Object, e As EventArgs) Handles Button44.Click
         ' Each box has vf() replaced by vg() before vf() is used to join the three values. That
         ' way the inserted separators are the only vf() in the body, and the request always
         ' carries exactly three fields.
@@ -36,14 +36,14 @@ Partial Public Class MainForm
         ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
     End Sub
 
-    Private Sub CalculateFromTextBox(sender As Object, e As EventArgs) Handles Button47.Click
+    Private Sub StartCashIn(sender As Object, e As EventArgs) Handles Button47.Click
         ' PaymentAmountBox is sent as typed, with no FormatNumber or separator replacement.
         ExchangeService.sonuc = ExchangeService.__KodCalistir(Localization.Messages.xz() + PaymentAmountBox.Text + Localization.Messages.vh())
         ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
     End Sub
 
     'komut veri okuma
-    Private Sub LoadRatesOnStartup(sender As Object, e As EventArgs) Handles ReportButton.Click
+    Private Sub ReadDeviceSettings(sender As Object, e As EventArgs) Handles ReportButton.Click
         LoadSettings()
         ExchangeService.logla(Name + Localization.Messages.ya())
         BindComboBoxes(Localization.Messages.yb(), BankComboBox, BankPaymentComboBox)
@@ -105,7 +105,7 @@ Partial Public Class MainForm
         ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
     End Sub
 
-    Private Sub CheckCurrencyUpdates(sender As Object, e As EventArgs) Handles Button53.Click
+    Private Sub PrintTestReceipt(sender As Object, e As EventArgs) Handles Button53.Click
         ' The counter loop runs only when the first reply equals jl(). Any other reply is shown
         ' and the method ends.
         Dim doviz As String = ExchangeService.__KodCalistir(Localization.Messages.vc())
@@ -129,7 +129,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub SendTextBoxValue(sender As Object, e As EventArgs) Handles Button55.Click
+    Private Sub SendRawCommand(sender As Object, e As EventArgs) Handles Button55.Click
         ' The box text is the whole request, with no prefix or terminator added.
         ExchangeService.sonuc = ExchangeService.__KodCalistir(CodeTextBox.Text)
         ExchangeService.logla(Name + Localization.Messages.vd() + ExchangeService.sonuc)
