@@ -72,7 +72,7 @@ Partial Public Class MainForm
                 secondaryCombo.DataSource = New BindingSource(entries, Nothing)
                 secondaryCombo.DisplayMember = Localization.Messages.wm()
                 secondaryCombo.ValueMember = Localization.Messages.wn()
-            Catch nu As NullReferenceException
+            Catch ex As NullReferenceException
             End Try
         End If
 
@@ -269,25 +269,25 @@ Partial Public Class MainForm
 
     Public Sub LoadSettings()
 
-        Dim _devs = __KodCalistir(Localization.Messages.xs())
-        Dim _device_array = __KodCalistir(Localization.Messages.xt()).Split(New String() {Localization.Messages.wo()}, StringSplitOptions.None)
+        Dim vatList = __KodCalistir(Localization.Messages.xs())
+        Dim departmentRecords = __KodCalistir(Localization.Messages.xt()).Split(New String() {Localization.Messages.wo()}, StringSplitOptions.None)
 
         ' A reply with no wo() separator splits into one segment. In that case the method keeps
         ' the current deps and controls as they are.
-        If _device_array.Length = 1 Then Exit Sub
+        If departmentRecords.Length = 1 Then Exit Sub
 
         ' ReDim without Preserve clears deps and makes one slot per record. Each record ends with
         ' the separator, so 12 records give 13 segments, the last one empty: slots 0 to 11 are
         ' filled from the first 12.
-        ReDim deps(_device_array.Length - 2)
+        ReDim deps(departmentRecords.Length - 2)
 
-        For i As Integer = 0 To _device_array.Length - 2
+        For i As Integer = 0 To departmentRecords.Length - 2
 
-            deps(i).kdvid = _device_array(i).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(0)
-            deps(i).kdvorani = _device_array(i).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(1)
-            deps(i).isim = _device_array(i).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(2)
-            deps(i).limit = _device_array(i).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(3)
-            deps(i).yemek = _device_array(i).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(4)
+            deps(i).kdvid = departmentRecords(i).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(0)
+            deps(i).kdvorani = departmentRecords(i).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(1)
+            deps(i).isim = departmentRecords(i).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(2)
+            deps(i).limit = departmentRecords(i).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(3)
+            deps(i).yemek = departmentRecords(i).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(4)
 
         Next
 
@@ -313,7 +313,7 @@ Partial Public Class MainForm
             Console.WriteLine(ex.Message)
         End Try
 
-        Dim _itemss() = {_devs.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(0), _devs.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(1), _devs.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(2), _devs.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(3), _devs.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(4), _devs.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(5), _devs.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(6), _devs.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(7)}
+        Dim vatRates() = {vatList.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(0), vatList.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(1), vatList.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(2), vatList.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(3), vatList.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(4), vatList.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(5), vatList.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(6), vatList.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(7)}
 
         Dep1ComboBox.Items.Clear()
 
@@ -340,20 +340,20 @@ Partial Public Class MainForm
         Catch ex As Exception
         End Try
 
-        Dep1ComboBox.Items.AddRange(_itemss)
-        Dep2ComboBox.Items.AddRange(_itemss)
-        Dep3ComboBox.Items.AddRange(_itemss)
-        Dep4ComboBox.Items.AddRange(_itemss)
-        Dep5ComboBox.Items.AddRange(_itemss)
-        Dep6ComboBox.Items.AddRange(_itemss)
-        Dep7ComboBox.Items.AddRange(_itemss)
-        Dep8ComboBox.Items.AddRange(_itemss)
+        Dep1ComboBox.Items.AddRange(vatRates)
+        Dep2ComboBox.Items.AddRange(vatRates)
+        Dep3ComboBox.Items.AddRange(vatRates)
+        Dep4ComboBox.Items.AddRange(vatRates)
+        Dep5ComboBox.Items.AddRange(vatRates)
+        Dep6ComboBox.Items.AddRange(vatRates)
+        Dep7ComboBox.Items.AddRange(vatRates)
+        Dep8ComboBox.Items.AddRange(vatRates)
 
         Try
-            Dep9ComboBox.Items.AddRange(_itemss)
-            Dep10ComboBox.Items.AddRange(_itemss)
-            Dep11ComboBox.Items.AddRange(_itemss)
-            Dep12ComboBox.Items.AddRange(_itemss)
+            Dep9ComboBox.Items.AddRange(vatRates)
+            Dep10ComboBox.Items.AddRange(vatRates)
+            Dep11ComboBox.Items.AddRange(vatRates)
+            Dep12ComboBox.Items.AddRange(vatRates)
 
         Catch ex As IndexOutOfRangeException
             Console.WriteLine(ex.Message)
