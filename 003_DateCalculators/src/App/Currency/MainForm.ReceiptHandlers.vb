@@ -186,9 +186,9 @@ Partial Public Class MainForm
         sonuc = __KodCalistir(listem)
         Dim sozluk As New Dictionary(Of String, String) 'Sözlük Bebeğim..
         sozluk.Clear()
-        ' The Integer is converted to the String key "949", since the dictionary's keys are
+        ' The currency code is converted to the String key "949", since the dictionary's keys are
         ' strings.
-        sozluk.Add(949, Localization.Messages.wl())
+        sozluk.Add(CurrencyCode.CURRENCY_TL, Localization.Messages.wl())
         ' DataSource is cleared before Items.Clear because Windows Forms throws when Items is
         ' changed while a data source is set.
         cmbox.DataSource = Nothing
