@@ -116,8 +116,8 @@ Partial Public Class MainForm
 
         Application.DoEvents()
 
-        ' Now.Date has its time set to midnight. Sale records format it with vk(), while order
-        ' records use xl().
+        ' Now.Date has its time set to midnight. The invoice collection formats it with vk(), while
+        ' the waybill uses xl().
         sonuc = __KodCalistir(Localization.Messages.xj() & IdNumberTextBox.Text & Localization.Messages.vf() & QueueNumberTextBox.Text & Localization.Messages.vf() & Now.Date.ToString(Localization.Messages.vk()) & Localization.Messages.vf() & PaymentAmountBox.Text & Localization.Messages.vf() & CustomerPlateTextBox.Text & Localization.Messages.vf() & DepartmentAmountBox.Text & Localization.Messages.vh())
         logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
@@ -125,7 +125,7 @@ Partial Public Class MainForm
 
     Private Sub StartWaybill(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
 
-        ' The total is cleared before __KodCalistir runs, so it reads zero even if the order record gets an
+        ' The total is cleared before __KodCalistir runs, so it reads zero even if the waybill gets an
         ' error reply.
         PaymentAmountBox.Text = 0
         tutar = 0

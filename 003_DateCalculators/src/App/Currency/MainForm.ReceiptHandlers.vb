@@ -120,7 +120,7 @@ Partial Public Class MainForm
         End If
     End Sub
     Private Sub SellDepartment5(sender As Object, e As EventArgs) Handles ActionButton30.Click
-        ' vy() follows the amount here, where the other discount commands use vq().
+        ' vy() follows the amount here, where the other department sales use vq().
         sonuc = __KodCalistir(Localization.Messages.vx() & Replace(FormatNumber(DepartmentAmountBox.Text, 2, TriState.True, TriState.False, TriState.False), Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vy() & indirim.tip & Localization.Messages.vf() & indirim.tutar &
                    Localization.Messages.vf() & anlikdoviz & Localization.Messages.vh())
         logla(Name & Localization.Messages.vd() & sonuc)
