@@ -7,25 +7,25 @@ Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub SendNumericReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
+    Private Sub PrintFiscalReportByDate(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
         ' Concatenating DateTimePicker.Value uses the current culture's default date and time
         ' format, including the time part.
         sonuc = __KodCalistir(Localization.Messages.wy() & DateTimePicker1.Value & Localization.Messages.vf() & DateTimePicker2.Value & Localization.Messages.vh())
         logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
 
-    Private Sub SendTextReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
+    Private Sub PrintFiscalReportByZNo(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
         sonuc = __KodCalistir(Localization.Messages.wz() & InputBox2.Text & Localization.Messages.vf() & InputBox1.Text & Localization.Messages.vh())
         logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
 
-    Private Sub SendStartupReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+    Private Sub DisconnectRegister(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         logla(Me.Name + Localization.Messages.xa())
         sonuc = __KodCalistir(Localization.Messages.xb())
         logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
 
-    Private Sub SendSimpleReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton8.Click
+    Private Sub PrintBasket(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton8.Click
         sonuc = __KodCalistir(Localization.Messages.xc())
         logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
@@ -72,19 +72,19 @@ Partial Public Class MainForm
                 secondaryCombo.DataSource = New BindingSource(entries, Nothing)
                 secondaryCombo.DisplayMember = Localization.Messages.wm()
                 secondaryCombo.ValueMember = Localization.Messages.wn()
-            Catch nu As NullReferenceException
+            Catch ex As NullReferenceException
             End Try
         End If
 
         entries = Nothing
     End Sub
 
-    Private Sub SendSummaryReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
+    Private Sub LogoutCashier(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
         sonuc = __KodCalistir(Localization.Messages.xd())
         logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
 
-    Private Sub ResetTotal(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
+    Private Sub StartMealReceipt(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
         sonuc = __KodCalistir(Localization.Messages.xe())
         ' Assigning the integer 0 to Text converts it to "0".
         PaymentAmountBox.Text = 0
@@ -92,7 +92,7 @@ Partial Public Class MainForm
         logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
 
-    Private Sub PromptAndSendValue(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton36.Click
+    Private Sub VoidLine(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton36.Click
         ' InputBox returns an empty string when cancelled; then nothing is sent.
         Dim deger As String = InputBox(Localization.Messages.xg(), Localization.Messages.xh(), 0)
         If deger = "" Then Exit Sub
@@ -100,7 +100,7 @@ Partial Public Class MainForm
         logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
 
-    Private Sub SendStatusReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton26.Click
+    Private Sub CloseDocument(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton26.Click
         sonuc = __KodCalistir(Localization.Messages.xi())
         logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
@@ -110,22 +110,22 @@ Partial Public Class MainForm
     ''' Application.DoEvents lets the status text set above be painted before __KodCalistir runs. It also
     ''' processes queued clicks, so another handler on this form can start before this one finishes.
     ''' </summary>
-    Private Sub SendDatedSaleRecord(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button21.Click
+    Private Sub StartInvoiceCollection(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button21.Click
 
         Label13.Text = Localization.Messages.ki()
 
         Application.DoEvents()
 
-        ' Now.Date has its time set to midnight. Sale records format it with vk(), while order
-        ' records use xl().
+        ' Now.Date has its time set to midnight. The invoice collection formats it with vk(), while
+        ' the waybill uses xl().
         sonuc = __KodCalistir(Localization.Messages.xj() & IdNumberTextBox.Text & Localization.Messages.vf() & QueueNumberTextBox.Text & Localization.Messages.vf() & Now.Date.ToString(Localization.Messages.vk()) & Localization.Messages.vf() & PaymentAmountBox.Text & Localization.Messages.vf() & CustomerPlateTextBox.Text & Localization.Messages.vf() & DepartmentAmountBox.Text & Localization.Messages.vh())
         logla(Me.Name + Localization.Messages.vd() + sonuc)
     End Sub
 
 
-    Private Sub SendDatedOrderRecord(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
+    Private Sub StartWaybill(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
 
-        ' The total is cleared before __KodCalistir runs, so it reads zero even if the order record gets an
+        ' The total is cleared before __KodCalistir runs, so it reads zero even if the waybill gets an
         ' error reply.
         PaymentAmountBox.Text = 0
         tutar = 0
@@ -146,7 +146,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub SendFormSnapshot(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button38.Click
+    Private Sub WriteReceiptHeader(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button38.Click
 
         sonuc = __KodCalistir(Localization.Messages.xm() & TitleTextBox1.Text & Localization.Messages.vf() & TitleTextBox2.Text & Localization.Messages.vf() & TitleTextBox3.Text & Localization.Messages.vf() & TitleTextBox4.Text & Localization.Messages.vf() & TitleTextBox5.Text & Localization.Messages.vf() & TaxOfficeTextBox.Text & Localization.Messages.vf() & TaxNoTextBox.Text & Localization.Messages.vf() & MersisTextBox.Text & Localization.Messages.vf() & RegistryNoTextBox.Text & Localization.Messages.vf() & ReportTextBox.Text & Localization.Messages.vh())
 
@@ -154,7 +154,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub SaveDependencies(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButton.Click
+    Private Sub SaveDepartments(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButton.Click
         Try
             deps(0).kdvid = Dep1ComboBox.SelectedIndex
             deps(0).isim = Dep1TextBox.Text
@@ -269,25 +269,25 @@ Partial Public Class MainForm
 
     Public Sub LoadSettings()
 
-        Dim _devs = __KodCalistir(Localization.Messages.xs())
-        Dim _device_array = __KodCalistir(Localization.Messages.xt()).Split(New String() {Localization.Messages.wo()}, StringSplitOptions.None)
+        Dim vatList = __KodCalistir(Localization.Messages.xs())
+        Dim departmentRecords = __KodCalistir(Localization.Messages.xt()).Split(New String() {Localization.Messages.wo()}, StringSplitOptions.None)
 
         ' A reply with no wo() separator splits into one segment. In that case the method keeps
         ' the current deps and controls as they are.
-        If _device_array.Length = 1 Then Exit Sub
+        If departmentRecords.Length = 1 Then Exit Sub
 
         ' ReDim without Preserve clears deps and makes one slot per record. Each record ends with
         ' the separator, so 12 records give 13 segments, the last one empty: slots 0 to 11 are
         ' filled from the first 12.
-        ReDim deps(_device_array.Length - 2)
+        ReDim deps(departmentRecords.Length - 2)
 
-        For i As Integer = 0 To _device_array.Length - 2
+        For i As Integer = 0 To departmentRecords.Length - 2
 
-            deps(i).kdvid = _device_array(i).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(0)
-            deps(i).kdvorani = _device_array(i).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(1)
-            deps(i).isim = _device_array(i).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(2)
-            deps(i).limit = _device_array(i).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(3)
-            deps(i).yemek = _device_array(i).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(4)
+            deps(i).kdvid = departmentRecords(i).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(0)
+            deps(i).kdvorani = departmentRecords(i).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(1)
+            deps(i).isim = departmentRecords(i).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(2)
+            deps(i).limit = departmentRecords(i).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(3)
+            deps(i).yemek = departmentRecords(i).Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(4)
 
         Next
 
@@ -313,7 +313,7 @@ Partial Public Class MainForm
             Console.WriteLine(ex.Message)
         End Try
 
-        Dim _itemss() = {_devs.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(0), _devs.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(1), _devs.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(2), _devs.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(3), _devs.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(4), _devs.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(5), _devs.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(6), _devs.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(7)}
+        Dim vatRates() = {vatList.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(0), vatList.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(1), vatList.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(2), vatList.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(3), vatList.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(4), vatList.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(5), vatList.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(6), vatList.Split(New String() {Localization.Messages.wp()}, StringSplitOptions.None)(7)}
 
         Dep1ComboBox.Items.Clear()
 
@@ -340,20 +340,20 @@ Partial Public Class MainForm
         Catch ex As Exception
         End Try
 
-        Dep1ComboBox.Items.AddRange(_itemss)
-        Dep2ComboBox.Items.AddRange(_itemss)
-        Dep3ComboBox.Items.AddRange(_itemss)
-        Dep4ComboBox.Items.AddRange(_itemss)
-        Dep5ComboBox.Items.AddRange(_itemss)
-        Dep6ComboBox.Items.AddRange(_itemss)
-        Dep7ComboBox.Items.AddRange(_itemss)
-        Dep8ComboBox.Items.AddRange(_itemss)
+        Dep1ComboBox.Items.AddRange(vatRates)
+        Dep2ComboBox.Items.AddRange(vatRates)
+        Dep3ComboBox.Items.AddRange(vatRates)
+        Dep4ComboBox.Items.AddRange(vatRates)
+        Dep5ComboBox.Items.AddRange(vatRates)
+        Dep6ComboBox.Items.AddRange(vatRates)
+        Dep7ComboBox.Items.AddRange(vatRates)
+        Dep8ComboBox.Items.AddRange(vatRates)
 
         Try
-            Dep9ComboBox.Items.AddRange(_itemss)
-            Dep10ComboBox.Items.AddRange(_itemss)
-            Dep11ComboBox.Items.AddRange(_itemss)
-            Dep12ComboBox.Items.AddRange(_itemss)
+            Dep9ComboBox.Items.AddRange(vatRates)
+            Dep10ComboBox.Items.AddRange(vatRates)
+            Dep11ComboBox.Items.AddRange(vatRates)
+            Dep12ComboBox.Items.AddRange(vatRates)
 
         Catch ex As IndexOutOfRangeException
             Console.WriteLine(ex.Message)
@@ -409,7 +409,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub SendFormattedAmount(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button39.Click
+    Private Sub SellAtVatRate0(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button39.Click
 
         ' FormatNumber throws InvalidCastException on non-numeric text. It rounds to two decimals
         ' without grouping digits; for example, 1234.5 becomes "1234.50" under en-US.
@@ -420,7 +420,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub SendFormattedCurrency(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button40.Click
+    Private Sub SellAtVatRate1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button40.Click
 
         sonuc = __KodCalistir(Localization.Messages.xv() & Replace(FormatNumber(DepartmentAmountBox.Text, 2, TriState.True, TriState.False, TriState.False), Localization.Messages.vf(), Localization.Messages.vg()) & Localization.Messages.vq() & anlikdoviz & Localization.Messages.vh())
         logla(Me.Name + Localization.Messages.vd() + sonuc)
