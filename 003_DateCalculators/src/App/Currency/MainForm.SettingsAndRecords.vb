@@ -15,15 +15,15 @@ Partial Public Class MainForm
         Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
-    Private Sub CalculateSellAmount(sender As Object, e As EventArgs) Handles Button42.Click
+    Private Sub SellAtVatRate20(sender As Object, e As EventArgs) Handles Button42.Click
         ' This differs from SellAtVatRate10 only in the leading xx() command prefix. The amount
         ' formatting and the anlikdoviz suffix are the same.
         Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.xx() + Replace(FormatNumber(DepartmentAmountBox.Text, 2, TriState.True, TriState.False, TriState.False), Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vq() & Mitatec.anlikdoviz & Localization.Messages.vh())
         Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
-    Private Sub RecalculateSellAmount(sender As Object, e As EventArgs) Handles Button43.Click
-        ' This builds the same request as CalculateSellAmount, character for character.
+    Private Sub SellAtVatRate20Again(sender As Object, e As EventArgs) Handles Button43.Click
+        ' This builds the same request as SellAtVatRate20, character for character.
         Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.xx() + Replace(FormatNumber(DepartmentAmountBox.Text, 2, TriState.True, TriState.False, TriState.False), Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vq() & Mitatec.anlikdoviz & Localization.Messages.vh())
         Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
@@ -49,7 +49,7 @@ Partial Public Class MainForm
         BindComboBoxes(Localization.Messages.yb(), BankComboBox, BankPaymentComboBox)
         Mitatec.logla(Name + Localization.Messages.yc())
         BindComboBoxes(Localization.Messages.yd(), MealCardPaymentComboBox, Nothing)
-        ' The receipt limit read here is the value SendSelectedValue later sends back.
+        ' The receipt limit read here is the value WriteReceiptLimit later sends back.
         ReceiptLimitTextBox.Text = Mitatec.__KodCalistir(Localization.Messages.ye())
         Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.yf())
         Try
@@ -77,30 +77,30 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub BuildThreeFieldRequest(sender As Object, e As EventArgs) Handles ActionButton31.Click
+    Private Sub PrintEkuReportByReceiptNo(sender As Object, e As EventArgs) Handles ActionButton31.Click
         ' The three box values are joined with vf() unchanged. A value containing vf() would
         ' change the field count the device receives.
         Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.yh() + TextBox8.Text + Localization.Messages.vf() + InputBox2.Text + Localization.Messages.vf() + TextBox6.Text + Localization.Messages.vh())
         Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
-    Private Sub QueryItemInfo(sender As Object, e As EventArgs) Handles ActionButton51.Click
+    Private Sub QueryReceiptNo(sender As Object, e As EventArgs) Handles ActionButton51.Click
         Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.yi())
         Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
-    Private Sub SendSimpleCommand(sender As Object, e As EventArgs) Handles ActionButton50.Click
+    Private Sub QueryZNo(sender As Object, e As EventArgs) Handles ActionButton50.Click
         Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.yj())
         Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
-    Private Sub RepeatThreeFieldRequest(sender As Object, e As EventArgs) Handles ActionButton49.Click
-        ' This builds the same request as BuildThreeFieldRequest.
+    Private Sub PrintEkuReportByReceiptNoAgain(sender As Object, e As EventArgs) Handles ActionButton49.Click
+        ' This builds the same request as PrintEkuReportByReceiptNo.
         Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.yh() + TextBox8.Text + Localization.Messages.vf() + InputBox2.Text + Localization.Messages.vf() + TextBox6.Text + Localization.Messages.vh())
         Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
-    Private Sub SendLinkedTextRequest(sender As Object, e As EventArgs) Handles Button52.Click
+    Private Sub StartCashOut(sender As Object, e As EventArgs) Handles Button52.Click
         Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.yk() + PaymentAmountBox.Text + Localization.Messages.vh())
         Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
@@ -135,7 +135,7 @@ Partial Public Class MainForm
         Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
-    Private Sub ParseRatesResponse(sender As Object, e As EventArgs) Handles Button56.Click
+    Private Sub ReadExchangeRates(sender As Object, e As EventArgs) Handles Button56.Click
         Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.yn())
         ' The reply must hold at least five wo() segments, each with at least four wp() fields, or
         ' indexing throws. Segments 0 and 1 are not read.
@@ -150,22 +150,22 @@ Partial Public Class MainForm
         Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
-    Private Sub QueryStatusInfo(sender As Object, e As EventArgs) Handles ActionButton58.Click
+    Private Sub CheckDocumentPayment(sender As Object, e As EventArgs) Handles ActionButton58.Click
         Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.yo())
         Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
-    Private Sub QueryVersionInfo(sender As Object, e As EventArgs) Handles ActionButton59.Click
+    Private Sub OpenCashDrawer(sender As Object, e As EventArgs) Handles ActionButton59.Click
         Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.yp())
         Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
-    Private Sub QueryDeviceInfo(sender As Object, e As EventArgs) Handles Button45.Click
+    Private Sub SendFixedDeviceMessage(sender As Object, e As EventArgs) Handles Button45.Click
         Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.yq())
         Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
 
-    Private Sub SendTextRequest(sender As Object, e As EventArgs) Handles Button46.Click
+    Private Sub SendDeviceMessage(sender As Object, e As EventArgs) Handles Button46.Click
         Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.yr() + Replace(Message1Box.Text, Localization.Messages.vf(), Localization.Messages.vg()) + Localization.Messages.vh())
         Mitatec.logla(Name + Localization.Messages.vd() + Mitatec.sonuc)
     End Sub
@@ -174,7 +174,7 @@ Partial Public Class MainForm
         LoadSettings()
     End Sub
 
-    Private Sub SendSelectedValue(sender As Object, e As EventArgs) Handles Button57.Click
+    Private Sub WriteReceiptLimit(sender As Object, e As EventArgs) Handles Button57.Click
         Mitatec.sonuc = Mitatec.__KodCalistir(Localization.Messages.ys() + ReceiptLimitTextBox.Text + Localization.Messages.vh())
         ' This logs the value that was sent, not the device reply.
         Mitatec.logla(Name + Localization.Messages.yt() + ReceiptLimitTextBox.Text)
