@@ -1,5 +1,5 @@
 ''' <summary>
-''' Part 002's jobs as the program joins them: commands built from the Messages table the way
+''' Pos's jobs as the program joins them: commands built from the Messages table the way
 ''' Pos2.ExecuteCommand parses them (name, ut, arguments split by os, ou), through OkcTerminal to the
 ''' GMP3 device stand-in. Each test connects afresh (a new device), so no receipt carries over.
 ''' </summary>
