@@ -158,7 +158,7 @@ Public Class OkcTerminal
     ''' </summary>
     Public Function SetCashier(kasiyer As Object, yenisifre As Object) As Object
         Dim adminStatus As ARStatus = controller.loginAdmin(CInt(Pos2.yoneticisifre))
-        If adminStatus <> ARStatus.OK Then Return controller.strerror(adminStatus)
+        If adminStatus <> CType(0, ARStatus) Then Return controller.strerror(adminStatus)
         Return controller.strerror(controller.setCashier(CType(CInt(kasiyer), CashierID), Messages.xf(), CStr(yenisifre), CashierStatus.CASHIER_PASSWORD_CHANGE))
     End Function
     ''' <summary>
@@ -485,7 +485,7 @@ Public Class OkcTerminal
             ' On status 0 the callback stores details in the captured payDetails. Any other status
             ' produces ye() followed by the numeric code.
             callback = Function(status As ARStatus, details As PaymentDetails)
-                           If status = ARStatus.OK Then
+                           If status = CType(0, ARStatus) Then
                                Thread.Sleep(100)
                                payDetails = details
                                Return result
